@@ -1,0 +1,10 @@
+namespace meldadex.Items
+{
+    class ToDo
+    {
+        public ToDo()
+        {
+
+        }
+    }
+}

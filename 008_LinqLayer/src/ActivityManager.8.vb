@@ -1,0 +1,64 @@
+Imports LinqLayer.LinqHelpers
+
+Partial Public Class ActivityManager
+    Inherits System.Collections.Generic.List(Of Activity)
+
+    Public Function Create() As Activity
+        Dim Activity As New Activity
+        Me.Add(Activity)
+        Return Activity
+    End Function
+
+    Public Sub Save(ByVal act As Activity)
+        If act.EventID = 0 Then
+            db.tblCurrentEvents.InsertOnSubmit(act.ActivityTable)
+        End If
+        If act.Deleted = True Then
+            db.tblCurrentEvents.DeleteOnSubmit(act.ActivityTable)
+        End If
+        db.SubmitChanges()
+    End Sub
+
+
+    ''' <summary>
+    ''' Each activity is submitted separately, so if one submit throws, the activities before it
+    ''' stay saved and the rest are not sent.
+    ''' </summary>
+    Public Sub SaveAll()
+        For Each Activity In Me
+            If Activity.EventID = 0 Then
+                db.tblCurrentEvents.InsertOnSubmit(Activity.ActivityTable)
+            End If
+            If Activity.Deleted = True Then
+                db.tblCurrentEvents.DeleteOnSubmit(Activity.ActivityTable)
+            End If
+            db.SubmitChanges()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Linear search that returns the first match, or Nothing. Unsaved activities all have EventID
+    ''' 0, so asking for 0 returns the first of them.
+    ''' </summary>
+    Public Function GetActivity(ByVal EventID As Integer) As Activity
+        For Each act As Activity In Me
+            If act.EventID = EventID Then
+                Return act
+            End If
+        Next
+        Return Nothing
+    End Function
+
+    Public Enum OrderBy As Integer
+        Unread = 0
+        EventDate = 1
+        EventTime = 2
+        EventType = 3
+        Company = 4
+        Contact = 5
+        Description = 6
+        Hours = 7
+        Priority = 8
+    End Enum
+
+End Class

@@ -1,0 +1,191 @@
+Imports System.Data.Linq.Mapping
+Imports System.Data.Linq
+Imports System.ComponentModel
+''' <summary>
+''' Maps one row of dbo.tblInvoiceStaffDescriptions. The key is fldInvoiceID plus fldStaffID, so an
+''' invoice holds at most one row per staff member. The identity column is not part of the key.
+''' </summary>
+<Table(Name:="dbo.tblInvoiceStaffDescriptions")> _
+Public Class tblInvoiceStaffDescription
+    Implements INotifyPropertyChanging, INotifyPropertyChanged
+
+    ''' <summary>
+    ''' This one shared instance has an empty property name and serves every change, so
+    ''' PropertyChanging listeners cannot tell which property is about to change.
+    ''' </summary>
+    Private Shared emptyChangingEventArgs As PropertyChangingEventArgs = New PropertyChangingEventArgs(String.Empty)
+
+    Private _fldInvoiceStaffDescriptionID As Integer
+
+    Private _fldInvoiceID As Integer
+
+    Private _fldStaffID As Integer
+
+    Private _fldStaffDescription As String
+
+    Private _fldStaffOverride As System.Nullable(Of Decimal)
+
+    Private _SSMA_TimeStamp As System.Data.Linq.Binary
+
+    Private _tblInvoice As EntityRef(Of tblInvoice)
+
+    Public Sub New()
+        MyBase.New()
+        Me._tblInvoice = CType(Nothing, EntityRef(Of tblInvoice))
+
+    End Sub
+
+    ''' <summary>
+    ''' The database assigns this value, and AutoSync.Always reads it back after every insert and
+    ''' update.
+    ''' </summary>
+    <Column(Storage:="_fldInvoiceStaffDescriptionID", AutoSync:=AutoSync.Always, DbType:="Int NOT NULL IDENTITY", IsDbGenerated:=True, UpdateCheck:=UpdateCheck.Never)> _
+    Public Property fldInvoiceStaffDescriptionID() As Integer
+        Get
+            Return Me._fldInvoiceStaffDescriptionID
+        End Get
+        Set(value As Integer)
+            If ((Me._fldInvoiceStaffDescriptionID = value) = False) Then
+                Me.SendPropertyChanging()
+                Me._fldInvoiceStaffDescriptionID = value
+                Me.SendPropertyChanged("fldInvoiceStaffDescriptionID")
+            End If
+        End Set
+    End Property
+
+    <Column(Storage:="_fldInvoiceID", DbType:="Int NOT NULL", IsPrimaryKey:=True, UpdateCheck:=UpdateCheck.Never)> _
+    Public Property fldInvoiceID() As Integer
+        Get
+            Return Me._fldInvoiceID
+        End Get
+        Set(value As Integer)
+            If ((Me._fldInvoiceID = value) = False) Then
+                ' Once the invoice reference is loaded or assigned, the key may only change
+                ' through tblInvoice, or the key and the reference would disagree.
+                If Me._tblInvoice.HasLoadedOrAssignedValue Then
+                    Throw New ForeignKeyReferenceAlreadyHasValueException()
+                End If
+                Me.SendPropertyChanging()
+                Me._fldInvoiceID = value
+                Me.SendPropertyChanged("fldInvoiceID")
+            End If
+        End Set
+    End Property
+
+    <Column(Storage:="_fldStaffID", DbType:="Int NOT NULL", IsPrimaryKey:=True, UpdateCheck:=UpdateCheck.Never)> _
+    Public Property fldStaffID() As Integer
+        Get
+            Return Me._fldStaffID
+        End Get
+        Set(value As Integer)
+            If ((Me._fldStaffID = value) = False) Then
+                Me.SendPropertyChanging()
+                Me._fldStaffID = value
+                Me.SendPropertyChanged("fldStaffID")
+            End If
+        End Set
+    End Property
+
+    <Column(Storage:="_fldStaffDescription", DbType:="NVarChar(MAX)", UpdateCheck:=UpdateCheck.Never)> _
+    Public Property fldStaffDescription() As String
+        Get
+            Return Me._fldStaffDescription
+        End Get
+        Set(value As String)
+            If (String.Equals(Me._fldStaffDescription, value) = False) Then
+                Me.SendPropertyChanging()
+                Me._fldStaffDescription = value
+                Me.SendPropertyChanged("fldStaffDescription")
+            End If
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Nothing means no override. Nullable.Equals treats Nothing and 0 as different. Money keeps
+    ''' four decimal places: 12.34567 is stored as 12.3457.
+    ''' </summary>
+    <Column(Storage:="_fldStaffOverride", DbType:="Money", UpdateCheck:=UpdateCheck.Never)> _
+    Public Property fldStaffOverride() As System.Nullable(Of Decimal)
+        Get
+            Return Me._fldStaffOverride
+        End Get
+        Set(value As System.Nullable(Of Decimal))
+            If (Me._fldStaffOverride.Equals(value) = False) Then
+                Me.SendPropertyChanging()
+                Me._fldStaffOverride = value
+                Me.SendPropertyChanged("fldStaffOverride")
+            End If
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The server sets the rowversion. Every other column has UpdateCheck.Never, so only this value
+    ''' detects a conflicting update.
+    ''' </summary>
+    <Column(Storage:="_SSMA_TimeStamp", AutoSync:=AutoSync.Always, DbType:="rowversion NOT NULL", IsDbGenerated:=True, IsVersion:=True, UpdateCheck:=UpdateCheck.Never, CanBeNull:=False)> _
+    Public Property SSMA_TimeStamp() As System.Data.Linq.Binary
+        Get
+            Return Me._SSMA_TimeStamp
+        End Get
+        Set(value As System.Data.Linq.Binary)
+            If (Object.Equals(Me._SSMA_TimeStamp, value) = False) Then
+                Me.SendPropertyChanging()
+                Me._SSMA_TimeStamp = value
+                Me.SendPropertyChanged("SSMA_TimeStamp")
+            End If
+        End Set
+    End Property
+
+    <Association(Name:="tblInvoice_tblInvoiceStaffDescription", Storage:="_tblInvoice", ThisKey:="fldInvoiceID", OtherKey:="fldInvoiceID", IsForeignKey:=True)> _
+    Public Property tblInvoice() As tblInvoice
+        Get
+            Return Me._tblInvoice.Entity
+        End Get
+        Set(value As tblInvoice)
+            Dim previousValue As tblInvoice = Me._tblInvoice.Entity
+            ' This also runs when the reference was never loaded or assigned, so assigning Nothing
+            ' the first time still marks it assigned and resets the key.
+            If ((Object.Equals(previousValue, value) = False) OrElse (Me._tblInvoice.HasLoadedOrAssignedValue = False)) Then
+                Me.SendPropertyChanging()
+                If (Not (previousValue) Is Nothing) Then
+                    ' The reference is emptied before the invoice is touched. A call back into
+                    ' this setter then sees Nothing on both sides and stops.
+                    Me._tblInvoice.Entity = Nothing
+                    ' The invoice holds a single staff description, not a collection, so detaching
+                    ' means setting its reference to Nothing.
+                    previousValue.tblInvoiceStaffDescriptions = Nothing
+
+                End If
+                Me._tblInvoice.Entity = value
+                If (Not (value) Is Nothing) Then
+                    value.tblInvoiceStaffDescriptions = Me
+                    ' This writes the field, not the property, because the property throws once
+                    ' the reference is assigned.
+                    Me._fldInvoiceID = value.fldInvoiceID
+
+                Else
+                    ' The column is NOT NULL, so with no invoice the key falls back to 0.
+                    Me._fldInvoiceID = CType(Nothing, Integer)
+
+                End If
+                Me.SendPropertyChanged("tblInvoice")
+            End If
+        End Set
+    End Property
+
+    Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
+
+    Public Event PropertyChanging As PropertyChangingEventHandler Implements INotifyPropertyChanging.PropertyChanging
+
+    Protected Overridable Sub SendPropertyChanging()
+        If (Not (Me.PropertyChangingEvent) Is Nothing) Then
+            RaiseEvent PropertyChanging(Me, emptyChangingEventArgs)
+        End If
+    End Sub
+
+    Protected Overridable Sub SendPropertyChanged(propertyName As String)
+        If (Not (Me.PropertyChangedEvent) Is Nothing) Then
+            RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs(propertyName))
+        End If
+    End Sub
+End Class
