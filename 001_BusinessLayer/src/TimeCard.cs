@@ -148,7 +148,7 @@ namespace BusinessLayer
 
 
                 //Adjust day order to match calendar
-                if (pay_week_day_num == 1) pay_week_day_num = 7;
+                if (pay_week_day_num == 1) pay_week_day_num = 0;
                 else pay_week_day_num--;
 
                 //Determine if date falls on the pay week day

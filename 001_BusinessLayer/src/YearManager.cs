@@ -49,7 +49,7 @@ namespace BusinessLayer
 
         public void AddAll()
         {
-            for (int i = 1991; i < 2026; i++)
+            for (int i = 1991; i <= DateTime.Today.Year + 1; i++)
             {
                 Year y = new Year();
                 y.YearValue = i;

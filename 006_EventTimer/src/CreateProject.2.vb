@@ -23,12 +23,15 @@ Partial Public Class CreateProject
         Dim fn As New DataFactory()
         Dim FM As New AssignmentManager()
 
+        If Not ValidateFields() Then Exit Sub
 
         'check for new project creation rules
         Dim AO As BusinessLayer.AssignmentOptions = FM.GetAssignmentOptions(ProjectDescCombo.SelectedValue)
 
         ' PrepareProject runs on every create, before anything is copied from an existing project.
         PrepareProject()
+        ' The new row is the contact's highest project ID; the copy and status steps below need it.
+        ProjectID = fn.dbGetClientProjects(lngContactID).Compute("MAX(fldProjectID)", "")
 
         ' A nonzero existing project ID means the new project is based on an existing one. At
         ' zero, the notes copy, the budget rollover and the last year's budget update are all
@@ -65,11 +68,88 @@ Partial Public Class CreateProject
         ' copy and budget steps but never updates activities. Activities are updated only after
         ' the current status has been recorded.
         If lngExistingProjectID > 0 Then UpdateProjectActivities()
+        Close()
 
     End Sub
 
+    ''' <summary>
+    ''' The project this one is based on leaves the activity list, as a completed project does in
+    ''' PostNewStatus.
+    ''' </summary>
+    Private Sub UpdateProjectActivities()
+        Dim fn As New DataFactory()
+        fn.dbUpdateActivityList(lngExistingProjectID, 4)
+    End Sub
+
     Private Sub CreateProject_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim Staff As New BusinessLayer.EmployeeManager
+        Dim Locations As New BusinessLayer.LocationManager
+        Dim WorkCodes As New BusinessLayer.WorkCodeManager
+        ' Reminder units as LinqLayer's GetReminderDate reads them.
+        Dim Units As New DataTable
+        Units.Columns.Add("Desc") : Units.Columns.Add("Value", GetType(Integer))
+        For Each u In New String() {"Minutes", "Hours", "Days", "Weeks", "Months"}
+            Units.Rows.Add(u, Units.Rows.Count + 1)
+        Next
+        Staff.AddAll()
+        Locations.AddProjectLocations()
+        WorkCodes.AddAll()
+        FillCombo(ProjectDescCombo, New ProjectDescriptionManager, "Description", "DescriptionID")
+        FillCombo(WorkCodeCombo, WorkCodes, "workCodeDesc", "workCodeID")
+        FillCombo(InitialAssignmentLocation, Locations, "LocationDesc", "LocationID")
+        For Each c In New ComboBox() {ProjectManagerCombo, InitialAssignmentEmployee, ActivityListRedCostStaff, ActivityListRedPriceStaff, _
+                ActivityListYellowCostStaff, ActivityListYellowPriceStaff, PopupReminderRedCostStaff, PopupReminderRedPriceStaff, _
+                PopupReminderYellowCostStaff, PopupReminderYellowPriceStaff}
+            FillCombo(c, Staff, "FullName", "EmployeeID")
+        Next
+        For Each c In New ComboBox() {ActivityListUnits, PopupUnits, ProjectStatusUnprocessedTaskListUnits, _
+                ProjectStatusUnprocessedPopupUnit, EstimateTaskListUnits, EstimatePopupUnits}
+            c.DisplayMember = "Desc" : c.ValueMember = "Value" : c.DataSource = Units.Copy
+        Next
+        GetCompanyDefaults()
+        ProjectAlias.Text = strProjectAlias
         If lngExistingProjectID <> 0 Then
+            ' Description, manager and work code carry over from the project this one is based on.
+            Dim Existing As LinqLayer.Project = (New LinqLayer.ProjectManager(lngExistingProjectID))(0)
+            ProjectDescCombo.SelectedValue = Existing.DescriptionID
+            ProjectManagerCombo.SelectedValue = Existing.EmployeeID
+            WorkCodeCombo.SelectedValue = Existing.WorkCodeID
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Binds a combo to its own table of the items, with "(None)" as -1 first, the value
+    ''' ValidateFields treats as nothing chosen.
+    ''' </summary>
+    Private Sub FillCombo(ByVal Combo As ComboBox, ByVal Items As IEnumerable, ByVal Display As String, ByVal Value As String)
+        Dim List As New DataTable
+        List.Columns.Add(Display) : List.Columns.Add(Value, GetType(Integer))
+        List.Rows.Add("(None)", -1)
+        For Each Item In Items
+            List.Rows.Add(CallByName(Item, Display, CallType.Get), CallByName(Item, Value, CallType.Get))
+        Next
+        Combo.DisplayMember = Display
+        Combo.ValueMember = Value
+        Combo.DataSource = List
+    End Sub
+
+    ''' <summary>
+    ''' A chosen description reloads its assignments; staff, location and times are asked for only
+    ''' when the description does not create assignment groups, as ValidateFields requires them.
+    ''' </summary>
+    Private Sub ProjectDescCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProjectDescCombo.SelectedIndexChanged
+        If ProjectDescCombo.SelectedValue Is Nothing OrElse ProjectDescCombo.SelectedValue = -1 Then Exit Sub
+        Dim FM As New AssignmentManager()
+        Dim AO As BusinessLayer.AssignmentOptions = FM.GetAssignmentOptions(ProjectDescCombo.SelectedValue)
+        If AO.UseAssignmentGroups = True Then
+            FM.AddAllProjectDesc(ProjectDescCombo.SelectedValue)
+        Else
+            FM.AddAllProjectDesc()
+        End If
+        FillCombo(InitialAssignment, FM, "AssignmentDesc", "AssignmentID")
+        InitialAssignmentEmployee.Enabled = Not AO.CreateAssignmentGroups
+        InitialAssignmentLocation.Enabled = Not AO.CreateAssignmentGroups
+        InitialAssignmentEstimatedTime.Enabled = Not AO.CreateAssignmentGroups
+        InitialAssignmentActualTime.Enabled = Not AO.CreateAssignmentGroups
     End Sub
 End Class

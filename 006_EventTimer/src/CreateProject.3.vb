@@ -54,6 +54,7 @@ Partial Public Class CreateProject
         Dim ProjectClass As New LinqLayer.Project
         With ProjectClass
             .Year = ProjectYear.Text
+            .ContactID = lngContactID
             .DescriptionID = ProjectDescCombo.SelectedValue
             ' Every new project starts with status 1 and re-run number 0, whatever the form shows.
             .CurrentStatusID = 1

@@ -55,7 +55,7 @@ Public Class PostNewStatus
 
     End Sub
 
-    Private Sub txtTime_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTime_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTime.Leave
 
         ' This is the same pattern as the designer's CustomFormat for txtTime.
         Const FORMAT As String = "h:mm tt"
@@ -159,12 +159,16 @@ Public Class PostNewStatus
             df.dbUpdateActivityList(myParent.ProjectID, 4)
 
             If MsgBox("Do you want to track this project again?", vbQuestion + vbYesNo, myParent.APP_TITLE) = MsgBoxResult.Yes Then
+                Dim Existing As LinqLayer.Project = (New LinqLayer.ProjectManager(myParent.ProjectID))(0)
+                Dim NewProject As New CreateProject(myParent.ProjectID, Existing.ContactID, Existing.ProjectAlias)
+                NewProject.ShowDialog(Me)
             End If
 
         Else
             CreateStatus()
 
         End If
+        Me.Close()
 
     End Sub
 
@@ -400,7 +404,27 @@ Public Class PostNewStatus
 
     End Function
 
+    ''' <summary>
+    ''' Posts the chosen assignment as the project's next status, from the inputs CheckFields enables.
+    ''' </summary>
     Private Sub CreateStatus()
+
+        Dim pMgr As New LinqLayer.ProjectAssignmentManager(myParent.ProjectID)
+        Dim pa As New LinqLayer.ProjectAssignment(New LinqLayer.tblProjectStatus)
+
+        pa.ProjectID = myParent.ProjectID
+        pa.DescriptionID = AssignmentCombo.SelectedValue
+        pa.EmployeeID = EmployeeCombo.SelectedValue
+        pa.LocationID = LocationCombo.SelectedValue
+        pa.BeginDate = txtDate.Value.Date
+        pa.BeginTime = txtTime.Value
+        pa.Note = txtNotes.Text
+        pa.Priority = Val(PriorityCombo.Text)
+        pa.TimeEstimate = Val(txtEstimateTime.Text)
+        pa.Xerox = ScanCopyCheck.Checked
+        pa.CreatedByID = New LinqLayer.Employee().GetCurrentEmployeeID()
+        pa.CreatedDate = Date.Now
+        pMgr.Save(pa)
 
     End Sub
 

@@ -278,7 +278,7 @@ namespace DataAccessLayer
         public string dbGetAssignmentDesc(int AssignmentID)
         {
             string strSQL =
-                "";
+                "SELECT VPS.fldProjectStatusDesc FROM tblProjectStatus PS INNER JOIN valTblProjectStatuses VPS ON VPS.fldProjectStatusDescID = PS.fldStatusDescriptionID WHERE PS.fldStatusID = @AssignmentID";
             Open();
             CreateParameters(1);
             AddParameters(0, "@AssignmentID", SqlDbType.Int, AssignmentID);
@@ -739,7 +739,7 @@ namespace DataAccessLayer
             AddParameters(2, "@ProjectId", SqlDbType.Int, ProjectID);
             if (ExecuteScalar(strSQL, CommandType.Text) != null)
             {
-                return (float)ExecuteScalar(strSQL, CommandType.Text);
+                return Convert.ToSingle(ExecuteScalar(strSQL, CommandType.Text));
             }
             else
             {
@@ -812,7 +812,7 @@ namespace DataAccessLayer
             AddParameters(0, "@WorkCodeID", SqlDbType.Int, WorkCodeID);
             if (ExecuteScalar(strSQL, CommandType.Text) != null)
             {
-                return (float)ExecuteScalar(strSQL, CommandType.Text);
+                return Convert.ToSingle(ExecuteScalar(strSQL, CommandType.Text));
             }
             else
             {
@@ -893,7 +893,6 @@ namespace DataAccessLayer
                 }
                 catch
                 {
-                    strType = "";
                 }
             }
 

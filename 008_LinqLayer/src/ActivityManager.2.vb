@@ -24,7 +24,7 @@ Partial Public Class ActivityManager
                         ' Each enumerates it. Rows are appended in the order SQL returns them, so
                         ' the list order is the sort order.
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID Order By a.fldCompanyName Descending
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
@@ -32,7 +32,7 @@ Partial Public Class ActivityManager
                         ' The same query as the one above, with completed rows dropped on the
                         ' server instead of after loading.
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID And a.fldDone = False Order By a.fldCompanyName Descending
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
@@ -42,13 +42,13 @@ Partial Public Class ActivityManager
                         ' Contact sorting uses fldEventFrom. No other column in these queries
                         ' stands for the contact.
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID Order By a.fldEventFrom Descending
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
                     Else
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID And a.fldDone = False Order By a.fldEventFrom Descending
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
@@ -56,13 +56,13 @@ Partial Public Class ActivityManager
                 Case OrderBy.Description
                     If ShowCompleted = True Then
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID Order By a.fldDesc Descending
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
                     Else
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID And a.fldDone = False Order By a.fldDesc Descending
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
@@ -70,13 +70,13 @@ Partial Public Class ActivityManager
                 Case OrderBy.EventDate
                     If ShowCompleted = True Then
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID Order By a.fldDate Descending
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
                     Else
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID And a.fldDone = False Order By a.fldDate Descending
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
@@ -87,13 +87,13 @@ Partial Public Class ActivityManager
                         ' the same date. Both keys run descending: the latest day comes first, and
                         ' within it the latest time.
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID Order By a.fldDate Descending, a.fldTime Descending
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
                     Else
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID And a.fldDone = False Order By a.fldDate Descending, a.fldTime Descending
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
@@ -103,13 +103,13 @@ Partial Public Class ActivityManager
                         ' This sorts by the numeric type ID, not by a type name. The order follows
                         ' the ID values, not the alphabet.
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID Order By a.fldEventTypeID Descending
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
                     Else
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID And a.fldDone = False Order By a.fldEventTypeID Descending
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
@@ -119,13 +119,13 @@ Partial Public Class ActivityManager
                         ' The order follows the stored numeric budget, largest first in this
                         ' branch.
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID Order By a.fldBudgetHours Descending
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
                     Else
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID And a.fldDone = False Order By a.fldBudgetHours Descending
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
@@ -133,13 +133,13 @@ Partial Public Class ActivityManager
                 Case OrderBy.Priority
                     If ShowCompleted = True Then
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID Order By a.fldPriority Descending
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
                     Else
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID And a.fldDone = False Order By a.fldPriority Descending
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
@@ -149,13 +149,13 @@ Partial Public Class ActivityManager
                         ' The order follows the stored fldUnread values. Reversing it only changes
                         ' which group comes first.
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID Order By a.fldUnread Descending
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
                     Else
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID And a.fldDone = False Order By a.fldUnread Descending
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
@@ -169,13 +169,13 @@ Partial Public Class ActivityManager
                 Case OrderBy.Company
                     If ShowCompleted = True Then
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID Order By a.fldCompanyName
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
                     Else
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID And a.fldDone = False Order By a.fldCompanyName
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
@@ -183,13 +183,13 @@ Partial Public Class ActivityManager
                 Case OrderBy.Contact
                     If ShowCompleted = True Then
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID Order By a.fldEventFrom
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
                     Else
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID And a.fldDone = False Order By a.fldEventFrom
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
@@ -197,13 +197,13 @@ Partial Public Class ActivityManager
                 Case OrderBy.Description
                     If ShowCompleted = True Then
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID Order By a.fldDesc
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
                     Else
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID And a.fldDone = False Order By a.fldDesc
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
@@ -211,13 +211,13 @@ Partial Public Class ActivityManager
                 Case OrderBy.EventDate
                     If ShowCompleted = True Then
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID Order By a.fldDate
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
                     Else
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID And a.fldDone = False Order By a.fldDate
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
@@ -227,13 +227,13 @@ Partial Public Class ActivityManager
                         ' Sorts by date first and then time, both ascending, so the earliest day
                         ' and its earliest time come first.
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID Order By a.fldDate, a.fldTime
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
                     Else
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID And a.fldDone = False Order By a.fldDate, a.fldTime
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
@@ -243,13 +243,13 @@ Partial Public Class ActivityManager
                         ' The ascending order is by type ID value, the same key as in the
                         ' descending branch.
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID Order By a.fldEventTypeID
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
                     Else
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID And a.fldDone = False Order By a.fldEventTypeID
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
@@ -257,13 +257,13 @@ Partial Public Class ActivityManager
                 Case OrderBy.Hours
                     If ShowCompleted = True Then
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID Order By a.fldBudgetHours
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
                     Else
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID And a.fldDone = False Order By a.fldBudgetHours
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
@@ -271,13 +271,13 @@ Partial Public Class ActivityManager
                 Case OrderBy.Priority
                     If ShowCompleted = True Then
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID Order By a.fldPriority
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
                     Else
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID And a.fldDone = False Order By a.fldPriority
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
@@ -285,13 +285,13 @@ Partial Public Class ActivityManager
                 Case OrderBy.Unread
                     If ShowCompleted = True Then
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID Order By a.fldUnread
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next
                     Else
                         Dim q = From a In db.tblCurrentEvents Where a.fldEmployeeID = EmployeeID And a.fldDone = False Order By a.fldUnread
-                        For Each item In q
+                        For Each item As tblCurrentEvent In q
                             Dim r As New Activity(item)
                             Add(r)
                         Next

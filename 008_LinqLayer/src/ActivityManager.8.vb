@@ -59,6 +59,18 @@ Partial Public Class ActivityManager
         Description = 6
         Hours = 7
         Priority = 8
+        Alerts = 9
+    End Enum
+
+    Public Enum EventTypes As Integer
+        PhoneCall = 1
+        ToDo = 2
+        Schedule = 3
+        Assignment = 5
+        Project = 8
+        Email = 10
+        Document = 13
+        Alert = 16
     End Enum
 
 End Class

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Wraps one tblFamilyInfo row. All state lives in FamilyInfoTable, and each property reads or
 ''' writes one field of it. The getters go through Utility.nz, so callers get 0, "" or
-''' Utility.NullDate() in place of a missing value.
+''' Utility.NullDate in place of a missing value.
 ''' </summary>
 Public Class ContactDependant
 
@@ -131,13 +131,13 @@ Public Class ContactDependant
     
     
     ''' <summary>
-    ''' Like every Date property here, the getter falls back to Utility.NullDate() and the setter
+    ''' Like every Date property here, the getter falls back to Utility.NullDate and the setter
     ''' stores Value as given. Date is a value type, so assigning Nothing stores 1/1/0001 rather
     ''' than clearing the field. These properties have no way to clear a date.
     ''' </summary>
     Public Property BirthDate() As Date
         Get
-            Return Utility.nz(Me.FamilyInfoTable.fldBirthDate, Utility.NullDate())
+            Return Utility.nz(Me.FamilyInfoTable.fldBirthDate, Utility.NullDate)
         End Get
         Set(ByVal Value As Date)
             Me.FamilyInfoTable.fldBirthDate = Value
@@ -413,7 +413,7 @@ Public Class ContactDependant
     End Property
     Public Property DriversLicenseIssueDate() As Date
         Get
-            Return Utility.nz(Me.FamilyInfoTable.fldDriverLicenseIssueDate, Utility.NullDate())
+            Return Utility.nz(Me.FamilyInfoTable.fldDriverLicenseIssueDate, Utility.NullDate)
         End Get
         Set(ByVal Value As Date)
             Me.FamilyInfoTable.fldDriverLicenseIssueDate = Value
@@ -421,7 +421,7 @@ Public Class ContactDependant
     End Property
     Public Property DriversLicenseExpiration() As Date
         Get
-            Return Utility.nz(Me.FamilyInfoTable.fldDriverLicenseExpDate, Utility.NullDate())
+            Return Utility.nz(Me.FamilyInfoTable.fldDriverLicenseExpDate, Utility.NullDate)
         End Get
         Set(ByVal Value As Date)
             Me.FamilyInfoTable.fldDriverLicenseExpDate = Value
@@ -445,7 +445,7 @@ Public Class ContactDependant
     End Property
     Public Property PassportIssueDate() As Date
         Get
-            Return Utility.nz(Me.FamilyInfoTable.fldPassportIssueDate, Utility.NullDate())
+            Return Utility.nz(Me.FamilyInfoTable.fldPassportIssueDate, Utility.NullDate)
         End Get
         Set(ByVal Value As Date)
             Me.FamilyInfoTable.fldPassportIssueDate = Value
@@ -453,7 +453,7 @@ Public Class ContactDependant
     End Property
     Public Property PassportExpiration() As Date
         Get
-            Return Utility.nz(Me.FamilyInfoTable.fldPassportExpDate, Utility.NullDate())
+            Return Utility.nz(Me.FamilyInfoTable.fldPassportExpDate, Utility.NullDate)
         End Get
         Set(ByVal Value As Date)
             Me.FamilyInfoTable.fldPassportExpDate = Value
@@ -477,7 +477,7 @@ Public Class ContactDependant
     End Property
     Public Property GreenCardIssueDate() As Date
         Get
-            Return Utility.nz(Me.FamilyInfoTable.fldGreenCardIssueDate, Utility.NullDate())
+            Return Utility.nz(Me.FamilyInfoTable.fldGreenCardIssueDate, Utility.NullDate)
         End Get
         Set(ByVal Value As Date)
             Me.FamilyInfoTable.fldGreenCardIssueDate = Value
@@ -485,7 +485,7 @@ Public Class ContactDependant
     End Property
     Public Property GreenCardExpiration() As Date
         Get
-            Return Utility.nz(Me.FamilyInfoTable.fldGreenCardExpDate, Utility.NullDate())
+            Return Utility.nz(Me.FamilyInfoTable.fldGreenCardExpDate, Utility.NullDate)
         End Get
         Set(ByVal Value As Date)
             Me.FamilyInfoTable.fldGreenCardExpDate = Value
@@ -520,12 +520,12 @@ Public Class ContactDependant
         End Set
     End Property
     ''' <summary>
-    ''' Falls back to Utility.NullDate() like the other dates, so a row that was never stamped reads
+    ''' Falls back to Utility.NullDate like the other dates, so a row that was never stamped reads
     ''' as that value rather than failing.
     ''' </summary>
     Public Property ModifiedDate() As Date
         Get
-            Return Utility.nz(Me.FamilyInfoTable.fldModifiedDate, Utility.NullDate())
+            Return Utility.nz(Me.FamilyInfoTable.fldModifiedDate, Utility.NullDate)
         End Get
         Set(ByVal Value As Date)
             Me.FamilyInfoTable.fldModifiedDate = Value

@@ -344,4 +344,9 @@ Exit1:
 
 #End Region
 
+  Public Enum InvoiceSourceCode As Integer
+    MyCompany = MY_COMPANY_SOURCE
+    Contact = CONTACT_SOURCE
+  End Enum
+
 End Class

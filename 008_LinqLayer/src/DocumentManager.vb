@@ -11,7 +11,7 @@ Public Class DocumentManager
         ' The query runs when the loop enumerates it, and each row becomes one Document in this
         ' list.
         Dim q = From x In db.tblDocuments Select x
-        For Each Item In q
+        For Each Item As tblDocument In q
             Me.Add(New Document(Item))
         Next
     End Sub
@@ -21,7 +21,7 @@ Public Class DocumentManager
         db = New OfficeToolsDataContext(Utility.GetSQLConnectionString())
         ' Keeps only rows whose fldDocumentCompanyID equals the given ID.
         Dim q = From x In db.tblDocuments Where x.fldDocumentCompanyID = ContactID
-        For Each Item In q
+        For Each Item As tblDocument In q
             Me.Add(New Document(Item))
         Next
     End Sub
@@ -36,7 +36,7 @@ Public Class DocumentManager
     End Function
     Public Sub Save()
 
-        For Each Item In Me
+        For Each Item As Document In Me
 
             ' An ID of 0 marks a document not yet stored. Only those are inserted; the rest are
             ' just submitted.
@@ -67,52 +67,52 @@ Public Class DocumentManager
         ' list inside its own For Each would throw. Each filter narrows the list in place, on top
         ' of earlier filters.
         Dim newFilteredList As New List(Of Document)
-        For Each Item In Me
+        For Each Item As Document In Me
             If Not Item.ProjectID = Proj.ProjectID Then
                 newFilteredList.Add(Item)
             End If
         Next
-        For Each Item In newFilteredList
+        For Each Item As Document In newFilteredList
             Me.Remove(Item)
         Next
     End Sub
     Public Sub AddFilter(ByVal Category As DocCategory)
         Dim newFilteredList As New List(Of Document)
-        For Each Item In Me
+        For Each Item As Document In Me
             If Not Item.FileTypeID = Category.FileTypeID Then
                 newFilteredList.Add(Item)
             End If
         Next
-        For Each Item In newFilteredList
+        For Each Item As Document In newFilteredList
             Me.Remove(Item)
         Next
     End Sub
     Public Sub AddFilter(ByVal Year As Integer)
         Dim newFilteredList As New List(Of Document)
-        For Each Item In Me
+        For Each Item As Document In Me
             If Not Item.Year = Year Then
                 newFilteredList.Add(Item)
             End If
         Next
-        For Each Item In newFilteredList
+        For Each Item As Document In newFilteredList
             Me.Remove(Item)
         Next
     End Sub
     Public Sub AddFilter(ByVal Staff As Employee)
         Dim newFilteredList As New List(Of Document)
-        For Each Item In Me
+        For Each Item As Document In Me
             If Not Item.EmployeeID = Staff.EmployeeID Then
                 newFilteredList.Add(Item)
             End If
         Next
-        For Each Item In newFilteredList
+        For Each Item As Document In newFilteredList
             Me.Remove(Item)
         Next
     End Sub
     Public Sub AddFilter(ByVal Search As String, ByVal Extension As Boolean)
         Dim newFilteredList As New List(Of Document)
         If Extension Then
-            For Each Item In Me
+            For Each Item As Document In Me
                 ' Case is ignored by comparing upper-case text. An empty Search matches every item
                 ' and removes nothing.
                 If Not Item.FileExtension.ToUpper().Contains(Search.ToUpper) Then
@@ -120,13 +120,13 @@ Public Class DocumentManager
                 End If
             Next
         Else
-            For Each Item In Me
+            For Each Item As Document In Me
                 If Not Item.FileName.ToUpper().Contains(Search.ToUpper) Then
                     newFilteredList.Add(Item)
                 End If
             Next
         End If
-        For Each Item In newFilteredList
+        For Each Item As Document In newFilteredList
             Me.Remove(Item)
         Next
     End Sub

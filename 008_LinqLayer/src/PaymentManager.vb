@@ -27,7 +27,7 @@ Public Class PaymentManager
         Return Pmt
     End Function
     Public Sub Save()
-        For Each pmt In Me
+        For Each pmt As Payment In Me
             If pmt.PaymentID = 0 Then
                 db.tblPayments.InsertOnSubmit(pmt.PaymentTable)
             End If

@@ -1370,4 +1370,20 @@ Public Class Project
         db.SubmitChanges()
     End Sub
 
+    ''' <summary>
+    ''' Points the project at its latest linked status row (highest fldStatusID); with none it is left as is.
+    ''' </summary>
+    Public Sub UpdateCurrentStatus(ByVal ProjectID As Integer)
+        Dim db As New OfficeToolsDataContext(GetSQLConnectionString)
+        Dim st = (From r In db.tblProjectStatusRelations Where r.fldProjectID = ProjectID
+                  Order By r.fldProjectStatusID Descending Select r.tblProjectStatus).FirstOrDefault
+        If st Is Nothing Then Return
+        Dim proj = db.tblProjects.Single(Function(p) p.fldProjectID = ProjectID)
+        proj.fldProjectCurrentStatusID = st.fldStatusID
+        proj.fldCurrentStatusRepID = st.fldStatusEmployeeID
+        proj.fldCurrentStatusLocationID = st.fldStatusLocationID
+        proj.fldCurrentStatusCreatedByID = st.fldStatusCreatedByID
+        db.SubmitChanges()
+    End Sub
+
 End Class

@@ -811,4 +811,13 @@ Module Utility
 #End Region
 
 
+    ''' <summary>
+    ''' True when text is a time of day; result then keeps its date part and takes that time.
+    ''' </summary>
+    Public Function ValidateTime(ByVal text As String, ByRef result As Object, ByVal owner As Object) As Boolean
+        If Not IsDate(text) Then Return False
+        result = CDate(result).Date.Add(CDate(text).TimeOfDay)
+        Return True
+    End Function
+
 End Module

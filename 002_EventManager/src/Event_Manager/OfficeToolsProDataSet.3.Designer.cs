@@ -1046,14 +1046,6 @@ namespace Event_Manager {
                 }
             }
             
-            public event tblEmployeesRowChangeEventHandler tblEmployeesRowChanging;
-            
-            public event tblEmployeesRowChangeEventHandler tblEmployeesRowChanged;
-            
-            public event tblEmployeesRowChangeEventHandler tblEmployeesRowDeleting;
-            
-            public event tblEmployeesRowChangeEventHandler tblEmployeesRowDeleted;
-            
             [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
             public void AddtblEmployeesRow(tblEmployeesRow row) {
                 this.Rows.Add(row);

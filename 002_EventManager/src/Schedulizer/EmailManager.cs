@@ -2,6 +2,7 @@ using System;
 using System.Collections.Generic;
 using Microsoft.Office.Interop.Outlook;
 using System.Data.SqlClient;
+using DataAccessLayer;
 
 namespace Schedulizer
 {

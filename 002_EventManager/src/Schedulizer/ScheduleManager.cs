@@ -31,36 +31,36 @@ namespace Schedulizer {
 			{
 				switch (manager.ScheduleDetail)
 				{
-					case SettingsManager.settingsManager.SyncDetail.Complete:
+					case SettingsManager.settingsManager.SyncDetail.Full:
 					switch (manager.OutlookDirection)
 					{
-						case SettingsManager.settingsManager.SyncDirection.ImportOnly:
+						case SettingsManager.settingsManager.SyncDirection.ToOutlookOnly:
 						GetNewOfficeToolsAppointments();
 						return;
 
-						case SettingsManager.settingsManager.SyncDirection.ExportOnly:
+						case SettingsManager.settingsManager.SyncDirection.FromOutlookOnly:
 						GetNewOutlookAppointments();
 						return;
 
-						case SettingsManager.settingsManager.SyncDirection.Both:
+						case SettingsManager.settingsManager.SyncDirection.BothDirections:
 						GetNewOfficeToolsAppointments();
 						GetNewOutlookAppointments();
 						return;
 					}
 					return;
 
-					case SettingsManager.settingsManager.SyncDetail.Brief:
+					case SettingsManager.settingsManager.SyncDetail.Simple:
 					switch (manager.OutlookDirection)
 					{
-						case SettingsManager.settingsManager.SyncDirection.ImportOnly:
+						case SettingsManager.settingsManager.SyncDirection.ToOutlookOnly:
 						GetOfficeToolsAppointments();
 						return;
 
-						case SettingsManager.settingsManager.SyncDirection.ExportOnly:
+						case SettingsManager.settingsManager.SyncDirection.FromOutlookOnly:
 						GetOutlookAppointments();
 						return;
 
-						case SettingsManager.settingsManager.SyncDirection.Both:
+						case SettingsManager.settingsManager.SyncDirection.BothDirections:
 						GetOfficeToolsAppointments();
 						GetOutlookAppointments();
 						return;

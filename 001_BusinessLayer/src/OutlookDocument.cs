@@ -1,0 +1,111 @@
+using System;
+using DataAccessLayer;
+using System.Data;
+using System.IO;
+using System.Windows.Forms;
+using Outlook = Microsoft.Office.Interop.Outlook;
+
+namespace BusinessLayer
+{
+    public class OutlookDocument : IDocument
+    {
+        #region Fields
+
+        Outlook.MailItem OutlookMail;
+        string FileName;
+        Client client;
+        Year year;
+        Project project;
+        SubFolder subfolder;
+        string DocNote;
+
+        #endregion
+
+        #region Properties
+
+        public string fileName { get { return FileName; } set { FileName = value; } }
+        public string filePath
+        {
+            get
+            {
+                return this.getFileSavePath();
+            }
+        }
+        public Client setClient { set { client = value; } }
+        public Year setYear { get { return year; } set { year = value; } }
+        public Project setProject { set { project = value; } }
+        public SubFolder setSubFolder { set { subfolder = value; } }
+        public string docNote { get { return DocNote; } set { DocNote = value; } }
+        public void setDocument()
+        {
+            client = new Client();
+            year = new Year();
+            project = new Project();
+            subfolder = new SubFolder();
+        }
+        #endregion
+
+        #region Data Members
+        DataFactory df = new DataFactory();
+        #endregion
+
+        #region Methods
+
+        public OutlookDocument(Outlook.MailItem outlookMail, string fileName)
+        {
+            OutlookMail = outlookMail;
+            FileName = fileName;
+        }
+
+        public bool SaveToOTP()
+        {
+            try
+            {
+                object saveFilePath = this.getFileSavePath();
+                string folder = getFileSavePath().Substring(0, getFileSavePath().LastIndexOf('\\'));
+                // create directory if it doesn't exist
+                if (!Directory.Exists(folder)) Directory.CreateDirectory(folder);
+                OutlookMail.SaveAs(saveFilePath.ToString(), Outlook.OlSaveAsType.olMSG);
+                df.dbCreateDocumentRecord(client.clientID, FileName + "#" + getFileSavePath() + "#", DocNote, project.projectID, "Microsoft Outlook Message", DateTime.Today, DateTime.Today, subfolder.subFolderID, FileName, Path.GetExtension(FileName), folder, year.YearValue);
+            }
+            catch (Exception e)
+            {
+                MessageBox.Show(e.Message + "\nSaveToOTP:OutlookDocument");
+                return false;
+            }
+            return true;
+        }
+
+        private string getFileSavePath()
+        {
+            try
+            {
+                string path;
+                DataTable myDocs = df.dbGetMyDocumentInfo();
+                path = myDocs.Rows[0]["fldDocumentManageFoldersPath"].ToString().Trim();
+                path = path + client.PathFriendlyClientName;
+                switch (int.Parse(myDocs.Rows[0]["fldDocumentManageFoldersSelection"].ToString().Trim()))
+                {
+                    case 2:
+                        path = path + project.PathFriendlyProjectName;
+                        break;
+                    case 3:
+                        path = path + year.PathFriendlyYear + project.PathFriendlyProjectName;
+                        break;
+                    default:
+                        break;
+                }
+                if (bool.Parse(myDocs.Rows[0]["fldDocManageFileType"].ToString()))
+                    path = path + subfolder.PathFriendlySubFolderName;
+
+                return path + FileName;
+            }
+            catch (Exception ex)
+            {
+                return ex.Message;
+            }
+        }
+
+        #endregion
+    }
+}

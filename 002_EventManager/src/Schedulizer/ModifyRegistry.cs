@@ -1,0 +1,7 @@
+namespace Schedulizer
+{
+    // Registry helper of the managers; they only create one.
+    public class ModifyRegistry
+    {
+    }
+}

@@ -1,0 +1,291 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports EventTimer
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The program's jobs, each run through its own forms and controls against the SQL Server stand-in,
+''' on activities the tests make. Message boxes and dialogs are answered by Ui.
+''' </summary>
+Public Class Jobs
+    Const CALL_TABLE = &H32D
+
+    Sub New()
+        Db.Setup()
+    End Sub
+
+    ''' <summary>Starts EventTimer.exe's main form on an activity, as the command line does.</summary>
+    Private Function Start(type As Integer, id As Integer, ParamArray extra() As String) As TimerForm
+        Ui.CommandLine({"/CID=" & ContactID, "/PID=" & ProjectID, "/WCID=" & WorkCodeID, "/EID=" & id, "/ETID=" & type}.Concat(extra).ToArray)
+        Dim f As New TimerForm
+        f.Show()
+        Ui.Wait(1700)
+        Return f
+    End Function
+
+    ''' <summary>Pauses the running timer and makes the segment last the given minutes.</summary>
+    Private Sub Pause(f As TimerForm, minutes As Integer)
+        f.TimerButton.PerformClick()
+        Dim c = f.TimeCardList.Last
+        c.StartTime = c.EndTime.AddMinutes(-minutes)
+        c.EndTime = c.EndTime
+    End Sub
+
+    Private Function NewCall() As Integer
+        Return Insert("INSERT INTO tblCalls (fldSubject, fldNotes, fldActualHours, fldCompleted) VALUES ('Budget', @p0, 0.5, 0)", "notes " & Tag)
+    End Function
+
+    <Fact> Sub TimerLoadsNotesAndStartsByItself()
+        Dim f = Start(1, NewCall())
+        Assert.Equal("notes " & Tag, f.txtNotes.Text)
+        Assert.True(f.Timer1.Enabled)
+        f.TimerButton.PerformClick()
+        f.TimerButton.PerformClick()
+        f.TimerButton.PerformClick()
+        Assert.Equal(2, f.TimeCardList.Count)
+        Assert.All(f.TimeCardList, Sub(c) Assert.Equal(CALL_TABLE, c.SourceID))
+        Assert.Equal("2 Timers Recorded", f.TimerCountLabel.Text)
+        Ui.Expect(Ui.Press("Yes"))
+        f.Close()
+        Ui.Done()
+    End Sub
+
+    <Fact> Sub ChooseAssignment()
+        Dim asg = NewAssignment(ProjectID)
+        Dim f = Start(1, NewCall())
+        f.cboAssignment.Focus()
+        Ui.Wait(200)
+        Assert.Contains(f.AssignmentSource.Cast(Of BusinessLayer.Assignment), Function(a) a.AssignmentID = asg)
+        f.cboAssignment.SelectedValue = asg
+        Assert.Equal(asg, f.AssignmentID)
+        Assert.Equal("Prepare " & Tag, f.AssignmentDesc)
+        f.Close()
+    End Sub
+
+    <Fact> Sub PostTimeToEachActivity()
+        Dim c = NewCall()
+        Dim t = Insert("INSERT INTO tblToDos (fldToDoSubject, fldToDoNotes, fldActualHours) VALUES ('File', 'n', 0.25)")
+        Dim s = Insert("INSERT INTO tblSchedule (fldDisplayAs, fldScheduleNotes, fldActualHours, fldActualMin) VALUES ('Visit', 'n', 1, 10)")
+        Dim r = Insert("INSERT INTO tblDocumentReviews (fldSubject, fldNotes) VALUES ('Read', 'n')")
+        For Each a In {New With {.Type = 1, .ID = c}, New With {.Type = 2, .ID = t}, New With {.Type = 3, .ID = s}, New With {.Type = 17, .ID = r}}
+            Dim f = Start(a.Type, a.ID)
+            Pause(f, 90)
+            f.txtNotes.Text = "posted " & a.Type
+            Ui.Expect(Ui.Press("No"), Ui.Press("Yes"))
+            f.PostButton.PerformClick()
+            Ui.Done()
+        Next
+        Assert.Equal({"posted 1", "2"}, Row("SELECT fldNotes, fldActualHours FROM tblCalls WHERE fldCallID = @p0", c).ItemArray.Select(Function(v) CStr(v)))
+        Assert.Equal({"posted 2", "1.75"}, Row("SELECT fldToDoNotes, fldActualHours FROM tblToDos WHERE fldToDoID = @p0", t).ItemArray.Select(Function(v) CStr(v)))
+        Assert.Equal({"posted 3", "2", "40"}, Row("SELECT fldScheduleNotes, fldActualHours, fldActualMin FROM tblSchedule WHERE fldScheduleID = @p0", s).ItemArray.Select(Function(v) CStr(v)))
+        Assert.Equal("posted 17", Scalar("SELECT fldNotes FROM tblDocumentReviews WHERE fldDocumentReviewID = @p0", r))
+        Dim d = Start(13, Insert("INSERT INTO tblDocuments (fldDocumentFileName) VALUES ('letter.doc')"))
+        Assert.Equal("Create TimeCard", d.PostButton.Text)
+        d.TimerButton.PerformClick()
+        Ui.Expect(Ui.Press("Yes"))
+        d.Close()
+    End Sub
+
+    <Fact> Sub CompleteEventAndCreateTimeCards()
+        Dim c = NewCall()
+        Dim d = Insert("INSERT INTO tblDocuments (fldDocumentFileName) VALUES ('letter.doc')")
+        Exec("INSERT INTO tblCurrentEvents (fldID, fldEventTypeID, fldEmployeeID, fldDone) VALUES (@p0, 1, @p1, 0)", c, EmployeeID)
+        Dim f = Start(1, c)
+        Pause(f, 30)
+        Ui.Expect(Ui.Press("Yes"), Ui.Press("OK"))
+        f.PostButton.PerformClick()
+        f = Start(13, d)
+        Pause(f, 15)
+        Ui.Expect(Ui.Press("OK"))
+        f.PostButton.PerformClick()
+        Ui.Done()
+        Dim card = Row("SELECT fldTimeCardTotalTime, fldTimeCardContactID, fldTimeCardProjectID, fldTimeCardNote FROM tblTimeCard WHERE fldTimeCardSource = @p0 AND fldTimeCardSourceID = @p1", c, CALL_TABLE)
+        Assert.Equal(0.5, CDbl(card(0)), 2)
+        Assert.Equal({ContactID, ProjectID}, {CInt(card(1)), CInt(card(2))})
+        Assert.Equal("Budget: notes " & Tag, card(3))
+        Assert.Equal({True, True}, Row("SELECT fldCompleted, fldSentToTimeCard FROM tblCalls WHERE fldCallID = @p0", c).ItemArray.Select(Function(v) CBool(v)))
+        Assert.True(CBool(Scalar("SELECT fldDone FROM tblCurrentEvents WHERE fldID = @p0 AND fldEventTypeID = 1", c)))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM tblTimeCard WHERE fldTimeCardSource = @p0 AND fldTimeCardSourceID = @p1", d, &H38C)))
+        Assert.True(CBool(Scalar("SELECT fldSentToTimeCard FROM tblDocuments WHERE fldDocumentID = @p0", d)))
+    End Sub
+
+    <Fact> Sub RefreshOfficeSuiteOverUdp()
+        Using listener As New UdpClient(New IPEndPoint(IPAddress.Loopback, ReceivePort))
+            listener.Client.ReceiveTimeout = 3000
+            Dim s = Insert("INSERT INTO tblSchedule (fldDisplayAs) VALUES ('Visit')")
+            Dim f = Start(3, s, "/P=True")
+            Pause(f, 5)
+            Ui.Expect(Ui.Press("No"), Ui.Press("Yes"))
+            f.PostButton.PerformClick()
+            Dim from As IPEndPoint = Nothing
+            Assert.Equal("31~" & s & "~0~0~~" & ContactID, Text.Encoding.Default.GetString(listener.Receive(from)))
+            Assert.Equal("27~0~0~0~~" & Date.Now.ToShortDateString, Text.Encoding.Default.GetString(listener.Receive(from)))
+        End Using
+    End Sub
+
+    <Fact> Sub TrayCloseAndTimerList()
+        Dim c = NewCall()
+        Dim f = Start(1, c)
+        f.WindowState = FormWindowState.Minimized
+        Assert.False(f.Visible)
+        Assert.True(f.NotifyIcon.Visible)
+        f.RestoreToolStripMenuItem.PerformClick()
+        Assert.True(f.Visible)
+        For i = 1 To 3 : f.TimerButton.PerformClick() : f.TimerButton.PerformClick() : Next
+        f.TimerButton.PerformClick()
+        Ui.Expect(Ui.Press("No"))
+        f.Close()
+        Assert.True(f.Visible)
+        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.TimerCountLabel, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+        Ui.Wait(300)
+        Dim list = f.CollectionForm
+        Assert.Equal(3, list.TimerTree.Nodes.Count)
+        list.TimerTree.SelectedNode = list.TimerTree.Nodes(0)
+        list.DeleteButton.PerformClick()
+        Assert.Equal(2, f.TimeCardList.Count)
+        list.TimerTree.SelectedNode = list.TimerTree.Nodes(1)
+        list.RestartButton.PerformClick()
+        Assert.True(f.Timer1.Enabled)
+        Pause(f, 20)
+        Ui.Expect(Ui.Press("Yes"), Ui.Press("No"), Ui.Press("OK"))
+        list.PostAllButton.PerformClick()
+        Ui.Done()
+        Assert.Empty(f.TimeCardList)
+        Assert.Equal(3, CInt(Scalar("SELECT COUNT(*) FROM tblTimeCard WHERE fldTimeCardSource = @p0", c)))
+        f.TimerButton.PerformClick() : f.TimerButton.PerformClick()
+        list.DeleteAllButton.PerformClick()
+        Assert.Empty(f.TimeCardList)
+        Assert.Equal("", f.TimerCountLabel.Text)
+        f.Close()
+        Assert.False(f.Visible)
+    End Sub
+
+    ''' <summary>Opens a list in PostNewStatus and picks a value, as the user does.</summary>
+    Private Shared Sub Pick(combo As ComboBox, value As Integer)
+        combo.DroppedDown = True
+        combo.SelectedValue = value
+        combo.DroppedDown = False
+    End Sub
+
+    <Fact> Sub PostNewStatusCompletesAndPostsNext()
+        Dim asg = NewAssignment(ProjectID)
+        Dim f = Start(1, NewCall())
+        f.cboAssignment.Focus()
+        f.cboAssignment.SelectedValue = asg
+        Pause(f, 10)
+        Ui.Expect(Ui.Press("No"),
+                  Sub(d)
+                      Dim s = DirectCast(d, PostNewStatus)
+                      Pick(s.AssignmentCombo, NextDescID)
+                      Pick(s.EmployeeCombo, EmployeeID)
+                      s.txtNotes.Text = "next " & Tag
+                      s.OKButton.PerformClick()
+                  End Sub, Ui.Press("Yes"))
+        f.PostButton.PerformClick()
+        Ui.Done()
+        Assert.True(CBool(Scalar("SELECT fldStatusCompleted FROM tblProjectStatus WHERE fldStatusID = @p0", asg)))
+        Dim nxt = Row("SELECT S.fldStatusEmployeeID, S.fldStatusCompleted, S.fldStatusNote FROM tblProjectStatus S INNER JOIN tblProjectStatusRelation R ON R.fldProjectStatusID = S.fldStatusID WHERE R.fldProjectID = @p0 AND S.fldStatusDescriptionID = @p1", ProjectID, NextDescID)
+        Assert.Equal(EmployeeID, CInt(nxt(0)))
+        Assert.False(CBool(nxt(1)))
+        Assert.Equal("next " & Tag, nxt(2))
+    End Sub
+
+    <Fact> Sub PostNewStatusCompletesProjectAndTracksItAgain()
+        Dim p = NewProject()
+        Dim asg = NewAssignment(p)
+        Exec("INSERT INTO tblCurrentEvents (fldID, fldEventTypeID, fldDone) VALUES (@p0, 4, 0)", p)
+        Ui.CommandLine({"/CID=" & ContactID, "/PID=" & p, "/WCID=" & WorkCodeID, "/EID=" & NewCall(), "/ETID=1"})
+        Dim f As New TimerForm
+        f.Show()
+        Ui.Wait(1700)
+        f.cboAssignment.Focus()
+        f.cboAssignment.SelectedValue = asg
+        Pause(f, 10)
+        Dim opened As CreateProject = Nothing
+        Ui.Expect(Ui.Press("No"),
+                  Sub(d) DirectCast(d, PostNewStatus).CompleteProject.Checked = True,
+                  Ui.Press("Yes"),
+                  Sub(d) DirectCast(d, PostNewStatus).OKButton.PerformClick(),
+                  Ui.Press("Yes"),
+                  Sub(d)
+                      opened = DirectCast(d, CreateProject)
+                      d.Close()
+                  End Sub, Ui.Press("Yes"))
+        f.PostButton.PerformClick()
+        Ui.Done()
+        Assert.Equal(DescID, opened.ProjectDescCombo.SelectedValue)
+        Assert.True(CBool(Scalar("SELECT fldStatusCompleted FROM tblProjectStatus WHERE fldStatusID = @p0", asg)))
+        Assert.True(CBool(Scalar("SELECT fldProjectCompleted FROM tblProject WHERE fldProjectID = @p0", p)))
+        Assert.True(CBool(Scalar("SELECT fldDone FROM tblCurrentEvents WHERE fldID = @p0 AND fldEventTypeID = 4", p)))
+    End Sub
+
+    <Fact> Sub CreateProjectFromExisting()
+        Dim old = NewProject()
+        Exec("UPDATE tblMyCompanyInfo SET fldCopyProjectNotes = 1")
+        Exec("UPDATE tblProject SET fldProjectDueDate = @p1 WHERE fldProjectID = @p0", old, Date.Today)
+        Exec("INSERT INTO tblProjectNotes (fldProjectNoteProjectID, fldProjectNoteText) VALUES (@p0, @p1)", old, "kept " & Tag)
+        Exec("INSERT INTO tblCurrentEvents (fldID, fldEventTypeID, fldDone) VALUES (@p0, 4, 0)", old)
+        Dim f As New CreateProject(old, ContactID, "again " & Tag)
+        f.Show()
+        Ui.Wait(200)
+        Assert.Equal(DescID, f.ProjectDescCombo.SelectedValue)
+        Assert.Equal(EmployeeID, f.ProjectManagerCombo.SelectedValue)
+        Assert.Equal({"Prepare " & Tag, "Review " & Tag}, f.InitialAssignment.Items.Cast(Of DataRowView).Skip(1).Select(Function(r) r(0)))
+        f.InitialAssignment.SelectedValue = StatusDescID
+        f.InitialAssignmentEmployee.SelectedValue = EmployeeID
+        Ui.Expect(Ui.Press("Yes"))
+        f.CreateButton.PerformClick()
+        Ui.Done()
+        Dim id = CInt(Scalar("SELECT fldProjectID FROM tblProject WHERE fldProjectAlias = @p0", "again " & Tag))
+        Assert.Equal({ContactID, DescID, EmployeeID}, Row("SELECT fldProjectContactID, fldProjectDescriptionID, fldProjectEmployeeID FROM tblProject WHERE fldProjectID = @p0", id).ItemArray.Select(Function(v) CInt(v)))
+        Assert.Equal("kept " & Tag, Scalar("SELECT fldProjectNoteText FROM tblProjectNotes WHERE fldProjectNoteProjectID = @p0", id))
+        Assert.True(CBool(Scalar("SELECT fldDone FROM tblCurrentEvents WHERE fldID = @p0 AND fldEventTypeID = 4", old)))
+        Assert.False(f.Visible)
+    End Sub
+
+    <Fact> Sub ValidateFieldsStopsAtFirstMissingField()
+        Dim f As New CreateProject(ContactID)
+        f.Show()
+        Ui.Wait(200)
+        Ui.Expect(Ui.Press("OK"))
+        Assert.False(f.ValidateFields())
+        Assert.True(f.ProjectDescCombo.Focused OrElse f.ProjectDescCombo.DroppedDown)
+        f.ProjectDescCombo.SelectedValue = DescID
+        f.ProjectManagerCombo.SelectedValue = EmployeeID
+        Assert.True(f.ValidateFields())
+        f.InitialAssignment.SelectedValue = StatusDescID
+        Ui.Expect(Ui.Press("OK"))
+        Assert.False(f.ValidateFields())
+        Ui.Done()
+        f.Dispose()
+    End Sub
+
+    <Fact> Sub CheckFieldsLocksInputsWhenProjectIsCompleted()
+        Dim s As New PostNewStatus(New TimerForm With {.ProjectID = ProjectID})
+        s.Show()
+        Ui.Expect(Ui.Press("No"))
+        s.CompleteProject.Checked = True
+        Assert.False(s.CompleteProject.Checked)
+        Assert.True(s.EmployeeCombo.Enabled)
+        Ui.Expect(Ui.Press("Yes"))
+        s.CompleteProject.Checked = True
+        Ui.Done()
+        Assert.False(s.CompleteProject.Enabled)
+        Assert.All({s.AssignmentCombo, s.EmployeeCombo, s.LocationCombo, s.PriorityCombo}, Sub(c) Assert.False(c.Enabled))
+        s.Dispose()
+    End Sub
+
+End Class
+
+''' <summary>The event-type tables, which need no database.</summary>
+Public Class EventTypeMaps
+    <Fact> Sub GetSourceAndGetEventTypeMapEventTypes()
+        Dim f As New TimerForm
+        Dim source = Function(t As Integer) CInt(GetType(TimerForm).GetMethod("GetSource", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {t}))
+        Assert.Equal({&H32D, &H34A, &H345, &H33F, &H38C, &H33C, &H341, &H3C0, 0}, {1, 2, 3, 8, 13, 7, 5, 17, 4}.Select(source))
+        Assert.Equal({"Call", "To-Do", "Appointment", "Document", "Review", ""}, {1, 2, 3, 13, 17, 8}.Select(Function(t) f.GetEventType(t)))
+        f.Dispose()
+    End Sub
+End Class
