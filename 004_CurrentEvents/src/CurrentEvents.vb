@@ -18,7 +18,7 @@ Public Class CurrentEvents
 
     End Function
     Public Function DismissAll()
-
+        Reminder.DismissAll()
 
     End Function
     Private Function Update()

@@ -451,8 +451,8 @@ Public Class Reminders
     ''' hold. If the connection cannot open, nothing is written and no error is raised.
     ''' </summary>
     Private Sub Update()
-        Dim conn As New SqlClient.SqlConnection
-        Dim cmd As New SqlClient.SqlCommand
+        Dim conn As New System.Data.SqlClient.SqlConnection
+        Dim cmd As New System.Data.SqlClient.SqlCommand
         conn.ConnectionString = ConnStr()
         Try
             conn.Open()
@@ -476,8 +476,8 @@ Public Class Reminders
     ''' GetCurrentEvents once that time passes. The in-memory ReminderDate is not changed.
     ''' </summary>
     Public Sub Update(ByVal Days As Integer, ByVal Hours As Integer, ByVal Minutes As Integer)
-        Dim conn As New SqlClient.SqlConnection
-        Dim cmd As New SqlClient.SqlCommand
+        Dim conn As New System.Data.SqlClient.SqlConnection
+        Dim cmd As New System.Data.SqlClient.SqlCommand
         conn.ConnectionString = ConnStr()
 
         Try

@@ -207,6 +207,7 @@ Public Class ProjectBudgetInfo
             lastYearProject.fldLastYearDeliveryDifference = CInt(DateDiff(DateInterval.Day, lastYear, thisYear))
             lastYearProject.fldLastYearProjectID = OldProjectID
         Next
+        Call dbOBJ.SubmitChanges()
 
     End Sub
 #End Region

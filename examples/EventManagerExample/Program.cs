@@ -40,10 +40,10 @@ namespace EventManagerExample
         static void Settings()
         {
             Console.WriteLine("\n1. settingsManager");
-            File.Delete("C:/Program Files/Office Tools/Settings.xml");
+            unlink(SettingsFile);
             settingsManager settings = new settingsManager();
             Console.WriteLine("   popups from tblEmployees: ToDos " + settings.ShowForToDos + ", Calls " + settings.ShowForCalls + ", Deadlines " + settings.ShowForDeadlines + ", GoToEvent " + settings.GoToEvent);
-            Console.WriteLine("   Settings.xml was missing; defaults written: " + File.Exists("C:/Program Files/Office Tools/Settings.xml") + ", EnableOutlook " + settings.EnableOutlook + ", RemindersDelay " + settings.RemindersDelay);
+            Console.WriteLine("   Settings.xml was missing; defaults written: " + new FileInfo(SettingsFile).Exists + ", EnableOutlook " + settings.EnableOutlook + ", RemindersDelay " + settings.RemindersDelay);
             settings.EnableOutlook = true;
             settings.ScheduleCategory = "(none)";
             settings.ShowForCalls = true;
@@ -166,17 +166,22 @@ namespace EventManagerExample
                 ds.tblEmployees.FindByfldEmployeeID(EmployeeID)["fldFirstName"] + ", SuperAdmin " + ds.tblEmployees.FindByfldEmployeeID(EmployeeID).fldSuperAdmin);
         }
 
-        // The suite's install folder C:\Program Files\Office Tools, where settingsManager keeps Settings.xml. Under Mono
-        // that path is relative: with MONO_IOMAP files open as C:/Program Files/Office Tools/..., while FileInfo.Exists
-        // looks for a file whose name holds the backslashes, so that name is made a link to the file.
+        // The install folder C:\Program Files\Office Tools, where settingsManager keeps Settings.xml. Under Mono that is a
+        // file in the current folder whose name holds the backslashes, which FileInfo.Exists looks for; with MONO_IOMAP the
+        // file is opened as C:/Program Files/Office Tools/Settings.xml, so that path is made a link to the first.
+        const string SettingsFile = @"C:\Program Files\Office Tools\Settings.xml";
+
         static void InstallFolder()
         {
             Directory.CreateDirectory("C:/Program Files/Office Tools");
-            symlink("C:/Program Files/Office Tools/Settings.xml", @"C:\Program Files\Office Tools\Settings.xml");
+            symlink(@"../../../" + SettingsFile, "C:/Program Files/Office Tools/Settings.xml");
         }
 
         [DllImport("libc")]
         static extern int symlink(string target, string linkpath);
+
+        [DllImport("libc")]
+        static extern int unlink(string path);
 
         static object Scalar(string sql, params object[] values)
         {

@@ -93,11 +93,16 @@ namespace AMS.Profile
 
         private XmlDocument GetXmlDocument()
         {
-            if (!File.Exists(m_name))
-                return null;
             XmlDocument doc = new XmlDocument();
-            using (FileStream stream = File.OpenRead(m_name))
-                doc.Load(stream);
+            try
+            {
+                using (FileStream stream = File.OpenRead(m_name))
+                    doc.Load(stream);
+            }
+            catch (FileNotFoundException)
+            {
+                return null;
+            }
             return doc;
         }
 

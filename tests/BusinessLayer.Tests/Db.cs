@@ -19,10 +19,10 @@ namespace BusinessLayer.Tests
         {
             RegistryKey key = Registry.CurrentUser.CreateSubKey(@"Software\Dormetro\SecAttr");
             key.SetValue("SQLServer", "127.0.0.1,14330");
-            key.SetValue("Instance", "OTP");
+            key.SetValue("Instance", "STANDIN");
             key.SetValue("Database", "OfficeToolsPro");
             key.SetValue("SQLUser", "sa");
-            key.SetValue("SQLPass", "sa");
+            key.SetValue("SQLPass", "standin");
             EmployeeID = Insert("INSERT INTO tblEmployees (fldCompanyID, FullName, fldCurrent, fldSortOrder) VALUES (0, @p0, 1, 0)", "Staff " + Tag);
             key.SetValue("EmployeeID", EmployeeID.ToString());
             key.Close();
@@ -37,7 +37,7 @@ namespace BusinessLayer.Tests
 
         public static object Scalar(string sql, params object[] args)
         {
-            using (SqlConnection cn = new SqlConnection("Data Source=127.0.0.1,14330;Initial Catalog=OfficeToolsPro;User ID=sa;Password=sa;"))
+            using (SqlConnection cn = new SqlConnection("Data Source=127.0.0.1,14330;Initial Catalog=OfficeToolsPro;User ID=sa;Password=standin;"))
             {
                 cn.Open();
                 return Command(cn, sql, args).ExecuteScalar();
@@ -51,7 +51,7 @@ namespace BusinessLayer.Tests
 
         public static DataRow Row(string sql, params object[] args)
         {
-            using (SqlConnection cn = new SqlConnection("Data Source=127.0.0.1,14330;Initial Catalog=OfficeToolsPro;User ID=sa;Password=sa;"))
+            using (SqlConnection cn = new SqlConnection("Data Source=127.0.0.1,14330;Initial Catalog=OfficeToolsPro;User ID=sa;Password=standin;"))
             {
                 DataTable dt = new DataTable();
                 new SqlDataAdapter(Command(cn, sql, args)).Fill(dt);

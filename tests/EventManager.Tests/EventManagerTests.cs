@@ -18,7 +18,7 @@ using Direction = SettingsManager.settingsManager.SyncDirection;
 
 public class EventManagerTests
 {
-    const string SettingsFile = "C:/Program Files/Office Tools/Settings.xml";
+    const string SettingsFile = @"C:\Program Files\Office Tools\Settings.xml";
     static readonly string Tag = Guid.NewGuid().ToString("N").Substring(0, 8);
     static readonly RegistryKey SecAttr = Registry.CurrentUser.CreateSubKey(@"Software\Dormetro\SecAttr");
     static readonly Outlook.Application App = new Outlook.Application();
@@ -32,20 +32,20 @@ public class EventManagerTests
         if (EmployeeID == 0)
             EmployeeID = (int)Sql("INSERT INTO tblEmployees (fldFirstName, fldLastName) VALUES ('Test', @p0); SELECT CAST(SCOPE_IDENTITY() AS int)", Tag);
         SecAttr.SetValue("EmployeeID", EmployeeID.ToString());
-        // The install folder of Settings.xml: see the example's InstallFolder.
+        // The install folder of Settings.xml, as the example's InstallFolder makes it.
         Directory.CreateDirectory("C:/Program Files/Office Tools");
-        symlink(SettingsFile, @"C:\Program Files\Office Tools\Settings.xml");
+        symlink(@"../../../" + SettingsFile, "C:/Program Files/Office Tools/Settings.xml");
     }
 
     [Fact]
     public void SettingsComeFromTblEmployeesAndSettingsXmlAndAreSavedToBoth()
     {
         Sql("UPDATE tblEmployees SET fldEmpPopupCall = 0, fldEmpPopupTodo = 1 WHERE fldEmployeeID = @p0", EmployeeID);
-        File.Delete(SettingsFile);
+        unlink(SettingsFile);
         settingsManager settings = new settingsManager();
         Assert.False(settings.ShowForCalls);
         Assert.True(settings.ShowForToDos);
-        Assert.True(File.Exists(SettingsFile));
+        Assert.True(new FileInfo(SettingsFile).Exists);
 
         settings.EnableOutlook = true;
         settings.OutlookDirection = Direction.FromOutlookOnly;
@@ -117,6 +117,8 @@ public class EventManagerTests
         Assert.Equal(new[] { 1, 5 }, unread.Select(a => a.Priority));
         Assert.Equal(new[] { contactID, 0 }, unread.Select(a => a.ContactID));
         Assert.Equal("Client " + Tag, unread[0].EventFrom);
+        var alerts = mail.GetNewEmailAlert(string.Join(",", inbox.Items.Cast<Outlook.MailItem>().Select(m => m.EntryID)));
+        Assert.Equal(unread.Select(a => a.EntryID), alerts.Select(a => a.EntryID));
 
         mail.ClearInbox();
         Assert.Equal(0, mail.GetEmailCount());
@@ -206,6 +208,9 @@ public class EventManagerTests
 
     [DllImport("libc")]
     static extern int symlink(string target, string linkpath);
+
+    [DllImport("libc")]
+    static extern int unlink(string path);
 
     static int Count(string sql, params object[] values)
     {

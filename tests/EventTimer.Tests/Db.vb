@@ -14,8 +14,8 @@ Module Db
     Sub Setup()
         If Ready Then Return
         Dim k = Registry.CurrentUser.CreateSubKey("Software\Dormetro\SecAttr")
-        k.SetValue("SQLServer", "127.0.0.1,14330") : k.SetValue("Instance", "")
-        k.SetValue("Database", "OfficeToolsPro") : k.SetValue("SQLUser", "sa") : k.SetValue("SQLPass", "sa")
+        k.SetValue("SQLServer", "127.0.0.1,14330") : k.SetValue("Instance", "STANDIN")
+        k.SetValue("Database", "OfficeToolsPro") : k.SetValue("SQLUser", "sa") : k.SetValue("SQLPass", "standin")
         EmployeeID = Insert("INSERT INTO tblEmployees (fldFirstName, fldLastName, FullName, fldCompanyID, fldCurrent) VALUES ('Eve', @p0, @p1, 0, 1)", Tag, "Eve " & Tag)
         k.SetValue("EmployeeID", EmployeeID.ToString)
         Exec("INSERT INTO PortConfig (EmployeeID, otReceivePort, emSendPort) VALUES (@p0, @p1, @p2)", EmployeeID, ReceivePort, ReceivePort + 1)
@@ -49,7 +49,7 @@ Module Db
     End Sub
 
     Function Scalar(sql As String, ParamArray values() As Object) As Object
-        Using cn As New SqlConnection("Data Source=127.0.0.1,14330;Initial Catalog=OfficeToolsPro;User ID=sa;Password=sa"), cmd As New SqlCommand(sql, cn)
+        Using cn As New SqlConnection("Data Source=127.0.0.1,14330;Initial Catalog=OfficeToolsPro;User ID=sa;Password=standin"), cmd As New SqlCommand(sql, cn)
             For i = 0 To values.Length - 1
                 cmd.Parameters.AddWithValue("@p" & i, values(i))
             Next
@@ -60,7 +60,7 @@ Module Db
 
     Function Row(sql As String, ParamArray values() As Object) As DataRow
         Dim t As New DataTable
-        Using cn As New SqlConnection("Data Source=127.0.0.1,14330;Initial Catalog=OfficeToolsPro;User ID=sa;Password=sa"), cmd As New SqlCommand(sql, cn)
+        Using cn As New SqlConnection("Data Source=127.0.0.1,14330;Initial Catalog=OfficeToolsPro;User ID=sa;Password=standin"), cmd As New SqlCommand(sql, cn)
             For i = 0 To values.Length - 1
                 cmd.Parameters.AddWithValue("@p" & i, values(i))
             Next

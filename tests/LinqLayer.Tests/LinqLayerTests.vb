@@ -69,6 +69,10 @@ Public Class LinqLayerTests
     <Fact>
     Public Sub CreateProjectThenFindDuplicates()
         Dim due = New Date(2090, 1, 1).AddDays(Rnd.Next(0, 30000))
+        Using d = Db() ' CreateProject stores the company type, so company 0 needs one
+            Dim c = d.tblMyCompanyInfos.Single(Function(x) x.fldCompanyID = 0)
+            If c.fldCompanyTypeID Is Nothing Then c.fldCompanyTypeID = 1 : d.SubmitChanges()
+        End Using
         Dim p As New Project With {.ContactID = Rnd.Next(100000, Integer.MaxValue), .DescriptionID = 7, .DueDate = due}
         Assert.Equal(0, p.FindDuplicates(p.ContactID, 7, due))
         p.CreateProject()
@@ -119,7 +123,7 @@ Public Class LinqLayerTests
 
     <Fact>
     Public Sub FindStaffRateFallsThroughProjectStaffWorkCodeBurden()
-        Dim emp = Insert(New tblEmployee With {.fldEmployeeBurden = 10}).fldEmployeeID, wc = Rnd.Next(100000, Integer.MaxValue)
+        Dim emp = Insert(New tblEmployee With {.fldEmployeeBurden = 10, .fldTimeCardSummaryListShowStartEndTimes = False}).fldEmployeeID, wc = Rnd.Next(100000, Integer.MaxValue)
         Dim proj = NewProject()
         Insert(New tblTimeCard With {.fldTimeCardProjectID = proj, .fldTimeCardEmployeeID = emp, .fldTimeCardTotalTime = 2, .fldTimeCardStaffRate = 0, .fldTimeCardWorkCodeID = wc})
         Dim actual = Function()

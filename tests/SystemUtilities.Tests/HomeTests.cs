@@ -55,6 +55,7 @@ namespace SystemUtilities.Tests
                 box.Controls.OfType<Button>().First(b => b.Text.Replace("&", "") == answer).PerformClick();
             };
             timer.Start();
+            home.Show();
             ((Button)home.Controls["btnCheckForUpdates"]).PerformClick();
             timer.Stop();
             return caption;

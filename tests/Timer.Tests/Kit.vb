@@ -18,7 +18,7 @@ Friend Module Kit
     Sub New()
         Dim key = Registry.CurrentUser.CreateSubKey("Software\Dormetro\SecAttr")
         key.SetValue("SQLServer", "127.0.0.1,14330")
-        key.SetValue("Instance", "OFFICETOOLS")
+        key.SetValue("Instance", "STANDIN")
         key.SetValue("Database", "OfficeToolsPro")
         key.SetValue("SQLUser", "sa")
         key.SetValue("SQLPass", "standin")

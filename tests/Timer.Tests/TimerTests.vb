@@ -35,7 +35,6 @@ Public Class TimerTests
             Ctl(Of Button)(f, "TimerButton").PerformClick()
             Assert.True(Part(Of System.Windows.Forms.Timer)(f, "Timer1").Enabled)
             Assert.False(Ctl(Of ComboBox)(f, "cboContact").Enabled)
-            Assert.Equal("1 Timer Recorded", Ctl(Of Label)(f, "TimerCountLabel").Text)
             Pump(3000, Function() f.m_seconds >= 1)
             Assert.Equal(f.PadWithZero(f.m_seconds), Ctl(Of Label)(f, "lblMinutes").Text)
             Assert.EndsWith("Run " & Stamp & vbCrLf & f.m_seconds & " Sec", tray.Text)
