@@ -337,9 +337,7 @@ public static class TsqlRewriter
                         if (a.Count > 2) { rep.Add(W("tsql_style(")); rep.AddRange(a[1]); rep.Add(O(",")); rep.AddRange(a[2]); rep.Add(O(")")); }
                         else rep.AddRange(a[1]);
                         t.RemoveRange(i, c - i + 1);
-                        var cast = new List<Tok> { W("CAST"), O("(") };
-                        cast.AddRange(rep); cast.Add(W("AS")); cast.Add(W(ty)); cast.Add(O(")"));
-                        t.InsertRange(i, cast);
+                        t.InsertRange(i, CastTo(rep, ty));
                         i--; // rescan the expression inside
                         break;
                     }
@@ -356,7 +354,8 @@ public static class TsqlRewriter
                                 int end = j + 2 < c && t[j + 2].IsOp("(") ? Close(t, j + 2) : j + 1;
                                 var ta = end > j + 1 ? t.GetRange(j + 3, end - j - 3) : null;
                                 var ty = MapType(t[j + 1].Text, ta, false);
-                                if (ty != null) { t.RemoveRange(j + 1, end - j); t.Insert(j + 1, W(ty)); }
+                                if (ty == "boolean") { var e = t.GetRange(i + 2, j - i - 2); t.RemoveRange(i, c - i + 1); t.InsertRange(i, CastTo(e, ty)); }
+                                else if (ty != null) { t.RemoveRange(j + 1, end - j); t.Insert(j + 1, W(ty)); }
                                 break;
                             }
                         }
@@ -364,6 +363,15 @@ public static class TsqlRewriter
                     }
             }
         }
+    }
+
+    // CAST(e AS ty); to boolean as a comparison with 0, which PostgreSQL has for numbers of every kind
+    static List<Tok> CastTo(List<Tok> e, string ty)
+    {
+        var res = new List<Tok> { W(ty == "boolean" ? "(" : "CAST"), O("(") };
+        res.AddRange(e);
+        res.AddRange(ty == "boolean" ? new[] { O(")"), W("<>"), new Tok(K.Num, "0"), O(")") } : new[] { W("AS"), W(ty), O(")") });
+        return res;
     }
 
     static List<Tok> Identity(Session ses) => ses.LastInsertTable == null ? Toks("(lastval()::numeric)") :
