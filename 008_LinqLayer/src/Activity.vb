@@ -142,7 +142,7 @@ Public Class Activity
             ' PopupValue and PopupUnit, so set those and PopupOn before assigning this property.
             ' When PopupOn is False the stored reminder date stays as it was.
             If PopupOn Then
-                ActivityTable.fldReminderDate = GetReminderDate(EventDate, PopupValue, PopupUnit)
+                ActivityTable.fldReminderDate = GetReminderDate(EventDate, PopupUnit, PopupValue)
             End If
         End Set
     End Property
@@ -157,7 +157,7 @@ Public Class Activity
             ' assigned value is ignored, so EventDate, ActivityListValue and ActivityListUnit must
             ' be set first.
             If ActivityListOn = -1 Then
-                ActivityTable.fldActivityListDate = GetReminderDate(EventDate, ActivityListValue, ActivityListUnit)
+                ActivityTable.fldActivityListDate = GetReminderDate(EventDate, ActivityListUnit, ActivityListValue)
             End If
         End Set
     End Property

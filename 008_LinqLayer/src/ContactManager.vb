@@ -175,6 +175,7 @@ Public Class ContactManager
   Function AddAltContact(ByVal C As Contact) As AltContact
     Dim ALTCON As New AltContact
     C.AltContacts.Add(ALTCON)
+    C.ContactTable.tblAltContacts.Add(ALTCON.AltContactTable)
     Return ALTCON
   End Function
   Sub DeleteAltContact(ByVal c As Contact, ByVal ac As AltContact)

@@ -47,7 +47,7 @@ Public Class TimeCardManager
     Sub New(ByVal ContactID As Integer, ByVal Invoiced As InvoicedType)
         db = New OfficeToolsDataContext(GetSQLConnectionString)
         Dim TimeCardQuery As IQueryable(Of tblTimeCard)
-        ' Dont_Care and any value outside the enum both load every card.
+        ' Dont_Care and any value outside the enum both load every card of the contact.
         Select Case Invoiced
             Case InvoicedType.Dont_Care
                 TimeCardQuery = From x In db.tblTimeCards
@@ -62,6 +62,7 @@ Public Class TimeCardManager
                 TimeCardQuery = From x In db.tblTimeCards
                                     Select x
         End Select
+        TimeCardQuery = TimeCardQuery.Where(Function(x) x.fldTimeCardContactID = ContactID)
 
 
         For Each tc In TimeCardQuery

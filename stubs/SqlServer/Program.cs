@@ -15,8 +15,14 @@ public static class Program
 
     // SqlServer [port]            serve TDS
     // SqlServer --apply file.sql   run a T-SQL script (the schema) through the same rewriting, then exit
+    // SqlServer --rewrite "T-SQL"     print the PostgreSQL statements, then exit
     public static int Main(string[] args)
     {
+        if (args.Length > 1 && args[0] == "--rewrite")
+        {
+            foreach (var st in TsqlRewriter.Split(args[1])) Console.WriteLine(TsqlRewriter.Rewrite(st, new Session()).Sql ?? "(nothing to run)");
+            return 0;
+        }
         int port = args.Length > 0 && args[0] != "--apply" ? int.Parse(args[0]) : int.TryParse(Environment.GetEnvironmentVariable("SQLSTANDIN_PORT"), out var p) ? p : 14330;
         PgConnection = Environment.GetEnvironmentVariable("SQLSTANDIN_PG")
             ?? "Host=127.0.0.1;Port=5432;Username=sqlstandin;Password=sqlstandin;Database=officetoolspro;Pooling=false;Timeout=30;Command Timeout=0";
@@ -41,6 +47,7 @@ public class Session
 {
     public string LastInsertTable;
     public long LastRowCount;
+    public bool InTransaction => txDescriptor != null;
     NpgsqlConnection pg;
     TdsPacketStream io;
     long txCounter;
@@ -249,6 +256,7 @@ public class Session
                             var n = rd.GetName(c);
                             rs.Names.Add(n == "?column?" ? "" : names.GetValueOrDefault(n, n));
                             var ft = rd.GetFieldType(c);
+                            if (ft == typeof(DateOnly)) ft = typeof(DateTime);
                             rs.Types.Add(ft == typeof(int) || ft == typeof(long) || ft == typeof(short) || ft == typeof(bool) || ft == typeof(double)
                                 || ft == typeof(float) || ft == typeof(decimal) || ft == typeof(DateTime) || ft == typeof(byte[]) || ft == typeof(Guid) ? ft : typeof(string));
                         }
@@ -259,6 +267,7 @@ public class Session
                             {
                                 object v;
                                 try { v = rd.GetValue(c); } catch (InvalidCastException) { v = rd.GetProviderSpecificValue(c)?.ToString(); }
+                                if (v is DateOnly d) v = d.ToDateTime(TimeOnly.MinValue);
                                 if (rs.Types[c] == typeof(string) && v is not string && v is not DBNull) v = Convert.ToString(v, System.Globalization.CultureInfo.InvariantCulture);
                                 row[c] = v;
                             }

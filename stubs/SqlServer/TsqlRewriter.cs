@@ -288,8 +288,16 @@ public static class TsqlRewriter
                 if (!map.TryGetValue(t[i].Text, out int n)) { r.Params.Add(t[i].Text); map[t[i].Text] = n = r.Params.Count; }
                 t[i] = W("$" + n);
             }
-            else if (t[i].Kind == K.Var && t[i].Text.Equals("@@ROWCOUNT", StringComparison.OrdinalIgnoreCase))
-                t[i] = new Tok(K.Num, ses.LastRowCount.ToString());
+            else if (t[i].Kind == K.Var)
+                t[i] = t[i].Up switch
+                {
+                    "@@ROWCOUNT" => new Tok(K.Num, ses.LastRowCount.ToString()),
+                    "@@DATEFIRST" => new Tok(K.Num, "7"),
+                    "@@TRANCOUNT" => new Tok(K.Num, ses.InTransaction ? "1" : "0"),
+                    "@@SPID" => new Tok(K.Num, "51"),
+                    "@@VERSION" => new Tok(K.Str, "Microsoft SQL Server 2008 (stand-in on PostgreSQL)"),
+                    _ => new Tok(K.Num, "0"), // @@ERROR and the rest
+                };
         }
         r.Sql = Join(t);
         return r;

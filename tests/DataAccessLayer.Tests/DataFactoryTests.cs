@@ -5,7 +5,7 @@ using Xunit;
 
 namespace DataAccessLayer.Tests
 {
-    public class DataFactoryTests
+    public class DataFactoryTests : IClassFixture<SignIn>
     {
         static int Contact(string name, object owner = null) =>
             Db.Insert("tblContacts", "fldCompanyName", name + " " + Db.Tag, "fldCompanyID", 0, "fldCurrent", true, "fldOwnerID", owner, "fldFirstName", "Ann", "fldLastName", "Lee");
@@ -134,7 +134,7 @@ namespace DataAccessLayer.Tests
             int tier = Db.Insert("valTblBillingTiers", "fldBillingTierMultiplier", 1.5);
             int client = Db.Insert("tblContacts", "fldCompanyName", "Rates " + Db.Tag, "fldBillingTierID", tier, "fldBillingRateTierID", 2);
             int project = Project(client, 2026, Description());
-            int wc = Db.Insert("valTblWorkCodes", "fldWorkCodeNumeric", "9" + Db.Tag, "fldWorkCodeDesc", "Filing " + Db.Tag, "fldCurrent", true, "fldUnitPrice", 85.5m);
+            int wc = Db.Insert("valTblWorkCodes", "fldWorkCodeNumeric", "999", "fldWorkCodeDesc", "Filing " + Db.Tag, "fldCurrent", true, "fldUnitPrice", 85.5m);
             Db.Insert("tblProjectRates", "fldProjectID", project, "fldWorkCodeID", wc, "fldEmployeeID", Db.EmployeeID, "fldClientRate", 120.25);
             Db.Insert("tblEmployeeBillingRates", "fldBillingRateEmployeeID", Db.EmployeeID, "fldBillingRateWorkCodeID", wc, "fldBillingRateAmount", 60m, "fldBillingRateTier2Amount", 95m);
             var df = Db.Df();

@@ -4,6 +4,16 @@ using Microsoft.Win32;
 
 namespace DataAccessLayer.Tests
 {
+    // Gives the registry back the employee it named before the tests signed in as their own.
+    public sealed class SignIn : IDisposable
+    {
+        readonly object prior = Registry.CurrentUser.OpenSubKey(@"Software\Dormetro\SecAttr")?.GetValue("EmployeeID");
+        public void Dispose()
+        {
+            if (prior != null) Registry.CurrentUser.CreateSubKey(@"Software\Dormetro\SecAttr").SetValue("EmployeeID", prior);
+        }
+    }
+
     // Makes the rows a test needs, and reads back what DataFactory wrote, through the SQL Server stand-in.
     static class Db
     {
@@ -19,10 +29,10 @@ namespace DataAccessLayer.Tests
             using (var key = Registry.CurrentUser.CreateSubKey(@"Software\Dormetro\SecAttr"))
             {
                 key.SetValue("SQLServer", "127.0.0.1,14330");
-                key.SetValue("Instance", "");
+                key.SetValue("Instance", "STANDIN");
                 key.SetValue("Database", "OfficeToolsPro");
                 key.SetValue("SQLUser", "sa");
-                key.SetValue("SQLPass", "OfficeTools1");
+                key.SetValue("SQLPass", "standin");
                 key.SetValue("EmployeeID", EmployeeID.ToString());
             }
             return new DataFactory();
