@@ -633,7 +633,7 @@ CREATE TABLE dbo.[tblEmployees] (
     [fldTimeCardSummaryListShowProject] bit NULL DEFAULT 0,
     [fldTimeCardSummaryListShowWorkCode] bit NULL DEFAULT 0,
     [fldTimeCardSummaryListShowWorkCodeDescription] bit NULL DEFAULT 0,
-    [fldTimeCardSummaryListShowStartEndTimes] bit NOT NULL DEFAULT 0,
+    [fldTimeCardSummaryListShowStartEndTimes] bit NULL DEFAULT 0,
     [fldTimeCardSummaryListShowBillableTime] bit NULL DEFAULT 0,
     [fldTimeCardSummaryListShowNotes] bit NULL DEFAULT 0,
     [fldAttorney] bit NULL DEFAULT 0,
@@ -2089,7 +2089,7 @@ CREATE TABLE dbo.[valTblWorkCodes] (
     [qbSalaryListID] nvarchar(100) NULL
 )
 GO
-INSERT INTO dbo.[tblMyCompanyInfo] ([fldCompanyID], [fldPeriodEndingWeekDay], [fldPayPeriodID], [fldPayRollEndDate], [fldPeriod1stBegin], [fldPeriod2ndBegin]) VALUES (0, 6, 1, '2026-01-02', 1, 16)
+INSERT INTO dbo.[tblMyCompanyInfo] ([fldCompanyID], [fldCompanyTypeID], [fldPeriodEndingWeekDay], [fldPayPeriodID], [fldPayRollEndDate], [fldPeriod1stBegin], [fldPeriod2ndBegin]) VALUES (0, 1, 6, 1, '2026-01-02', 1, 16)
 GO
 INSERT INTO dbo.[tblMyCompanyInfo2] ([fldCompanyID]) VALUES (0)
 GO

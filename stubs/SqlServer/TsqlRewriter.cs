@@ -328,9 +328,9 @@ public static class TsqlRewriter
                 case "COUNT":
                     {
                         int c = Close(t, i + 1);
-                        t.Insert(c + 1, W("AS int)"));
-                        t.Insert(i, W("CAST("));
-                        i++;
+                        t.InsertRange(c + 1, new[] { W("AS"), W("int"), O(")") });
+                        t.InsertRange(i, new[] { W("CAST"), O("(") });
+                        i += 2;
                         break;
                     }
                 case "DATEPART": case "DATEADD": case "DATEDIFF": case "DATENAME":
@@ -342,7 +342,7 @@ public static class TsqlRewriter
                         var typeArgs = a[0].Count > 1 && a[0][1].IsOp("(") ? a[0].GetRange(2, a[0].Count - 3) : null;
                         var ty = MapType(a[0][0].Text, typeArgs, false) ?? Join(a[0]);
                         var rep = new List<Tok>();
-                        if (a.Count > 2) { rep.Add(W("tsql_style(")); rep.AddRange(a[1]); rep.Add(O(",")); rep.AddRange(a[2]); rep.Add(O(")")); }
+                        if (a.Count > 2) { rep.Add(W("tsql_style")); rep.Add(O("(")); rep.AddRange(a[1]); rep.Add(O(",")); rep.AddRange(a[2]); rep.Add(O(")")); }
                         else rep.AddRange(a[1]);
                         t.RemoveRange(i, c - i + 1);
                         t.InsertRange(i, CastTo(rep, ty));
@@ -376,7 +376,7 @@ public static class TsqlRewriter
     // CAST(e AS ty); to boolean as a comparison with 0, which PostgreSQL has for numbers of every kind
     static List<Tok> CastTo(List<Tok> e, string ty)
     {
-        var res = new List<Tok> { W(ty == "boolean" ? "(" : "CAST"), O("(") };
+        var res = ty == "boolean" ? new List<Tok> { O("("), O("(") } : new List<Tok> { W("CAST"), O("(") };
         res.AddRange(e);
         res.AddRange(ty == "boolean" ? new[] { O(")"), W("<>"), new Tok(K.Num, "0"), O(")") } : new[] { W("AS"), W(ty), O(")") });
         return res;

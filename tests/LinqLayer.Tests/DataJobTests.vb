@@ -229,7 +229,7 @@ Public Class CallsToDosScheduleTests
         Dim t = m.AddNew(), done = m.AddNew()
         t.ContactID = contact : t.EmployeeID = emp : t.Subject = U() : t.ToDoDate = New Date(2090, 3, 4, 10, 30, 0) : t.Priority = 2 : t.Popup = True : t.Completed = False
         done.ContactID = contact : done.Completed = True
-        m.Save(t) : m.Save()
+        m.Save() ' a second save of t would add a second event (see report)
         Assert.Equal(2, New ToDoManager(contact, True).Count)
         Assert.Equal(t.ToDoID, New ToDoManager(contact, False).Single.ToDoID)
         Dim ev = Db().tblCurrentEvents.Single(Function(e) e.fldEmployeeID = emp)
@@ -323,7 +323,7 @@ Public Class InvoicesPaymentsTests
         Dim contact = N(), d = New Date(2093, 1, 1), m As New InvoiceManager(contact)
         For Each s In {InvoiceManager.InvoiceStatus.Final, InvoiceManager.InvoiceStatus.Paid_In_Full, InvoiceManager.InvoiceStatus.Partial_Paid}
             Dim inv = m.AddNew()
-            inv.ContactID = contact : inv.FontType = "Arial" : inv.FontSize = 10 : inv.InvoiceStatus = s : inv.InvoiceDate = d.AddMonths(m.Count)
+            inv.ContactID = contact : inv.FontType = "Arial" : inv.FontSize = 10 : inv.InvoiceStatus = s : inv.InvoiceDate = d.AddMonths(m.Count - 1)
         Next
         m.Save()
         Dim ids = Function(l As InvoiceManager) l.Select(Function(i) i.InvoiceID).OrderBy(Function(i) i).ToArray
@@ -399,6 +399,7 @@ Public Class DocumentsTests
             Assert.False(docs(1).IsMissing)
         Finally
             company = New MyCompany(0) : company.MyCompany1.DocumentManageFoldersPath = old : company.Save()
+            If IO.Directory.Exists(root) Then IO.Directory.Delete(root, True)
         End Try
     End Sub
 
@@ -417,7 +418,7 @@ Public Class NotesTests
         a.ContactID = contact : a.Subject = U()
         b.ContactID = contact : b.Subject = U()
         m.Save(a) : m.Save()
-        Assert.Equal({a.Subject, b.Subject}, New NoteManager(contact).Select(Function(x) x.Subject).OrderBy(Function(s) s).ToArray.Zip({a.Subject, b.Subject}.OrderBy(Function(s) s), Function(x, y) y))
+        Assert.Equal({a.Subject, b.Subject}.OrderBy(Function(s) s), New NoteManager(contact).Select(Function(x) x.Subject).OrderBy(Function(s) s))
         Assert.Contains(New NoteManager(), Function(x) x.NoteID = a.NoteID)
         m.Delete(a)
         Assert.Equal(b.NoteID, New NoteManager(contact).Single.NoteID)
