@@ -6,6 +6,7 @@ public static class Prelude
 {
     public const string Sql = """
 CREATE SEQUENCE IF NOT EXISTS rowversion_seq;
+CREATE TABLE IF NOT EXISTS standin_names (lower text PRIMARY KEY, name text NOT NULL);
 CREATE OR REPLACE FUNCTION set_rowversion() RETURNS trigger LANGUAGE plpgsql AS $$
 BEGIN
   NEW := jsonb_populate_record(NEW, jsonb_build_object(TG_ARGV[0], int8send(nextval('rowversion_seq'))));

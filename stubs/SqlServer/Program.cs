@@ -12,6 +12,8 @@ namespace SqlServerStandIn;
 public static class Program
 {
     public static string PgConnection;
+    // Names as the CREATE statements spell them (PostgreSQL folds them to lower case); result columns take them back.
+    public static readonly System.Collections.Concurrent.ConcurrentDictionary<string, string> SchemaNames = new();
 
     // SqlServer [port]            serve TDS
     // SqlServer --apply file.sql   run a T-SQL script (the schema) through the same rewriting, then exit
@@ -25,11 +27,13 @@ public static class Program
         }
         int port = args.Length > 0 && args[0] != "--apply" ? int.Parse(args[0]) : int.TryParse(Environment.GetEnvironmentVariable("SQLSTANDIN_PORT"), out var p) ? p : 14330;
         PgConnection = Environment.GetEnvironmentVariable("SQLSTANDIN_PG")
-            ?? "Host=127.0.0.1;Port=5432;Username=sqlstandin;Password=sqlstandin;Database=officetoolspro;Pooling=false;Timeout=30;Command Timeout=0";
+            ?? "Host=127.0.0.1;Port=5432;Username=sqlstandin;Password=sqlstandin;Database=officetoolspro;Pooling=false;Timeout=30;Command Timeout=0;Include Error Detail=true";
         using (var c = new NpgsqlConnection(PgConnection))
         {
             c.Open();
             new NpgsqlCommand(Prelude.Sql, c).ExecuteNonQuery();
+            using var rd = new NpgsqlCommand("SELECT lower, name FROM standin_names", c).ExecuteReader();
+            while (rd.Read()) SchemaNames[rd.GetString(0)] = rd.GetString(1);
         }
         if (args.Length > 1 && args[0] == "--apply") return new Session().Apply(File.ReadAllText(args[1]));
         var listener = new TcpListener(IPAddress.Loopback, port);
@@ -254,7 +258,7 @@ public class Session
                         for (int c = 0; c < rd.FieldCount; c++)
                         {
                             var n = rd.GetName(c);
-                            rs.Names.Add(n == "?column?" ? "" : names.GetValueOrDefault(n, n));
+                            rs.Names.Add(n == "?column?" ? "" : Program.SchemaNames.TryGetValue(n, out var sn) ? sn : names.GetValueOrDefault(n, n));
                             var ft = rd.GetFieldType(c);
                             if (ft == typeof(DateOnly)) ft = typeof(DateTime);
                             rs.Types.Add(ft == typeof(int) || ft == typeof(long) || ft == typeof(short) || ft == typeof(bool) || ft == typeof(double)
@@ -282,6 +286,7 @@ public class Session
                     if (!hadRows) count = Math.Max(0, rd.RecordsAffected);
                 }
                 if (rw.InsertTable != null) LastInsertTable = rw.InsertTable;
+                if (rw.Kind == "CREATE") RememberNames(stmts[si]);
                 LastRowCount = count;
                 bool counted = hadRows || rw.Kind is "INSERT" or "UPDATE" or "DELETE";
                 w.Done(done, more | (counted ? TdsWriter.DoneCount : 0), curCmd, count);
@@ -291,6 +296,19 @@ public class Session
             { return Fail(w, done, e.Message, rw.Sql); }
         }
         return true;
+    }
+
+    void RememberNames(List<Tok> stmt)
+    {
+        using var cmd = new NpgsqlCommand("INSERT INTO standin_names VALUES ($1, $2) ON CONFLICT (lower) DO UPDATE SET name = excluded.name", pg);
+        var lower = cmd.Parameters.Add(new NpgsqlParameter { NpgsqlDbType = NpgsqlDbType.Text });
+        var name = cmd.Parameters.Add(new NpgsqlParameter { NpgsqlDbType = NpgsqlDbType.Text });
+        foreach (var t in stmt.Where(t => t.Kind == K.Quoted && t.Text.Any(char.IsUpper) || t.Kind == K.Word && t.Text.Any(char.IsUpper) && t.Text.Any(char.IsLower)))
+        {
+            Program.SchemaNames[t.Text.ToLowerInvariant()] = t.Text;
+            lower.Value = t.Text.ToLowerInvariant(); name.Value = t.Text;
+            cmd.ExecuteNonQuery();
+        }
     }
 
     bool Fail(TdsWriter w, byte done, string message, string sql)

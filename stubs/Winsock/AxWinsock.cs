@@ -14,6 +14,9 @@ namespace AxMSWinsockLib
         private UdpClient udp;
         private int localPort;
 
+        // The ActiveX control shows nothing at run time.
+        public AxWinsock() { Visible = false; }
+
         public AxHost.State OcxState { get; set; }
         public string RemoteHost { get; set; }
         public int RemotePort { get; set; }
