@@ -80,25 +80,46 @@ public class Session
         }
     }
 
+    // Requests are read on their own thread, so that an attention that comes while a statement runs can cancel it.
+    readonly object gate = new();
+    bool busy, attention;
+    NpgsqlCommand current;
+
     public void Run(TcpClient client)
     {
+        var inbox = new System.Collections.Concurrent.BlockingCollection<(int Type, byte[] Payload, bool Reset)>();
         try
         {
             client.NoDelay = true;
             io = new TdsPacketStream(client.GetStream());
             pg = new NpgsqlConnection(Program.PgConnection);
             pg.Open();
-            while (true)
+            new Thread(() =>
             {
-                int type = io.Read(out var payload);
-                if (type < 0) break;
-                bool reset = io.ResetConnection;
-                io.ResetConnection = false;
+                try
+                {
+                    while (true)
+                    {
+                        int type = io.Read(out var payload);
+                        if (type < 0) break;
+                        if (Environment.GetEnvironmentVariable("SQLSTANDIN_TRACE") == "1") Console.WriteLine($"{DateTime.Now:HH:mm:ss.fff} request 0x{type:X2}");
+                        if (type == 0x06) lock (gate) if (busy) { attention = true; try { current?.Cancel(); } catch (Exception e) { Console.WriteLine("cancel: " + e.Message); } }
+                        inbox.Add((type, payload, io.ResetConnection));
+                        io.ResetConnection = false;
+                    }
+                }
+                catch (Exception) { }
+                inbox.CompleteAdding();
+            }) { IsBackground = true }.Start();
+            int attentionsAnswered = 0;
+            foreach (var (type, payload, reset) in inbox.GetConsumingEnumerable())
+            {
                 if (reset && txDescriptor != null) { Exec("ROLLBACK"); txDescriptor = null; }
                 var w = new TdsWriter();
+                lock (gate) busy = true;
                 switch (type)
                 {
-                    case 0x12: io.Send(4, TdsWriter.PreloginReply()); continue;
+                    case 0x12: io.Send(4, TdsWriter.PreloginReply()); lock (gate) busy = false; continue;
                     case 0x10: Login(payload, w); break;
                     case 0x01:
                         {
@@ -109,8 +130,19 @@ public class Session
                         }
                     case 0x03: Rpc(payload, w); break;
                     case 0x0E: Transaction(payload, w); break;
-                    case 0x06: w.Done(0xFD, TdsWriter.DoneAttn, 0, 0); break;
+                    case 0x06:
+                        if (attentionsAnswered > 0) { attentionsAnswered--; lock (gate) busy = false; continue; }
+                        w.Done(0xFD, TdsWriter.DoneAttn, 0, 0);
+                        break;
                     default: w.Error(50000, $"request type {type} not supported"); w.Done(0xFD, TdsWriter.DoneError, 0, 0); break;
+                }
+                bool cancelled;
+                lock (gate) { busy = false; cancelled = attention; attention = false; }
+                if (cancelled)
+                {
+                    attentionsAnswered++;
+                    w = new TdsWriter();
+                    w.Done(0xFD, TdsWriter.DoneAttn, 0, 0);
                 }
                 io.Send(4, w.ToArray());
             }
@@ -231,6 +263,7 @@ public class Session
                 if (t.Kind is K.Word or K.Quoted or K.Str) names.TryAdd(t.Text.ToLowerInvariant(), t.Text);
         for (int si = 0; si < stmts.Count; si++)
         {
+            lock (gate) if (attention) return false;
             int more = si < stmts.Count - 1 || inProc ? TdsWriter.DoneMore : 0;
             Rewritten rw;
             try { rw = TsqlRewriter.Rewrite(stmts[si], this); }
@@ -241,6 +274,7 @@ public class Session
             try
             {
                 using var cmd = new NpgsqlCommand(rw.Sql, pg);
+                lock (gate) current = cmd;
                 foreach (var name in rw.Params)
                 {
                     if (values == null || !values.TryGetValue(name, out var v))

@@ -3,26 +3,8 @@ Imports Microsoft.Win32
 ''' <summary>
 ''' Runs the layer's jobs against the SQL Server stand-in (bash stubs/start). Each test makes its own rows.
 ''' </summary>
+<Collection("DataJobs")>
 Public Class LinqLayerTests
-    Private Shared ReadOnly Rnd As New Random()
-    Private Const Key As String = "Software\Dormetro\SecAttr"
-
-    Private Shared Function Db() As OfficeToolsDataContext
-        Dim k = Registry.CurrentUser.OpenSubKey(Key)
-        Dim srv As String = k.GetValue("SQLServer", "LocalHost")
-        If k.GetValue("Instance", "") <> "" Then srv &= "\" & k.GetValue("Instance")
-        Return New OfficeToolsDataContext(String.Format("Data Source={0};Initial Catalog={1};User ID={2};Password={3};",
-            srv, k.GetValue("Database", "OfficeToolsPro"), k.GetValue("SQLUser", "sa"), k.GetValue("SQLPass", "")))
-    End Function
-
-    Private Shared Function Insert(Of T As Class)(row As T) As T
-        Using d = Db()
-            d.GetTable(Of T).InsertOnSubmit(row)
-            d.SubmitChanges()
-        End Using
-        Return row
-    End Function
-
     Private Shared Function NewProject(Optional budget As Double = 0) As Integer
         Return Insert(New tblProject With {.fldProjectBudgetHours = budget, .fldProjectBudgetDollars = budget * 10, .fldEstimateRetailDollars = budget * 20}).fldProjectID
     End Function
@@ -37,7 +19,7 @@ Public Class LinqLayerTests
 
     <Fact>
     Public Sub GetCurrentEmployeeIDReadsTheRegistry()
-        Dim id = Rnd.Next(1000, 100000), k = Registry.CurrentUser.CreateSubKey(Key), old = k.GetValue("EmployeeID")
+        Dim id = N(), k = Registry.CurrentUser.CreateSubKey("Software\Dormetro\SecAttr"), old = k.GetValue("EmployeeID")
         k.SetValue("EmployeeID", id)
         Try
             Assert.Equal(id, New Employee().GetCurrentEmployeeID())
@@ -48,7 +30,7 @@ Public Class LinqLayerTests
 
     <Fact>
     Public Sub GetPortGivesTheEmployeesPorts()
-        Dim emp = Rnd.Next(100000, Integer.MaxValue)
+        Dim emp = N()
         Insert(New PortConfig With {.EmployeeID = emp, .otReceivePort = 5101, .emSendPort = 5202})
         Dim p = New PortManager().GetPort(emp)
         Assert.Equal(5101, p.otReceivePort)
@@ -57,7 +39,7 @@ Public Class LinqLayerTests
 
     <Fact>
     Public Sub HolidayManagerTellsHolidaysWeekendsAndWorkingDays()
-        Dim holiday = New Date(2100, 1, 6).AddDays(7 * Rnd.Next(0, 5000)) ' a Wednesday
+        Dim holiday = New Date(2100, 1, 6).AddDays(7 * (N() Mod 5000)) ' a Wednesday
         Insert(New valTblHoliday With {.fldHolidayName = "Test", .fldHolidayDate = holiday})
         Dim m As New HolidayManager
         Assert.True(m.IsHoliday(holiday.AddHours(10)))
@@ -68,12 +50,12 @@ Public Class LinqLayerTests
 
     <Fact>
     Public Sub CreateProjectThenFindDuplicates()
-        Dim due = New Date(2090, 1, 1).AddDays(Rnd.Next(0, 30000))
+        Dim due = New Date(2090, 1, 1).AddDays(N() Mod 30000)
         Using d = Db() ' CreateProject stores the company type, so company 0 needs one
             Dim c = d.tblMyCompanyInfos.Single(Function(x) x.fldCompanyID = 0)
             If c.fldCompanyTypeID Is Nothing Then c.fldCompanyTypeID = 1 : d.SubmitChanges()
         End Using
-        Dim p As New Project With {.ContactID = Rnd.Next(100000, Integer.MaxValue), .DescriptionID = 7, .DueDate = due}
+        Dim p As New Project With {.ContactID = N(), .DescriptionID = 7, .DueDate = due}
         Assert.Equal(0, p.FindDuplicates(p.ContactID, 7, due))
         p.CreateProject()
         Assert.Equal(1, p.FindDuplicates(p.ContactID, 7, due))
@@ -89,7 +71,7 @@ Public Class LinqLayerTests
         Next
         Call New Project().UpdateCurrentStatus(proj)
         Dim p = GetProject(proj)
-        Assert.Equal(12, p.fldCurrentStatusRepID)
+        Assert.Equal(12, p.fldCurrentStatusRepID.Value)
         Assert.Equal(Db().tblProjectStatusRelations.Where(Function(r) r.fldProjectID = proj).Max(Function(r) r.fldProjectStatusID), p.fldProjectCurrentStatusID)
     End Sub
 
@@ -112,23 +94,23 @@ Public Class LinqLayerTests
         pb.PushTimeCardTimeToStaff(proj)
         Dim s = Staff(proj)
         Assert.Equal(3.5, s.Single(Function(x) x.fldEmployeeID = 21).fldStaffActualHours)
-        Assert.Equal(175D, s.Single(Function(x) x.fldEmployeeID = 21).fldStaffActualDollars)
+        Assert.Equal(175D, s.Single(Function(x) x.fldEmployeeID = 21).fldStaffActualDollars.Value)
         Assert.Equal(0.0, s.Single(Function(x) x.fldEmployeeID = 22).fldStaffActualHours)
         pb.PushStaffActualToProject(proj)
         Dim p = GetProject(proj)
         Assert.Equal(3.5, p.fldProjectActualHours)
-        Assert.Equal(175D, p.fldProjectActualDollars)
-        Assert.Equal(300D, p.fldActualRetailDollars)
+        Assert.Equal(175D, p.fldProjectActualDollars.Value)
+        Assert.Equal(300D, p.fldActualRetailDollars.Value)
     End Sub
 
     <Fact>
     Public Sub FindStaffRateFallsThroughProjectStaffWorkCodeBurden()
-        Dim emp = Insert(New tblEmployee With {.fldEmployeeBurden = 10, .fldTimeCardSummaryListShowStartEndTimes = False}).fldEmployeeID, wc = Rnd.Next(100000, Integer.MaxValue)
+        Dim emp = Insert(New tblEmployee With {.fldEmployeeBurden = 10, .fldTimeCardSummaryListShowStartEndTimes = False}).fldEmployeeID, wc = N()
         Dim proj = NewProject()
         Insert(New tblTimeCard With {.fldTimeCardProjectID = proj, .fldTimeCardEmployeeID = emp, .fldTimeCardTotalTime = 2, .fldTimeCardStaffRate = 0, .fldTimeCardWorkCodeID = wc})
         Dim actual = Function()
                          Call New ProjectBudgetInfo().PushTimeCardTimeToStaff(proj)
-                         Return Staff(proj).Single.fldStaffActualDollars
+                         Return Staff(proj).Single.fldStaffActualDollars.Value
                      End Function
         Assert.Equal(20D, actual())
         Insert(New tblEmployeeBillingRate With {.fldBillingRateEmployeeID = emp, .fldBillingRateWorkCodeID = wc, .fldStaffRate = 30})
