@@ -12,7 +12,9 @@ BEGIN
   NEW := jsonb_populate_record(NEW, jsonb_build_object(TG_ARGV[0], int8send(nextval('rowversion_seq'))));
   RETURN NEW;
 END $$;
-CREATE OR REPLACE FUNCTION getdate() RETURNS timestamp LANGUAGE sql AS 'SELECT localtimestamp(3)';
+-- datetime keeps 1/300 s: getdate() gives such a value, to the millisecond
+CREATE OR REPLACE FUNCTION getdate() RETURNS timestamp LANGUAGE sql AS $$
+  SELECT (date_trunc('second', localtimestamp) + round(extract(microseconds FROM localtimestamp)::numeric % 1000000 * 0.0003) * interval '10 ms' / 3)::timestamp(3) $$;
 CREATE OR REPLACE FUNCTION getutcdate() RETURNS timestamp LANGUAGE sql AS $$SELECT (now() AT TIME ZONE 'UTC')::timestamp(3)$$;
 CREATE OR REPLACE FUNCTION sysdatetime() RETURNS timestamp LANGUAGE sql AS 'SELECT localtimestamp';
 CREATE OR REPLACE FUNCTION len(text) RETURNS int LANGUAGE sql IMMUTABLE AS 'SELECT length(rtrim($1))';

@@ -148,7 +148,8 @@ public class TdsReader(byte[] b, int pos = 0)
                 return m / 10000m;
             case 0x3A: case 0x3D: case 0x6F:
                 if (r.Length == 4) return Base1900.AddDays(BitConverter.ToUInt16(r)).AddMinutes(BitConverter.ToUInt16(r, 2));
-                return Base1900.AddDays(BitConverter.ToInt32(r)).AddTicks((long)Math.Round(BitConverter.ToUInt32(r, 4) * (10_000_000 / 300.0)));
+                // 1/300 s, to the millisecond as timestamp(3) keeps it (so values read back compare equal)
+                return Base1900.AddDays(BitConverter.ToInt32(r)).AddMilliseconds(Math.Round(BitConverter.ToUInt32(r, 4) * 10 / 3.0, MidpointRounding.AwayFromZero));
             case 0x6A: case 0x6C:
                 var mag = new BigInteger(r.AsSpan(1), isUnsigned: true);
                 var d = (decimal)mag / (decimal)BigInteger.Pow(10, scale);
