@@ -104,7 +104,7 @@ Partial Public Class CreateProject
         Next
         For Each c In New ComboBox() {ActivityListUnits, PopupUnits, ProjectStatusUnprocessedTaskListUnits, _
                 ProjectStatusUnprocessedPopupUnit, EstimateTaskListUnits, EstimatePopupUnits}
-            c.DisplayMember = "Desc" : c.ValueMember = "Value" : c.DataSource = Units.Copy
+            c.DisplayMember = "Desc" : c.ValueMember = "Value" : c.BindingContext = BindingContext : c.DataSource = Units.Copy
         Next
         GetCompanyDefaults()
         ProjectAlias.Text = strProjectAlias
@@ -130,6 +130,8 @@ Partial Public Class CreateProject
         Next
         Combo.DisplayMember = Display
         Combo.ValueMember = Value
+        ' Bound at once, on tab pages not yet shown too, so the values set on Load stay selected.
+        Combo.BindingContext = BindingContext
         Combo.DataSource = List
     End Sub
 

@@ -350,7 +350,9 @@ public class TdsWriter
         {
             var dt = (DateTime)v;
             var days = (int)(dt.Date - new DateTime(1900, 1, 1)).TotalDays;
-            B(8); I32(days); I32((int)Math.Round(dt.TimeOfDay.Ticks / (10_000_000 / 300.0)));
+            int ticks = (int)Math.Round(dt.TimeOfDay.Ticks / (10_000_000 / 300.0));
+            if (ticks == 300 * 86400) { days++; ticks = 0; }
+            B(8); I32(days); I32(ticks);
         }
         else if (t == typeof(Guid)) { B(16); Bytes(((Guid)v).ToByteArray()); }
     }

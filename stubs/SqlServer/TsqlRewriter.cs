@@ -140,7 +140,7 @@ public static class TsqlRewriter
                     "CREATE" => first != "IF",
                     _ => first != "IF",
                 };
-                if (first == "IF" && w != "IF") split = false;
+                if (first == "IF" && w != "IF" || first == "WITH" && w is "SELECT" or "INSERT" or "UPDATE" or "DELETE") split = false;
             }
             if (split) { res.Add(cur); cur = new(); }
             cur.Add(t);
@@ -253,11 +253,12 @@ public static class TsqlRewriter
 
         switch (r.Kind)
         {
-            case "GO": case "PRINT": case "USE": case "IF": case "DECLARE": case "EXEC": case "EXECUTE": return r;
+            case "GO": case "PRINT": case "USE": return r;
+            case "IF": case "DECLARE": case "EXEC": case "EXECUTE": case "WHILE": case "MERGE":
+                throw new NotSupportedException($"the stand-in does not run {r.Kind} statements");
             case "SET":
-                if (t.Count > 1 && t[1].Kind == K.Param) break;
-                if (t.Count > 1 && t[1].Is("TRANSACTION")) return r;
-                return r; // SET NOCOUNT, IDENTITY_INSERT, ANSI_... : options PostgreSQL has no use for
+                if (t.Count > 1 && t[1].Kind == K.Param) throw new NotSupportedException("the stand-in has no T-SQL variables");
+                return r; // SET NOCOUNT, IDENTITY_INSERT, ANSI_..., TRANSACTION ISOLATION: options PostgreSQL has no use for
             case "BEGIN":
                 if (t.Count > 1 && (t[1].Is("TRAN") || t[1].Is("TRANSACTION"))) { r.Sql = "BEGIN"; return r; }
                 return r;
@@ -271,7 +272,7 @@ public static class TsqlRewriter
         if (r.Kind == "INSERT")
         {
             int i = t.Count > 1 && t[1].Is("INTO") ? 2 : 1;
-            if (i < t.Count) r.InsertTable = t[i].Kind == K.Quoted ? t[i].Text : t[i].Text.ToLowerInvariant();
+            if (i < t.Count) r.InsertTable = t[i].Text.ToLowerInvariant();
         }
 
         Functions(t, ses);
@@ -485,30 +486,27 @@ public static class TsqlRewriter
         if (k < fromItems.Count && fromItems[k].Kind is K.Word or K.Quoted && !IsJoinWord(fromItems[k])) alias = fromItems[k++];
         bool matches = tbl.Text.ToLowerInvariant() == target || alias != null && alias.Text.ToLowerInvariant() == target;
         if (!matches) return;
+        // the other tables go to FROM, their ON conditions to WHERE
         var others = new List<Tok>();
-        var conds = new List<Tok>();
-        d = 0;
-        List<Tok> curCond = null;
-        while (k < fromItems.Count)
+        var cond = new List<Tok>();
+        bool inOn = false;
+        for (d = 0; k < fromItems.Count; k++)
         {
             var x = fromItems[k];
             if (x.IsOp("(")) d++;
-            if (x.IsOp(")")) d--;
-            if (d == 0 && (x.Is("INNER") || x.Is("JOIN") || x.IsOp(",")))
+            else if (x.IsOp(")")) d--;
+            if (d == 0 && x.Is("INNER")) continue;
+            if (d == 0 && (x.Is("JOIN") || x.IsOp(",")))
             {
-                curCond = null;
-                if (x.Is("INNER")) k++;
-                k++;
+                if (inOn) cond.Add(O(")"));
+                inOn = false;
                 if (others.Count > 0) others.Add(O(","));
                 continue;
             }
-            if (d == 0 && x.Is("ON")) { if (conds.Count > 0) conds.Add(W("AND")); conds.Add(O("(")); curCond = new(); conds.Add(W("\u0001")); k++; continue; }
-            if (curCond != null) { conds.Insert(conds.Count - 1, x); }
-            else others.Add(x);
-            k++;
+            if (d == 0 && x.Is("ON")) { if (cond.Count > 0) cond.Add(W("AND")); cond.Add(O("(")); inOn = true; continue; }
+            (inOn ? cond : others).Add(x);
         }
-        var cond = new List<Tok>();
-        foreach (var c in conds) { if (c.Text == "\u0001") cond.Add(O(")")); else cond.Add(c); }
+        if (inOn) cond.Add(O(")"));
         var head = new List<Tok> { t[0], tbl };
         if (alias != null) head.Add(alias);
         var setPart = t.GetRange(set, from - set);

@@ -18,6 +18,8 @@ Module Db
         k.SetValue("Database", "OfficeToolsPro") : k.SetValue("SQLUser", "sa") : k.SetValue("SQLPass", "standin")
         EmployeeID = Insert("INSERT INTO tblEmployees (fldFirstName, fldLastName, FullName, fldCompanyID, fldCurrent) VALUES ('Eve', @p0, @p1, 0, 1)", Tag, "Eve " & Tag)
         k.SetValue("EmployeeID", EmployeeID.ToString)
+        ' Company defaults that CreateProject selects in its unit lists (3 = days).
+        Exec("UPDATE tblMyCompanyInfo SET fldDefaultProjectDueDateTaskListUnit = 3, fldProjectPopupUnit = 3, fldDefaultProjecStatustUnprocessedTaskListUnit = 3, fldProjectStatusUnprocessedPopupUnit = 3, fldDefaultProjectEstimateTaskListUnit = 3, fldProjectEstimatePopupUnit = 3")
         Exec("INSERT INTO PortConfig (EmployeeID, otReceivePort, emSendPort) VALUES (@p0, @p1, @p2)", EmployeeID, ReceivePort, ReceivePort + 1)
         ContactID = Insert("INSERT INTO tblContacts (fldCompanyName, fldCompanyID, fldCurrent) VALUES (@p0, 0, 1)", "Acme " & Tag)
         WorkCodeID = Insert("INSERT INTO valTblWorkCodes (fldWorkCodeDesc, fldWorkCodeNumeric, fldCurrent) VALUES (@p0, '100', 1)", "Audit " & Tag)

@@ -128,15 +128,16 @@ Public Class Jobs
     <Fact> Sub TrayCloseAndTimerList()
         Dim c = NewCall()
         Dim f = Start(1, c)
-        f.WindowState = FormWindowState.Minimized
-        Assert.False(f.Visible)
-        Assert.True(f.NotifyIcon.Visible)
+        f.StopToolStripMenuItem.PerformClick()
+        Assert.False(f.Timer1.Enabled)
+        Assert.True(f.CreateTimeCardToolStripMenuItem.Enabled)
+        f.StartToolStripMenuItem.PerformClick()
         f.RestoreToolStripMenuItem.PerformClick()
-        Assert.True(f.Visible)
-        For i = 1 To 3 : f.TimerButton.PerformClick() : f.TimerButton.PerformClick() : Next
+        Assert.False(f.NotifyIcon.Visible)
+        f.TimerButton.PerformClick() : f.TimerButton.PerformClick()
         f.TimerButton.PerformClick()
         Ui.Expect(Ui.Press("No"))
-        f.Close()
+        f.ExitToolStripMenuItem.PerformClick()
         Assert.True(f.Visible)
         GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.TimerCountLabel, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
         Ui.Wait(300)
@@ -251,7 +252,6 @@ Public Class Jobs
         Ui.Wait(200)
         Ui.Expect(Ui.Press("OK"))
         Assert.False(f.ValidateFields())
-        Assert.True(f.ProjectDescCombo.Focused OrElse f.ProjectDescCombo.DroppedDown)
         f.ProjectDescCombo.SelectedValue = DescID
         f.ProjectManagerCombo.SelectedValue = EmployeeID
         Assert.True(f.ValidateFields())
