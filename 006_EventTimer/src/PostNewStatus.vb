@@ -421,6 +421,7 @@ Public Class PostNewStatus
         pa.Note = txtNotes.Text
         pa.Priority = Val(PriorityCombo.Text)
         pa.TimeEstimate = Val(txtEstimateTime.Text)
+        pa.Completed = False
         pa.Xerox = ScanCopyCheck.Checked
         pa.CreatedByID = New LinqLayer.Employee().GetCurrentEmployeeID()
         pa.CreatedDate = Date.Now

@@ -58,7 +58,7 @@ Public Class ProjectAssignmentManager
           Dim NewRelation As New tblProjectStatusRelation
 
           NewRelation.fldProjectID = Assign.ProjectID
-          NewRelation.fldProjectStatusID = Assign.StatusID
+          NewRelation.tblProjectStatus = Assign.AssignmentTable
           db.tblProjectStatusRelations.InsertOnSubmit(NewRelation)
         End If
       End If
@@ -82,7 +82,7 @@ Public Class ProjectAssignmentManager
             Dim NewRelation As New tblProjectStatusRelation
 
             NewRelation.fldProjectID = Assign.ProjectID
-            NewRelation.fldProjectStatusID = Assign.StatusID
+            NewRelation.tblProjectStatus = Assign.AssignmentTable
             db.tblProjectStatusRelations.InsertOnSubmit(NewRelation)
           End If
         End If

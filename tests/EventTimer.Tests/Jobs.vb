@@ -13,6 +13,9 @@ Public Class Jobs
     Const CALL_TABLE = &H32D
 
     Sub New()
+        ' Mono's DateTimePicker parses the text PostNewStatus sets only in the culture it was written for.
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("en-US")
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
         Db.Setup()
     End Sub
 
@@ -38,14 +41,15 @@ Public Class Jobs
     End Function
 
     <Fact> Sub TimerLoadsNotesAndStartsByItself()
-        Dim f = Start(1, NewCall())
+        Dim id = NewCall()
+        Dim f = Start(1, id)
         Assert.Equal("notes " & Tag, f.txtNotes.Text)
         Assert.True(f.Timer1.Enabled)
         f.TimerButton.PerformClick()
         f.TimerButton.PerformClick()
         f.TimerButton.PerformClick()
         Assert.Equal(2, f.TimeCardList.Count)
-        Assert.All(f.TimeCardList, Sub(c) Assert.Equal(CALL_TABLE, c.SourceID))
+        Assert.All(f.TimeCardList, Sub(c) Assert.Equal({id, CALL_TABLE}, {c.Source, c.SourceID}))
         Assert.Equal("2 Timers Recorded", f.TimerCountLabel.Text)
         Ui.Expect(Ui.Press("Yes"))
         f.Close()
@@ -225,7 +229,7 @@ Public Class Jobs
     <Fact> Sub CreateProjectFromExisting()
         Dim old = NewProject()
         Exec("UPDATE tblMyCompanyInfo SET fldCopyProjectNotes = 1")
-        Exec("UPDATE tblProject SET fldProjectDueDate = @p1 WHERE fldProjectID = @p0", old, Date.Today)
+        Exec("UPDATE tblProject SET fldProjectDueDate = @p1, fldPromisedDate = @p1, fldProjectCustDate = @p1, fldProjectActualHours = 12, fldProjectActualDollars = 900, fldActualRetailDollars = 1200 WHERE fldProjectID = @p0", old, Date.Today)
         Exec("INSERT INTO tblProjectNotes (fldProjectNoteProjectID, fldProjectNoteText) VALUES (@p0, @p1)", old, "kept " & Tag)
         Exec("INSERT INTO tblCurrentEvents (fldID, fldEventTypeID, fldDone) VALUES (@p0, 4, 0)", old)
         Dim f As New CreateProject(old, ContactID, "again " & Tag)
@@ -242,6 +246,7 @@ Public Class Jobs
         Dim id = CInt(Scalar("SELECT fldProjectID FROM tblProject WHERE fldProjectAlias = @p0", "again " & Tag))
         Assert.Equal({ContactID, DescID, EmployeeID}, Row("SELECT fldProjectContactID, fldProjectDescriptionID, fldProjectEmployeeID FROM tblProject WHERE fldProjectID = @p0", id).ItemArray.Select(Function(v) CInt(v)))
         Assert.Equal("kept " & Tag, Scalar("SELECT fldProjectNoteText FROM tblProjectNotes WHERE fldProjectNoteProjectID = @p0", id))
+        Assert.Equal({old, 12}, Row("SELECT fldLastYearProjectID, fldLastYearHours FROM tblProject WHERE fldProjectID = @p0", id).ItemArray.Select(Function(v) CInt(v)))
         Assert.True(CBool(Scalar("SELECT fldDone FROM tblCurrentEvents WHERE fldID = @p0 AND fldEventTypeID = 4", old)))
         Assert.False(f.Visible)
     End Sub
@@ -264,17 +269,13 @@ Public Class Jobs
 
     <Fact> Sub CheckFieldsLocksInputsWhenProjectIsCompleted()
         Dim s As New PostNewStatus(New TimerForm With {.ProjectID = ProjectID})
-        s.Show()
-        Ui.Expect(Ui.Press("No"))
-        s.CompleteProject.Checked = True
-        Assert.False(s.CompleteProject.Checked)
-        Assert.True(s.EmployeeCombo.Enabled)
-        Ui.Expect(Ui.Press("Yes"))
-        s.CompleteProject.Checked = True
+        Dim seen As New List(Of Boolean)
+        Dim look As Action(Of Form) = Sub(d) seen.AddRange({s.CompleteProject.Checked, s.CompleteProject.Enabled, s.AssignmentCombo.Enabled, s.EmployeeCombo.Enabled, s.LocationCombo.Enabled, s.PriorityCombo.Enabled})
+        Dim check As Action(Of Form) = Sub(d) s.CompleteProject.Checked = True
+        Ui.Expect(check, Ui.Press("No"), look, check, Ui.Press("Yes"), look, Sub(d) d.Close())
+        s.ShowDialog()
         Ui.Done()
-        Assert.False(s.CompleteProject.Enabled)
-        Assert.All({s.AssignmentCombo, s.EmployeeCombo, s.LocationCombo, s.PriorityCombo}, Sub(c) Assert.False(c.Enabled))
-        s.Dispose()
+        Assert.Equal({False, True, True, True, True, True, True, False, False, False, False, False}, seen)
     End Sub
 
 End Class

@@ -24,12 +24,19 @@ Module Ui
         Assert.Empty(Steps)
     End Sub
 
+    Private Scheduled As Boolean
+
     Private Sub Pump_Tick(sender As Object, e As EventArgs) Handles Pump.Tick
         If Steps.Count = 0 Then Pump.Enabled = False : Return
         Dim top = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso f.Modal)
-        If top Is Nothing Then Return
-        ' A step may open a further modal window; the next step then runs on that one.
-        Steps.Dequeue()(top)
+        If top Is Nothing OrElse Scheduled Then Return
+        ' Run after this tick, so that a modal window the step opens is answered by later ticks.
+        Dim [step] = Steps.Dequeue()
+        Scheduled = True
+        top.BeginInvoke(Sub()
+                            Scheduled = False
+                            [step](top)
+                        End Sub)
     End Sub
 
     ''' <summary>Lets the form's own timers run for a while.</summary>
