@@ -42,6 +42,8 @@ Module Db
         ContactID = Insert("INSERT INTO tblContacts (fldCompanyName, fldCompanyID, fldCurrent) VALUES (@p0, 0, 1)", "Acme " & Tag)
         WorkCodeID = Insert("INSERT INTO valTblWorkCodes (fldWorkCodeDesc, fldWorkCodeNumeric, fldUnitPrice, fldCurrent) VALUES (@p0, '100', 80, 1)", "Audit " & Tag)
         DescID = Insert("INSERT INTO valTblProjectDescriptions (fldProjectDescription, fldProjectStatusOptionsSource, fldProjectUseStatusGroups) VALUES (@p0, 1, 1)", "Tax " & Tag)
+        ' Status 1 is the one the assignment groups leave out; a fresh database gives it to the first row.
+        Exec("INSERT INTO valTblProjectStatuses (fldProjectStatusDesc, fldCurrent, fldSortOrder) SELECT 'Received', 1, 0 WHERE NOT EXISTS (SELECT 1 FROM valTblProjectStatuses)")
         StatusDescID = Insert("INSERT INTO valTblProjectStatuses (fldProjectStatusDesc, fldCurrent, fldSortOrder) VALUES (@p0, 1, 1)", "Prepare " & Tag)
         NextDescID = Insert("INSERT INTO valTblProjectStatuses (fldProjectStatusDesc, fldCurrent, fldSortOrder) VALUES (@p0, 1, 2)", "Review " & Tag)
         Exec("INSERT INTO tblProjectDescriptionStatusRelationships (fldProjectDescriptionID, fldProjectStatusID, fldSortOrder) VALUES (@p0, @p1, 1), (@p0, @p2, 2)", DescID, StatusDescID, NextDescID)
