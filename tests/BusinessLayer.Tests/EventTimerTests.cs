@@ -31,6 +31,8 @@ namespace BusinessLayer.Tests
         public void AssignmentsOfAGroupComeInOrderUntilAllAreDone()
         {
             Func<string, int, int> status = (name, sort) => Db.Insert("INSERT INTO valTblProjectStatuses (fldProjectStatusDesc, fldCurrent, fldSortOrder) VALUES (@p0, 1, @p1)", name + " " + Db.Tag, sort);
+            // Status 1 is the one the assignment groups leave out; a fresh database gives it to the first row.
+            Db.Scalar("INSERT INTO valTblProjectStatuses (fldProjectStatusDesc, fldCurrent, fldSortOrder) SELECT 'Received', 1, 0 WHERE NOT EXISTS (SELECT 1 FROM valTblProjectStatuses)");
             int prep = status("Prep", 1), review = status("Review", 2);
             int desc = Db.ProjectDesc("Flow");
             Db.Scalar("INSERT INTO tblProjectDescriptionStatusRelationships (fldProjectDescriptionID, fldProjectStatusID, fldSortOrder) VALUES (@p0, @p1, 2), (@p0, @p2, 1)", desc, review, prep);
