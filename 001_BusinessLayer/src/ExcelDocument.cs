@@ -8,15 +8,46 @@ using Excel = Microsoft.Office.Interop.Excel;
 
 namespace BusinessLayer
 {
-    public class ExcelDocument : OfficeDocument
+    public class ExcelDocument : IDocument
     {
         #region Fields
 
         Excel.Application ExcelApp;
+        string FileName;
+        Client client;
+        Year year;
+        Project project;
+        SubFolder subfolder;
+        string DocNote;
 
         #endregion
 
+        #region Properties
+
+        public string fileName { get { return FileName; } set { FileName = value; } }
+        public string filePath
+        {
+            get
+            {
+                return this.getFileSavePath();
+            }
+        }
+        public Client setClient { set { client = value; } }
+        public Year setYear { get { return year; } set { year = value; } }
+        public Project setProject { set { project = value; } }
+        public SubFolder setSubFolder { set { subfolder = value; } }
+        public string docNote { get { return DocNote; } set { DocNote = value; } }
+        public void setDocument()
+        {
+            client = new Client();
+            year = new Year();
+            project = new Project();
+            subfolder = new SubFolder();
+        }
+        #endregion
+
         #region Data Members
+        DataFactory df = new DataFactory();
         object oMissing = System.Reflection.Missing.Value;
         #endregion
 
@@ -28,7 +59,7 @@ namespace BusinessLayer
             FileName = fileName;
         }
 
-        public override bool SaveToOTP()
+        public bool SaveToOTP()
         {
             try
             {
@@ -54,6 +85,36 @@ namespace BusinessLayer
                 return false;
             }
             return true;
+        }
+
+        private string getFileSavePath()
+        {
+            try
+            {
+                string path;
+                DataTable myDocs = df.dbGetMyDocumentInfo();
+                path = myDocs.Rows[0]["fldDocumentManageFoldersPath"].ToString().Trim();
+                path = path + client.PathFriendlyClientName;
+                switch (int.Parse(myDocs.Rows[0]["fldDocumentManageFoldersSelection"].ToString().Trim()))
+                {
+                    case 2:
+                        path = path + project.PathFriendlyProjectName;
+                        break;
+                    case 3:
+                        path = path + year.PathFriendlyYear + project.PathFriendlyProjectName;
+                        break;
+                    default:
+                        break;
+                }
+                if (bool.Parse(myDocs.Rows[0]["fldDocManageFileType"].ToString()))
+                    path = path + subfolder.PathFriendlySubFolderName;
+
+                return path + FileName;
+            }
+            catch (Exception ex)
+            {
+                return ex.Message;
+            }
         }
 
         #endregion
