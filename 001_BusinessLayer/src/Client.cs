@@ -21,7 +21,7 @@ namespace BusinessLayer
             {
                 if (_ClientName != null)
                 {
-                    return _ClientName + @"\";
+                    return LinqLayer.Utility.MakeStringPathFriendly(ref _ClientName) + @"\";
                 }
                 else return "";
             }

@@ -31,7 +31,7 @@ namespace BusinessLayer
             {
                 if (_ProjectName != null)
                 {
-                    return _ProjectName + @"\";
+                    return LinqLayer.Utility.MakeStringPathFriendly(ref _ProjectName) + @"\";
                 }
                 else return "";
             }

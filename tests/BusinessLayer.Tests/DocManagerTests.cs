@@ -27,9 +27,9 @@ namespace BusinessLayer.Tests
                 outlook.ActiveExplorer().AddToSelection(new Outlook.MailItem { Subject = "Invoice", ReceivedTime = new DateTime(2026, 12, 14, 9, 5, 0) });
                 app = outlook;
             }
-            Client c = Db.Contact(office);
+            Client c = Db.Contact("A/R: " + office + "?");
             Project p = Db.Project(c, Db.ProjectDesc("Books"), 2026, false);
-            p.projectName = "Books";
+            p.projectName = "Books <2026>";
             SubFolder sub = new SubFolder { subFolderName = "Letters" };
             sub.subFolderID = Db.Insert("INSERT INTO valTblFileType (fldFileTypeDescription) VALUES ('Letters')");
             string root = Path.Combine(Path.GetTempPath(), "otp-docs-" + Db.Tag) + "/";
@@ -48,7 +48,8 @@ namespace BusinessLayer.Tests
                 Assert.True(doc.SaveToOTP());
             }
 
-            Assert.True(File.Exists(root + c.clientName + "/2026/Books/Letters/" + file));
+            // Characters that a path cannot hold are left out of the folder names.
+            Assert.True(File.Exists(root + "AR " + office + " " + Db.Tag + "/2026/Books 2026/Letters/" + file));
             DataRow r = Db.Row("SELECT * FROM tblDocuments WHERE fldDocumentNote = @p0", note);
             Assert.Equal(file, r["fldDocumentFileName"]);
             Assert.Equal(c.clientID, r["fldDocumentCompanyID"]);
