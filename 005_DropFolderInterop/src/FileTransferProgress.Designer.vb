@@ -36,6 +36,7 @@ Partial Class FileTransferProgress
         '
         'Timer1
         '
+        Me.Timer1.Enabled = True
         Me.Timer1.Interval = 250
         '
         'FileTransferProgress

@@ -18,8 +18,15 @@ Module Program
         Dim err As New ServerMaintenanceException("Server under maintenance", New TimeoutException("no answer"))
         Console.WriteLine(err.Message & " (" & err.InnerException.Message & ")")
 
+        ' The bar is the window's only control; once it is full, the window's own timer hides it.
+        Dim bar = DirectCast(progress.Controls(0), ProgressBar)
+        bar.Value = bar.Maximum
+
         Dim closer As New Timer() With {.Interval = 3000}
-        AddHandler closer.Tick, Sub() Application.ExitThread()
+        AddHandler closer.Tick, Sub()
+                                    Console.WriteLine("Bar full, FileTransferProgress visible: " & progress.Visible)
+                                    Application.ExitThread()
+                                End Sub
         closer.Start()
         Application.Run()
     End Sub

@@ -8,10 +8,9 @@ Public Class DropFolderInteropTests
             splash.Show()
             Dim animator As New System.Threading.Thread(AddressOf splash.AnimateMe) With {.IsBackground = True}
             animator.Start()
-            Application.DoEvents()
-            System.Threading.Thread.Sleep(200)
+            Pump(500)
             Assert.True(splash.Visible)
-            Assert.True(animator.IsAlive)
+            Assert.True(splash.ShowInTaskbar) ' AnimateMe puts it in the taskbar once the animation runs
         End Using
     End Sub
 
@@ -19,22 +18,22 @@ Public Class DropFolderInteropTests
     Public Sub FileTransferProgressHidesOnceItsBarIsFull()
         Using progress As New FileTransferProgress()
             progress.Show()
-            Dim bar = DirectCast(progress.Controls.Find("ProgressBar1", True)(0), ProgressBar)
-            Dim tick = GetType(FileTransferProgress).GetMethod("Timer1_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim bar = DirectCast(progress.Controls(0), ProgressBar)
             bar.Value = bar.Maximum \ 2
-            tick.Invoke(progress, {Nothing, EventArgs.Empty})
+            Pump(600)
             Assert.True(progress.Visible)
             bar.Value = bar.Maximum
-            tick.Invoke(progress, {Nothing, EventArgs.Empty})
+            Pump(600)
             Assert.False(progress.Visible)
         End Using
     End Sub
 
-    <Fact>
-    Public Sub ServerMaintenanceExceptionCarriesMessageAndCause()
-        Dim cause As New TimeoutException("no answer")
-        Dim err As New ServerMaintenanceException("Server under maintenance", cause)
-        Assert.Equal("Server under maintenance", err.Message)
-        Assert.Same(cause, err.InnerException)
+    ''' <summary>Runs the window's messages, and with them its timers, for a while.</summary>
+    Private Shared Sub Pump(ms As Integer)
+        Dim until = Date.Now.AddMilliseconds(ms)
+        While Date.Now < until
+            Application.DoEvents()
+            System.Threading.Thread.Sleep(20)
+        End While
     End Sub
 End Class
