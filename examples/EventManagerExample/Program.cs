@@ -115,6 +115,16 @@ namespace EventManagerExample
                 Console.WriteLine("   sent:  " + e.FileName + " -> contact " + e.ContactID + ", SentItem " + e.SentItem);
             foreach (EmailAlert a in mail.GetUnread())
                 Console.WriteLine("   unread: '" + a.Subject + "' from " + a.From + ", priority " + a.Priority + ", contact " + a.ContactID + " " + a.EventFrom);
+            var inbox = mail.GetEmails();
+            Email first = mail.GetEmail(inbox[0].EntryID);
+            Console.WriteLine("   GetEmail(" + first.EntryID + "): " + first.FileName + " -> contact " + first.ContactID);
+            foreach (Email e in mail.GetEmails(string.Join(",", inbox.Select(e => e.EntryID))))
+                Console.WriteLine("   GetEmails(list): " + e.FileName + " -> contact " + e.ContactID);
+            foreach (Outlook.MailItem m in session.GetDefaultFolder(Outlook.OlDefaultFolders.olFolderSentMail).Items)
+            {
+                Email sent = mail.GetSentItem(m);
+                Console.WriteLine("   GetSentItem: " + sent.FileName + " -> contact " + sent.ContactID + ", SentItem " + sent.SentItem);
+            }
             Console.WriteLine("   inbox holds " + mail.GetEmailCount() + " mails; ClearInbox...");
             mail.ClearInbox();
             Console.WriteLine("   inbox holds " + mail.GetEmailCount() + ", Inbox\\" + mail.GetSyncFolder().Name + " holds " + mail.GetSyncFolder().Items.Count);
@@ -140,10 +150,12 @@ namespace EventManagerExample
 
         static void InstalledComponents()
         {
-            Console.WriteLine("\n4. Utilities (HKLM\\Software\\Microsoft\\Windows\\CurrentVersion\\Uninstall)");
+            Console.WriteLine("\n4. Utilities (HKLM\\Software\\Microsoft\\Windows\\CurrentVersion\\Uninstall) and RegistryKeys");
             Utilities utilities = new Utilities();
             Console.WriteLine("   SupportSoft " + utilities.IsSupportSoftInstalled + ", Office 2003 SP3 " + utilities.IsOfficeSP3Installed +
                 ", its hotfix " + utilities.IsOfficeSP3HotfixInstalled + ", Access 2003 Runtime " + utilities.IsAccessRuntimeInstalled);
+            RegistryKeys keys = new RegistryKeys();
+            Console.WriteLine("   RegistryKeys: " + keys.SoundRegistry() + ", " + keys.SecurityRegistry() + ", " + keys.RunRegistry());
             Console.WriteLine("   SetWinFirewallException is not run: it creates the firewall's COM objects by CLSID, which aborts Mono.");
         }
 

@@ -117,8 +117,14 @@ public class EventManagerTests
         Assert.Equal(new[] { 1, 5 }, unread.Select(a => a.Priority));
         Assert.Equal(new[] { contactID, 0 }, unread.Select(a => a.ContactID));
         Assert.Equal("Client " + Tag, unread[0].EventFrom);
-        var alerts = mail.GetNewEmailAlert(string.Join(",", inbox.Items.Cast<Outlook.MailItem>().Select(m => m.EntryID)));
+        string ids = string.Join(",", inbox.Items.Cast<Outlook.MailItem>().Select(m => m.EntryID));
+        var alerts = mail.GetNewEmailAlert(ids);
         Assert.Equal(unread.Select(a => a.EntryID), alerts.Select(a => a.EntryID));
+        // By entry ID every mail is read, matched or not.
+        Assert.Equal(new[] { contactID, contactID, 0 }, mail.GetEmails(ids).Select(e => e.ContactID));
+        Assert.Equal("By name", mail.GetEmail(ids.Split(',')[1]).Notes);
+        Outlook.MailItem reply = Session.GetDefaultFolder(Outlook.OlDefaultFolders.olFolderSentMail).Items.Cast<Outlook.MailItem>().Single(m => m.Subject == "Reply " + Tag);
+        Assert.Equal(contactID, mail.GetSentItem(reply).ContactID);
 
         mail.ClearInbox();
         Assert.Equal(0, mail.GetEmailCount());
