@@ -37,8 +37,9 @@ Partial Public Class ActivityManager
     End Sub
 
     ''' <summary>
-    ''' Linear search that returns the first match, or Nothing. Unsaved activities all have EventID
-    ''' 0, so asking for 0 returns the first of them.
+    ''' Linear search that returns the first match. Unsaved activities all have EventID 0, so asking
+    ''' for 0 returns the first of them. A stored event that this list did not load is read and
+    ''' added, so that Save updates it; with neither, Nothing.
     ''' </summary>
     Public Function GetActivity(ByVal EventID As Integer) As Activity
         For Each act As Activity In Me
@@ -46,7 +47,10 @@ Partial Public Class ActivityManager
                 Return act
             End If
         Next
-        Return Nothing
+        Dim row = db.tblCurrentEvents.FirstOrDefault(Function(r) r.fldEventID = EventID)
+        If row Is Nothing Then Return Nothing
+        GetActivity = New Activity(row)
+        Me.Add(GetActivity)
     End Function
 
     Public Enum OrderBy As Integer

@@ -47,13 +47,9 @@ Public Class TimeCard
 
     ''' <summary>
     ''' The row passed in is wrapped as is, so edits here change that same tblTimeCard instance.
-    ''' Passing Nothing makes the next line throw a NullReferenceException.
     ''' </summary>
     Public Sub New(tcTable As tblTimeCard)
         TimeCardTable = tcTable
-        ' This replaces any employee ID already stored on the row with GetEmployeeID() and sets
-        ' HasChanged, so even an unedited card loaded this way reports as changed.
-        EmployeeID = GetEmployeeID()
     End Sub
     ''' <summary>
     ''' The field properties below all follow one pattern. The getter hands the field and a default

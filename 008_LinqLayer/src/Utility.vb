@@ -548,8 +548,8 @@ Module Utility
 #Region "Activity Functions"
 
     ''' <summary>
-    ''' Looks for an existing entry by call ID, event type and employee. If one is found but this
-    ''' manager does not return it, a new entry is created.
+    ''' Looks for an existing entry by call ID, event type and employee and updates it; with none
+    ''' found, a new entry is created.
     ''' </summary>
     Public Sub CreateActivityListEvent(ByVal c As Calls)
         Dim thisEvent As Activity

@@ -229,7 +229,8 @@ Public Class CallsToDosScheduleTests
         Dim t = m.AddNew(), done = m.AddNew()
         t.ContactID = contact : t.EmployeeID = emp : t.Subject = U() : t.ToDoDate = New Date(2090, 3, 4, 10, 30, 0) : t.Priority = 2 : t.Popup = True : t.Completed = False
         done.ContactID = contact : done.Completed = True
-        m.Save() ' a second save of t would add a second event (see report)
+        m.Save()
+        m.Save(t) ' saving it again updates its event
         Assert.Equal(2, New ToDoManager(contact, True).Count)
         Assert.Equal(t.ToDoID, New ToDoManager(contact, False).Single.ToDoID)
         Dim ev = Db().tblCurrentEvents.Single(Function(e) e.fldEmployeeID = emp)
@@ -294,6 +295,10 @@ Public Class TimeCardsTests
             tc.EmployeeID = emp : tc.ContactID = If(i = 2, contact + 1, contact) : tc.TimeCardDate = d.AddHours(8 + i * 10) : tc.Invoiced = (i = 1)
         Next
         m.Save()
+        ' Loading another employee's cards and saving a new card of one's own leaves the loaded cards theirs.
+        Dim loaded As New TimeCardManager(emp)
+        loaded.AddNew()
+        loaded.Save()
         Dim ids = Function(l As TimeCardManager) l.Select(Function(t) t.TimeCardID).OrderBy(Function(i) i).ToArray
         Dim idsOf = Function(i As Integer()) i.Select(Function(x) m(x).TimeCardID).ToArray
         Assert.Equal(idsOf({0, 1, 2}), ids(New TimeCardManager(emp)))
