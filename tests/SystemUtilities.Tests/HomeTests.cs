@@ -1,9 +1,9 @@
 using System;
+using System.Diagnostics;
 using System.IO;
 using System.Linq;
 using System.Net;
 using System.Net.Sockets;
-using System.Text;
 using System.Threading;
 using System.Windows.Forms;
 using Microsoft.Win32;
@@ -12,7 +12,7 @@ using Xunit;
 
 namespace SystemUtilities.Tests
 {
-    public class HomeTests
+    public class HomeTests : IClassFixture<UpdateSite>
     {
         const string Uninstall = @"Software\Microsoft\Windows\CurrentVersion\Uninstall";
 
@@ -21,24 +21,18 @@ namespace SystemUtilities.Tests
             using (RegistryKey k = Registry.CurrentUser.CreateSubKey(@"Software\Dormetro\SecAttr")) k.SetValue("Version", version);
         }
 
-        // Serves webversion.txt to the program, which reaches it as its HTTP proxy (as http_proxy does for the program).
-        static void ServeWebVersion(string line)
+        readonly UpdateSite site;
+
+        public HomeTests(UpdateSite site)
         {
-            TcpListener listener = new TcpListener(IPAddress.Loopback, 0);
-            listener.Start();
-            WebRequest.DefaultWebProxy = new WebProxy("http://127.0.0.1:" + ((IPEndPoint)listener.LocalEndpoint).Port + "/");
-            new Thread(() =>
-            {
-                while (true)
-                    using (TcpClient client = listener.AcceptTcpClient())
-                    using (NetworkStream stream = client.GetStream())
-                    {
-                        StreamReader reader = new StreamReader(stream);
-                        while (!string.IsNullOrEmpty(reader.ReadLine())) { }
-                        byte[] reply = Encoding.ASCII.GetBytes("HTTP/1.1 200 OK\r\nContent-Length: " + line.Length + "\r\nConnection: close\r\n\r\n" + line);
-                        stream.Write(reply, 0, reply.Length);
-                    }
-            }) { IsBackground = true }.Start();
+            this.site = site;
+        }
+
+        // Has the project's update site serve this webversion.txt to the program, which reaches it as its HTTP proxy (as http_proxy does for the program).
+        void ServeWebVersion(string line)
+        {
+            File.WriteAllText(site.WebVersionFile, line);
+            WebRequest.DefaultWebProxy = new WebProxy("http://127.0.0.1:" + site.Port + "/");
         }
 
         // Clicks "Check for Updates"; answers the message box, if one comes up, with the given button. Returns its caption.
@@ -162,6 +156,30 @@ namespace SystemUtilities.Tests
             SetVersion("1.0");
             using (Home home = new Home())
                 Assert.Equal("Web version: 0", home.Controls["lblWebVersion"].Text);
+        }
+    }
+
+    // stubs/UpdateSite, started once for these tests on a free port, serving a file of their own.
+    public sealed class UpdateSite : IDisposable
+    {
+        public readonly string WebVersionFile = Path.Combine(Path.GetTempPath(), "webversion-" + Guid.NewGuid().ToString("N") + ".txt");
+        public readonly int Port;
+        readonly Process server;
+
+        public UpdateSite()
+        {
+            TcpListener free = new TcpListener(IPAddress.Loopback, 0);
+            free.Start();
+            Port = ((IPEndPoint)free.LocalEndpoint).Port;
+            free.Stop();
+            string dll = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs/UpdateSite/bin/Debug/net10.0/UpdateSite.dll"));
+            server = Process.Start(new ProcessStartInfo("dotnet", "\"" + dll + "\" \"" + WebVersionFile + "\" " + Port) { UseShellExecute = false, RedirectStandardOutput = true });
+            server.StandardOutput.ReadLine(); // "Update site on 127.0.0.1:<port> ...", once it listens
+        }
+
+        public void Dispose()
+        {
+            server.Kill();
         }
     }
 }
