@@ -2089,9 +2089,30 @@ CREATE TABLE dbo.[valTblWorkCodes] (
     [qbSalaryListID] nvarchar(100) NULL
 )
 GO
-INSERT INTO dbo.[tblMyCompanyInfo] ([fldCompanyID], [fldCompanyTypeID], [fldPeriodEndingWeekDay], [fldPayPeriodID], [fldPayRollEndDate], [fldPeriod1stBegin], [fldPeriod2ndBegin]) VALUES (0, 1, 6, 1, '2026-01-02', 1, 16)
+INSERT INTO dbo.[tblMyCompanyInfo] ([fldCompanyID], [fldCompanyTypeID], [fldPeriodEndingWeekDay], [fldPayPeriodID], [fldPayRollEndDate], [fldPeriod1stBegin], [fldPeriod2ndBegin],
+    -- the project defaults a new project starts from (units as reminders count them: 3 = days)
+    [fldDefaultProjectDueDateTaskListOn], [fldDefaultProjectDueDateTaskListValue], [fldDefaultProjectDueDateTaskListUnit],
+    [fldDefaultProjecStatustNotUnprocessedTaskListOn], [fldDefaultProjecStatustUnprocessedTaskListOn], [fldDefaultProjecStatustUnprocessedTaskListValue], [fldDefaultProjecStatustUnprocessedTaskListUnit],
+    [fldProjectStatusNotUnprocessedPopupOn], [fldProjectStatusUnprocessedPopupOn], [fldProjectStatusUnprocessedPopupValue], [fldProjectStatusUnprocessedPopupUnit],
+    [fldProjectEnableEstimates], [fldDefaultProjectEstimateTaskListOn], [fldDefaultProjectEstimateTaskListValue], [fldDefaultProjectEstimateTaskListUnit],
+    [fldProjectEstimatePopupOn], [fldProjectEstimatePopupValue], [fldProjectEstimatePopupUnit], [fldProjectPopup], [fldProjectPopupValue], [fldProjectPopupUnit],
+    [fldProjectActivityListRed], [fldProjectActivityListRedHour], [fldProjectActivityListRedCost], [fldProjectActivityListRedPrice],
+    [fldProjectActivityListYellow], [fldProjectActivityListYellowHour], [fldProjectActivityListYellowCost], [fldProjectActivityListYellowPrice],
+    [fldProjectPopupReminderRed], [fldProjectPopUpReminderRedHour], [fldProjectPopUpReminderRedCost], [fldProjectPopUpReminderRedPrice],
+    [fldProjectPopupReminderYellow], [fldProjectPopupReminderYellowHour], [fldProjectPopupReminderYellowCost], [fldProjectPopupReminderYellowPrice])
+VALUES (0, 1, 6, 1, '2026-01-02', 1, 16,
+    1, 7, 3,
+    1, 1, 3, 3,
+    0, 1, 3, 3,
+    0, 1, 14, 3,
+    0, 1, 3, 1, 1, 3,
+    1, 40, 2000, 3000,
+    1, 30, 1500, 2250,
+    1, 40, 2000, 3000,
+    1, 30, 1500, 2250)
 GO
-INSERT INTO dbo.[tblMyCompanyInfo2] ([fldCompanyID]) VALUES (0)
+INSERT INTO dbo.[tblMyCompanyInfo2] ([fldCompanyID], [fldActivityListDeliveryYellowAlert], [fldActivityListDeliveryRedAlert], [fldReminderDeliveryYellowAlert], [fldReminderDeliveryRedAlert])
+VALUES (0, 5, 2, 5, 2)
 GO
 INSERT INTO dbo.[valTblInvoiceCode] ([fldInvoiceCodeAbbrev]) VALUES ('F')
 GO
