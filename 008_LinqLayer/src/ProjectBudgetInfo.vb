@@ -196,15 +196,17 @@ Public Class ProjectBudgetInfo
         Next
 
         For Each row In d
-            lastYear = CDate(row.fldPromisedDate)
-            thisYear = CDate(row.fldProjectCustDate)
             ' Any fractional part of the hours is rounded by the conversion to Integer.
             lastYearProject.fldLastYearHours = CType(row.fldProjectActualHours, Integer?)
             lastYearProject.fldLastYearCost = row.fldProjectActualDollars
             lastYearProject.fldLastYearFee = row.fldActualRetailDollars
             ' This is the number of days from the promised date to the customer date. It is
-            ' negative when the customer date is earlier.
-            lastYearProject.fldLastYearDeliveryDifference = CInt(DateDiff(DateInterval.Day, lastYear, thisYear))
+            ' negative when the customer date is earlier, and left unset when either date is.
+            If row.fldPromisedDate.HasValue And row.fldProjectCustDate.HasValue Then
+                lastYear = CDate(row.fldPromisedDate)
+                thisYear = CDate(row.fldProjectCustDate)
+                lastYearProject.fldLastYearDeliveryDifference = CInt(DateDiff(DateInterval.Day, lastYear, thisYear))
+            End If
             lastYearProject.fldLastYearProjectID = OldProjectID
         Next
         Call dbOBJ.SubmitChanges()
