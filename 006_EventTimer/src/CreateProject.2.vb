@@ -95,12 +95,12 @@ Partial Public Class CreateProject
         Locations.AddProjectLocations()
         WorkCodes.AddAll()
         FillCombo(ProjectDescCombo, New ProjectDescriptionManager, "Description", "DescriptionID")
-        FillCombo(WorkCodeCombo, WorkCodes, "workCodeDesc", "workCodeID")
+        FillCombo(WorkCodeCombo, WorkCodes, "workCodeDesc", "workCodeID", False)
         FillCombo(InitialAssignmentLocation, Locations, "LocationDesc", "LocationID")
         For Each c In New ComboBox() {ProjectManagerCombo, InitialAssignmentEmployee, ActivityListRedCostStaff, ActivityListRedPriceStaff, _
                 ActivityListYellowCostStaff, ActivityListYellowPriceStaff, PopupReminderRedCostStaff, PopupReminderRedPriceStaff, _
                 PopupReminderYellowCostStaff, PopupReminderYellowPriceStaff}
-            FillCombo(c, Staff, "FullName", "EmployeeID")
+            FillCombo(c, Staff, "FullName", "EmployeeID", c Is ProjectManagerCombo Or c Is InitialAssignmentEmployee)
         Next
         For Each c In New ComboBox() {ActivityListUnits, PopupUnits, ProjectStatusUnprocessedTaskListUnits, _
                 ProjectStatusUnprocessedPopupUnit, EstimateTaskListUnits, EstimatePopupUnits}
@@ -118,13 +118,14 @@ Partial Public Class CreateProject
     End Sub
 
     ''' <summary>
-    ''' Binds a combo to its own table of the items, with "(None)" as -1 first, the value
-    ''' ValidateFields treats as nothing chosen.
+    ''' Binds a combo to its own table of the items. A combo that ValidateFields checks gets "(None)"
+    ''' as -1 first, the value it treats as nothing chosen; the others start with nothing chosen, so
+    ''' that PrepareProject's fallbacks for empty ones apply.
     ''' </summary>
-    Private Sub FillCombo(ByVal Combo As ComboBox, ByVal Items As IEnumerable, ByVal Display As String, ByVal Value As String)
+    Private Sub FillCombo(ByVal Combo As ComboBox, ByVal Items As IEnumerable, ByVal Display As String, ByVal Value As String, Optional ByVal Validated As Boolean = True)
         Dim List As New DataTable
         List.Columns.Add(Display) : List.Columns.Add(Value, GetType(Integer))
-        List.Rows.Add("(None)", -1)
+        If Validated Then List.Rows.Add("(None)", -1)
         For Each Item In Items
             List.Rows.Add(CallByName(Item, Display, CallType.Get), CallByName(Item, Value, CallType.Get))
         Next
@@ -133,11 +134,12 @@ Partial Public Class CreateProject
         ' Bound at once, on tab pages not yet shown too, so the values set on Load stay selected.
         Combo.BindingContext = BindingContext
         Combo.DataSource = List
+        If Not Validated Then Combo.SelectedIndex = -1
     End Sub
 
     ''' <summary>
-    ''' A chosen description reloads its assignments; staff, location and times are asked for only
-    ''' when the description does not create assignment groups, as ValidateFields requires them.
+    ''' A chosen description reloads the initial assignments on offer: those of its assignment group
+    ''' when it uses groups, otherwise all of them.
     ''' </summary>
     Private Sub ProjectDescCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProjectDescCombo.SelectedIndexChanged
         If ProjectDescCombo.SelectedValue Is Nothing OrElse ProjectDescCombo.SelectedValue = -1 Then Exit Sub
@@ -149,9 +151,5 @@ Partial Public Class CreateProject
             FM.AddAllProjectDesc()
         End If
         FillCombo(InitialAssignment, FM, "AssignmentDesc", "AssignmentID")
-        InitialAssignmentEmployee.Enabled = Not AO.CreateAssignmentGroups
-        InitialAssignmentLocation.Enabled = Not AO.CreateAssignmentGroups
-        InitialAssignmentEstimatedTime.Enabled = Not AO.CreateAssignmentGroups
-        InitialAssignmentActualTime.Enabled = Not AO.CreateAssignmentGroups
     End Sub
 End Class

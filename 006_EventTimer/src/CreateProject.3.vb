@@ -108,6 +108,7 @@ Partial Public Class CreateProject
             If ProjectAlias.Text <> "" Then
                 .ProjectAlias = ProjectAlias.Text
             End If
+            If ReceivedDate.Text <> "" Then .ReceivedDate = ReceivedDate.Text
             .ActivityListRed = ActivityListRed.Checked
             .ActivityListRedHour = ActivityListRedHours.Text
             .ActivityListRedCost = ActivityListRedCost.Text

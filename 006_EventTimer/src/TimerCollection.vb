@@ -162,6 +162,7 @@ Public Class TimerCollection
             ' Timecards are created before the lists are cleared. Choosing No keeps the entries
             ' after posting.
             myParentForm.CreateTimeCards()
+            myParentForm.CompleteEvent()
             Me.tcList.Clear()
             myParentForm.TimeCardList.Clear()
             Me.PopulateForm()

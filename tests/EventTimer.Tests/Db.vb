@@ -18,26 +18,6 @@ Module Db
         k.SetValue("Database", "OfficeToolsPro") : k.SetValue("SQLUser", "sa") : k.SetValue("SQLPass", "standin")
         EmployeeID = Insert("INSERT INTO tblEmployees (fldFirstName, fldLastName, FullName, fldCompanyID, fldCurrent) VALUES ('Eve', @p0, @p1, 0, 1)", Tag, "Eve " & Tag)
         k.SetValue("EmployeeID", EmployeeID.ToString)
-        ' The company defaults CreateProject applies on Load (3 = days).
-        Exec("UPDATE tblMyCompanyInfo SET " & _
-            "fldDefaultProjecStatustNotUnprocessedTaskListOn = 1, fldDefaultProjecStatustUnprocessedTaskListOn = 1, " & _
-            "fldDefaultProjectDueDateTaskListOn = 1, fldDefaultProjectEstimateTaskListOn = 1, " & _
-            "fldProjectActivityListRed = 1, fldProjectActivityListYellow = 1, fldProjectEnableEstimates = 1, " & _
-            "fldProjectEstimatePopupOn = 1, fldProjectPopup = 1, fldProjectPopupReminderRed = 1, " & _
-            "fldProjectPopupReminderYellow = 1, fldProjectStatusNotUnprocessedPopupOn = 1, " & _
-            "fldProjectStatusUnprocessedPopupOn = 1, fldDefaultProjecStatustUnprocessedTaskListUnit = 3, " & _
-            "fldDefaultProjectDueDateTaskListUnit = 3, fldDefaultProjectEstimateTaskListUnit = 3, " & _
-            "fldProjectEstimatePopupUnit = 3, fldProjectPopupUnit = 3, fldProjectStatusUnprocessedPopupUnit = 3, " & _
-            "fldDefaultProjecStatustUnprocessedTaskListValue = 5, fldDefaultProjectDueDateTaskListValue = 5, " & _
-            "fldDefaultProjectEstimateTaskListValue = 5, fldProjectActivityListRedCost = 5, " & _
-            "fldProjectActivityListRedHour = 5, fldProjectActivityListRedPrice = 5, " & _
-            "fldProjectActivityListYellowCost = 5, fldProjectActivityListYellowHour = 5, " & _
-            "fldProjectActivityListYellowPrice = 5, fldProjectEstimatePopupValue = 5, " & _
-            "fldProjectPopUpReminderRedCost = 5, fldProjectPopUpReminderRedHour = 5, " & _
-            "fldProjectPopUpReminderRedPrice = 5, fldProjectPopupReminderYellowCost = 5, " & _
-            "fldProjectPopupReminderYellowHour = 5, fldProjectPopupReminderYellowPrice = 5, " & _
-            "fldProjectPopupValue = 5, fldProjectStatusUnprocessedPopupValue = 5")
-        Exec("UPDATE tblMyCompanyInfo2 SET fldActivityListDeliveryYellowAlert = 5, fldActivityListDeliveryRedAlert = 2, fldReminderDeliveryYellowAlert = 5, fldReminderDeliveryRedAlert = 2")
         Exec("INSERT INTO PortConfig (EmployeeID, otReceivePort, emSendPort) VALUES (@p0, @p1, @p2)", EmployeeID, ReceivePort, ReceivePort + 1)
         ContactID = Insert("INSERT INTO tblContacts (fldCompanyName, fldCompanyID, fldCurrent) VALUES (@p0, 0, 1)", "Acme " & Tag)
         WorkCodeID = Insert("INSERT INTO valTblWorkCodes (fldWorkCodeDesc, fldWorkCodeNumeric, fldUnitPrice, fldCurrent) VALUES (@p0, '100', 80, 1)", "Audit " & Tag)

@@ -159,6 +159,7 @@ Public Class Jobs
         Ui.Done()
         Assert.Empty(f.TimeCardList)
         Assert.Equal(3, CInt(Scalar("SELECT COUNT(*) FROM tblTimeCard WHERE fldTimeCardSource = @p0", c)))
+        Assert.Equal({True, True}, Row("SELECT fldCompleted, fldSentToTimeCard FROM tblCalls WHERE fldCallID = @p0", c).ItemArray.Select(Function(v) CBool(v)))
         f.TimerButton.PerformClick() : f.TimerButton.PerformClick()
         list.DeleteAllButton.PerformClick()
         Assert.Empty(f.TimeCardList)
@@ -197,10 +198,14 @@ Public Class Jobs
         Assert.Equal("next " & Tag, nxt(2))
     End Sub
 
-    <Fact> Sub PostNewStatusCompletesProjectAndTracksItAgain()
+    <Fact> Sub PostNewStatusCompletesProjectAndCreateProjectTracksItAgain()
+        ' A project as the suite makes it: no promised or customer date.
         Dim p = NewProject()
         Dim asg = NewAssignment(p)
+        Exec("UPDATE tblProject SET fldProjectActualHours = 12, fldProjectActualDollars = 900 WHERE fldProjectID = @p0", p)
+        Exec("INSERT INTO tblProjectNotes (fldProjectNoteProjectID, fldProjectNoteText) VALUES (@p0, @p1)", p, "kept " & Tag)
         Exec("INSERT INTO tblCurrentEvents (fldID, fldEventTypeID, fldDone) VALUES (@p0, 4, 0)", p)
+        Exec("UPDATE tblMyCompanyInfo SET fldCopyProjectNotes = 1")
         Ui.CommandLine({"/CID=" & ContactID, "/PID=" & p, "/WCID=" & WorkCodeID, "/EID=" & NewCall(), "/ETID=1"})
         Dim f As New TimerForm
         f.Show()
@@ -216,55 +221,60 @@ Public Class Jobs
                   Ui.Press("Yes"),
                   Sub(d)
                       opened = DirectCast(d, CreateProject)
-                      d.Close()
+                      opened.chkMarkReceived.Checked = True
+                      opened.InitialAssignment.SelectedValue = StatusDescID
+                      opened.InitialAssignmentEmployee.SelectedValue = EmployeeID
+                      opened.ActivityListYellowPriceStaff.SelectedIndex = -1 ' left empty: the manager takes it
+                      opened.CreateButton.PerformClick()
                   End Sub, Ui.Press("Yes"))
-        f.PostButton.PerformClick()
+        Try
+            f.PostButton.PerformClick()
+        Finally
+            Exec("UPDATE tblMyCompanyInfo SET fldCopyProjectNotes = 0")
+        End Try
         Ui.Done()
-        Assert.Equal(DescID, opened.ProjectDescCombo.SelectedValue)
+        Assert.False(opened.Visible)
         Assert.True(CBool(Scalar("SELECT fldStatusCompleted FROM tblProjectStatus WHERE fldStatusID = @p0", asg)))
         Assert.True(CBool(Scalar("SELECT fldProjectCompleted FROM tblProject WHERE fldProjectID = @p0", p)))
         Assert.True(CBool(Scalar("SELECT fldDone FROM tblCurrentEvents WHERE fldID = @p0 AND fldEventTypeID = 4", p)))
-    End Sub
-
-    <Fact> Sub CreateProjectFromExisting()
-        Dim old = NewProject()
-        Exec("UPDATE tblMyCompanyInfo SET fldCopyProjectNotes = 1")
-        Exec("UPDATE tblProject SET fldProjectDueDate = @p1, fldPromisedDate = @p1, fldProjectCustDate = @p1, fldProjectActualHours = 12, fldProjectActualDollars = 900, fldActualRetailDollars = 1200 WHERE fldProjectID = @p0", old, Date.Today)
-        Exec("INSERT INTO tblProjectNotes (fldProjectNoteProjectID, fldProjectNoteText) VALUES (@p0, @p1)", old, "kept " & Tag)
-        Exec("INSERT INTO tblCurrentEvents (fldID, fldEventTypeID, fldDone) VALUES (@p0, 4, 0)", old)
-        Dim f As New CreateProject(old, ContactID, "again " & Tag)
-        f.Show()
-        Ui.Wait(200)
-        Assert.Equal(DescID, f.ProjectDescCombo.SelectedValue)
-        Assert.Equal(EmployeeID, f.ProjectManagerCombo.SelectedValue)
-        Assert.Equal({"Prepare " & Tag, "Review " & Tag}, f.InitialAssignment.Items.Cast(Of DataRowView).Skip(1).Select(Function(r) r(0)))
-        f.InitialAssignment.SelectedValue = StatusDescID
-        f.InitialAssignmentEmployee.SelectedValue = EmployeeID
-        Ui.Expect(Ui.Press("Yes"))
-        f.CreateButton.PerformClick()
-        Ui.Done()
-        Dim id = CInt(Scalar("SELECT fldProjectID FROM tblProject WHERE fldProjectAlias = @p0", "again " & Tag))
-        Assert.Equal({ContactID, DescID, EmployeeID}, Row("SELECT fldProjectContactID, fldProjectDescriptionID, fldProjectEmployeeID FROM tblProject WHERE fldProjectID = @p0", id).ItemArray.Select(Function(v) CInt(v)))
-        Assert.Equal("kept " & Tag, Scalar("SELECT fldProjectNoteText FROM tblProjectNotes WHERE fldProjectNoteProjectID = @p0", id))
-        Assert.Equal({old, 12}, Row("SELECT fldLastYearProjectID, fldLastYearHours FROM tblProject WHERE fldProjectID = @p0", id).ItemArray.Select(Function(v) CInt(v)))
-        Assert.True(CBool(Scalar("SELECT fldDone FROM tblCurrentEvents WHERE fldID = @p0 AND fldEventTypeID = 4", old)))
-        Assert.False(f.Visible)
+        ' The new project, with last year's budget carried over and no delivery difference.
+        Dim r = Row("SELECT fldProjectID, fldProjectContactID, fldProjectDescriptionID, fldProjectEmployeeID, fldProjectReceivedDate, fldLastYearHours, fldLastYearCost, fldLastYearDeliveryDifference, fldProjectRateID, fldProjectActivityListYellowPriceStaff FROM tblProject WHERE fldLastYearProjectID = @p0", p)
+        Assert.Equal({ContactID, DescID, EmployeeID}, {r(1), r(2), r(3)}.Select(Function(v) CInt(v)))
+        Assert.Equal(Date.Today, CDate(r(4)).Date)
+        Assert.Equal({12, 900}, {r(5), r(6)}.Select(Function(v) CInt(v)))
+        Assert.True(IsDBNull(r(7)))
+        Assert.Equal({0, EmployeeID}, {r(8), r(9)}.Select(Function(v) CInt(v))) ' no "(None)" placeholder stored
+        Assert.Equal("kept " & Tag, Scalar("SELECT fldProjectNoteText FROM tblProjectNotes WHERE fldProjectNoteProjectID = @p0", r(0)))
     End Sub
 
     <Fact> Sub ValidateFieldsStopsAtFirstMissingField()
-        Dim f As New CreateProject(ContactID)
-        f.Show()
-        Ui.Wait(200)
-        Ui.Expect(Ui.Press("OK"))
-        Assert.False(f.ValidateFields())
-        f.ProjectDescCombo.SelectedValue = DescID
-        f.ProjectManagerCombo.SelectedValue = EmployeeID
-        Assert.True(f.ValidateFields())
-        f.InitialAssignment.SelectedValue = StatusDescID
-        Ui.Expect(Ui.Press("OK"))
-        Assert.False(f.ValidateFields())
-        Ui.Done()
-        f.Dispose()
+        ' A description that creates its assignment groups, on a company that requires locations.
+        Dim groups = Insert("INSERT INTO valTblProjectDescriptions (fldProjectDescription, fldProjectStatusOptionsSource, fldProjectUseStatusGroups, fldProjectCreateStatusGroups) VALUES (@p0, 1, 1, 1)", "Groups " & Tag)
+        Exec("INSERT INTO tblProjectDescriptionStatusRelationships (fldProjectDescriptionID, fldProjectStatusID, fldSortOrder) VALUES (@p0, @p1, 1)", groups, StatusDescID)
+        Dim office = Insert("INSERT INTO valTblLocation (fldLocationDesc, fldCurrent, fldLocationType, fldSortOrder) VALUES (@p0, 1, 1, 1)", "Office " & Tag)
+        Exec("UPDATE tblMyCompanyInfo SET fldProjectRequireLocations = 1")
+        Try
+            Dim f As New CreateProject(ContactID)
+            f.Show()
+            Ui.Wait(200)
+            Ui.Expect(Ui.Press("OK"))
+            Assert.False(f.ValidateFields())
+            f.ProjectDescCombo.SelectedValue = groups
+            f.ProjectManagerCombo.SelectedValue = EmployeeID
+            Assert.True(f.ValidateFields())
+            Assert.Equal({"Prepare " & Tag}, f.InitialAssignment.Items.Cast(Of DataRowView).Skip(1).Select(Function(r) r(0)))
+            f.InitialAssignment.SelectedValue = StatusDescID
+            Ui.Expect(Ui.Press("OK"))
+            Assert.False(f.ValidateFields()) ' no staff asked for, as the groups make the assignments; the location is
+            Assert.True(f.InitialAssignmentLocation.Enabled)
+            f.InitialAssignmentLocation.SelectedValue = office
+            f.CreateButton.PerformClick()
+            Ui.Done()
+            Assert.False(f.Visible)
+            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM tblProject WHERE fldProjectContactID = @p0 AND fldProjectDescriptionID = @p1", ContactID, groups)))
+        Finally
+            Exec("UPDATE tblMyCompanyInfo SET fldProjectRequireLocations = 0")
+        End Try
     End Sub
 
     <Fact> Sub CheckFieldsLocksInputsWhenProjectIsCompleted()
