@@ -100,7 +100,7 @@ Partial Public Class CreateProject
         For Each c In New ComboBox() {ProjectManagerCombo, InitialAssignmentEmployee, ActivityListRedCostStaff, ActivityListRedPriceStaff, _
                 ActivityListYellowCostStaff, ActivityListYellowPriceStaff, PopupReminderRedCostStaff, PopupReminderRedPriceStaff, _
                 PopupReminderYellowCostStaff, PopupReminderYellowPriceStaff}
-            FillCombo(c, Staff, "FullName", "EmployeeID", c Is ProjectManagerCombo Or c Is InitialAssignmentEmployee)
+            FillCombo(c, Staff, "FullName", "EmployeeID")
         Next
         For Each c In New ComboBox() {ActivityListUnits, PopupUnits, ProjectStatusUnprocessedTaskListUnits, _
                 ProjectStatusUnprocessedPopupUnit, EstimateTaskListUnits, EstimatePopupUnits}
@@ -118,14 +118,14 @@ Partial Public Class CreateProject
     End Sub
 
     ''' <summary>
-    ''' Binds a combo to its own table of the items. A combo that ValidateFields checks gets "(None)"
-    ''' as -1 first, the value it treats as nothing chosen; the others start with nothing chosen, so
-    ''' that PrepareProject's fallbacks for empty ones apply.
+    ''' Binds a combo to its own table of the items, with an empty entry as -1 first: the value
+    ''' ValidateFields treats as nothing chosen, and the empty text on which PrepareProject falls
+    ''' back. The work code, stored as it stands, lists only the items.
     ''' </summary>
-    Private Sub FillCombo(ByVal Combo As ComboBox, ByVal Items As IEnumerable, ByVal Display As String, ByVal Value As String, Optional ByVal Validated As Boolean = True)
+    Private Sub FillCombo(ByVal Combo As ComboBox, ByVal Items As IEnumerable, ByVal Display As String, ByVal Value As String, Optional ByVal Empty As Boolean = True)
         Dim List As New DataTable
         List.Columns.Add(Display) : List.Columns.Add(Value, GetType(Integer))
-        If Validated Then List.Rows.Add("(None)", -1)
+        If Empty Then List.Rows.Add("", -1)
         For Each Item In Items
             List.Rows.Add(CallByName(Item, Display, CallType.Get), CallByName(Item, Value, CallType.Get))
         Next
@@ -134,7 +134,6 @@ Partial Public Class CreateProject
         ' Bound at once, on tab pages not yet shown too, so the values set on Load stay selected.
         Combo.BindingContext = BindingContext
         Combo.DataSource = List
-        If Not Validated Then Combo.SelectedIndex = -1
     End Sub
 
     ''' <summary>

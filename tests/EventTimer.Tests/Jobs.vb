@@ -224,7 +224,7 @@ Public Class Jobs
                       opened.chkMarkReceived.Checked = True
                       opened.InitialAssignment.SelectedValue = StatusDescID
                       opened.InitialAssignmentEmployee.SelectedValue = EmployeeID
-                      opened.ActivityListYellowPriceStaff.SelectedIndex = -1 ' left empty: the manager takes it
+                      opened.ActivityListYellowPriceStaff.SelectedIndex = 0 ' nobody chosen: the manager takes it
                       opened.CreateButton.PerformClick()
                   End Sub, Ui.Press("Yes"))
         Try
@@ -243,7 +243,7 @@ Public Class Jobs
         Assert.Equal(Date.Today, CDate(r(4)).Date)
         Assert.Equal({12, 900}, {r(5), r(6)}.Select(Function(v) CInt(v)))
         Assert.True(IsDBNull(r(7)))
-        Assert.Equal({0, EmployeeID}, {r(8), r(9)}.Select(Function(v) CInt(v))) ' no "(None)" placeholder stored
+        Assert.Equal({0, EmployeeID}, {r(8), r(9)}.Select(Function(v) CInt(v))) ' no placeholder stored
         Assert.Equal("kept " & Tag, Scalar("SELECT fldProjectNoteText FROM tblProjectNotes WHERE fldProjectNoteProjectID = @p0", r(0)))
     End Sub
 
