@@ -160,8 +160,9 @@ Public Class PostNewStatus
 
             If MsgBox("Do you want to track this project again?", vbQuestion + vbYesNo, myParent.APP_TITLE) = MsgBoxResult.Yes Then
                 Dim Existing As LinqLayer.Project = (New LinqLayer.ProjectManager(myParent.ProjectID))(0)
-                Dim NewProject As New CreateProject(myParent.ProjectID, Existing.ContactID, Existing.ProjectAlias)
-                NewProject.ShowDialog(Me)
+                Using NewProject As New CreateProject(myParent.ProjectID, Existing.ContactID, Existing.ProjectAlias)
+                    NewProject.ShowDialog(Me)
+                End Using
             End If
 
         Else

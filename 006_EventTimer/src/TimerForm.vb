@@ -269,8 +269,9 @@ Public Class TimerForm
         ' An assignment chosen for the timecard posting is completed, and the next status posted,
         ' in PostNewStatus.
         If AssignmentID > 0 Then
-            Dim StatusForm As New PostNewStatus(Me)
-            StatusForm.ShowDialog(Me)
+            Using StatusForm As New PostNewStatus(Me)
+                StatusForm.ShowDialog(Me)
+            End Using
         End If
         ' Sent whatever the user answered, so the office suite shows the posted time even when no
         ' timecard was made.
