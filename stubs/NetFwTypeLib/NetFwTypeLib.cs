@@ -5,7 +5,8 @@ namespace NetFwTypeLib
 {
     public enum NET_FW_SCOPE_
     {
-        NET_FW_SCOPE_ALL = 0
+        NET_FW_SCOPE_ALL = 0,
+        NET_FW_SCOPE_LOCAL_SUBNET = 1
     }
 
     public enum NET_FW_IP_VERSION_

@@ -118,6 +118,7 @@ namespace Event_Manager.Classes
                 if (Tools.Exists)
                     AuthorizeApplication("Office Tools System Utilities", Tools.FullName, scope, ipVer);
                 NetFwTypeLib.NET_FW_IP_PROTOCOL_ proto = NetFwTypeLib.NET_FW_IP_PROTOCOL_.NET_FW_IP_PROTOCOL_TCP;
+                scope = NetFwTypeLib.NET_FW_SCOPE_.NET_FW_SCOPE_LOCAL_SUBNET;
                 GloballyOpenPort("DropFolder.net TCP", 3306, scope, proto, ipVer); 
                 proto = NetFwTypeLib.NET_FW_IP_PROTOCOL_.NET_FW_IP_PROTOCOL_UDP;
                 GloballyOpenPort("DropFolder.net UDP", 3306, scope, proto, ipVer); 
