@@ -218,7 +218,7 @@ namespace Schedulizer {
 						{
 							item.ReminderDateTime = (DateTime)reader["fldScheduleReminderTime"];
 						}
-						item.Completed = (bool)reader["fldScheduleCompleted"];
+						item.Completed = (bool)nz(reader["fldScheduleCompleted"], false);
 						item.Notes = item.Notes.Replace("'", "");
 						item.Subject = item.Subject.Replace("'", "");
 						AppointmentList.Add(item);
@@ -298,6 +298,7 @@ namespace Schedulizer {
 						{
 							AppointmentList.Add(appointment);
 						}
+						manager.Disconnect();
 						continue;
 					}
 					if (!reader.HasRows)
@@ -329,6 +330,7 @@ namespace Schedulizer {
 						}
 					}
 					reader.Close();
+					manager.Disconnect();
 				}
 				catch (Exception exception)
 				{
@@ -412,7 +414,7 @@ namespace Schedulizer {
 						{
 							item.ReminderDateTime = (DateTime)reader["fldScheduleReminderTime"];
 						}
-						item.Completed = (bool)reader["fldScheduleCompleted"];
+						item.Completed = (bool)nz(reader["fldScheduleCompleted"], false);
 						item.Notes = item.Notes.Replace("'", "");
 						item.Subject = item.Subject.Replace("'", "");
 						AppointmentList.Add(item);
@@ -443,7 +445,7 @@ namespace Schedulizer {
 			EmailAddress = EmailAddress.Replace("'", "''");
 			if (EmailAddress.Contains("@"))
 			{
-				reader = manager.GetDataSet("SELECT c.fldContactID FROM tblContacts c INNER JOIN tblAltContacts ac ON c.fldContactID = ac.fldContactID INNER JOIN tblFamilyInfo fi ON c.fldContactID = fi.fldContactID WHERE c.fldEmailAddress Like '" + EmailAddress + "' OR ac.fldEmailAddress Like '" + EmailAddress + "' OR fi.fldEmail Like '" + EmailAddress + "'");
+				reader = manager.GetDataSet("SELECT c.fldContactID FROM tblContacts c LEFT OUTER JOIN tblAltContacts ac ON c.fldContactID = ac.fldContactID LEFT OUTER JOIN tblFamilyInfo fi ON c.fldContactID = fi.fldContactID WHERE c.fldEmailAddress Like '" + EmailAddress + "' OR ac.fldEmailAddress Like '" + EmailAddress + "' OR fi.fldEmail Like '" + EmailAddress + "'");
 				if (reader.HasRows)
 				{
 					reader.Read();
@@ -468,7 +470,7 @@ namespace Schedulizer {
 				manager = null;
 				return 0;
 			}
-			reader = manager.GetDataSet("SELECT c.fldContactID FROM tblContacts c INNER JOIN tblAltContacts ac ON c.fldContactID = ac.fldContactID INNER JOIN tblFamilyInfo fi ON c.fldContactID = fi.fldContactID WHERE c.fldCompanyName Like '" + EmailAddress + "' OR ac.fldFirstName + ' ' + ac.fldLastName Like '" + EmailAddress + "' OR fi.fldFirstName + ' ' + ac.fldLastName Like '" + EmailAddress + "'");
+			reader = manager.GetDataSet("SELECT c.fldContactID FROM tblContacts c LEFT OUTER JOIN tblAltContacts ac ON c.fldContactID = ac.fldContactID LEFT OUTER JOIN tblFamilyInfo fi ON c.fldContactID = fi.fldContactID WHERE c.fldCompanyName Like '" + EmailAddress + "' OR ac.fldFirstName + ' ' + ac.fldLastName Like '" + EmailAddress + "' OR fi.fldFirstName + ' ' + fi.fldLastName Like '" + EmailAddress + "'");
 			if (reader.HasRows)
 			{
 				reader.Read();
