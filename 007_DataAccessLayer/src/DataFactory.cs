@@ -886,13 +886,14 @@ namespace DataAccessLayer
 
                 try
                 {
-                    if (ProjectID == (int)dbtFlatRates.Rows[0]["fldProjectID"])
+                    if (!(dbtFlatRates.Rows[0]["fldProjectID"] is DBNull) && ProjectID == (int)dbtFlatRates.Rows[0]["fldProjectID"])
                     {
                         strType = "F";
                     }
                 }
                 catch
                 {
+                    strType = "";
                 }
             }
 
