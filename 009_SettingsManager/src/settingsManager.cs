@@ -273,13 +273,13 @@ namespace SettingsManager
             SqlConnection cnnDB2 = new SqlConnection();
             // get sql login info
             RegistryKey rkSettings = Registry.CurrentUser.OpenSubKey("Software\\Dormetro\\SecAttr");
+            if (rkSettings == null) return;
             string SQLServer = (string)rkSettings.GetValue("SQLServer", "");
             string Database = (string)rkSettings.GetValue("Database", "");
             string Instance = (string)rkSettings.GetValue("Instance", "DormetroSystems");
             string SQLUser = (string)rkSettings.GetValue("SQLUser", "sa");
-            string SQLPass = (string)rkSettings.GetValue("SQLPass", "<sql-password>");
+            string SQLPass = (string)rkSettings.GetValue("SQLPass", "");
             if(SQLUser=="")SQLUser = "sa";
-            if(SQLPass=="")SQLPass = "<sql-password>";
             cnnDB2.ConnectionString = "Data Source=" + SQLServer + @"\" + Instance +
                 ";Initial Catalog=" + Database + ";User ID=" + SQLUser + ";Password=" + SQLPass + ";";
             try
@@ -359,14 +359,14 @@ namespace SettingsManager
             SqlConnection cnnDB2 = new SqlConnection();
             // get sql login info
             RegistryKey rkSettings = Registry.CurrentUser.OpenSubKey("Software\\Dormetro\\SecAttr");
+            if (rkSettings == null) return;
             string SQLServer = (string)rkSettings.GetValue("SQLServer", "LocalHost");
             string Database = (string)rkSettings.GetValue("Database", "OfficeToolsPro");
             string Instance = (string)rkSettings.GetValue("Instance", "DormetroSystems");
             string SQLUser = (string)rkSettings.GetValue("SQLUser", "sa");
-            string SQLPass = (string)rkSettings.GetValue("SQLPass", "<sql-password>");
+            string SQLPass = (string)rkSettings.GetValue("SQLPass", "");
             if(Instance=="" || Instance==null)Instance = "DormetroSystems";
             if(SQLUser=="" || SQLUser==null)SQLUser = "sa";
-            if(SQLPass=="" || SQLPass==null)SQLPass = "<sql-password>";
             cnnDB2.ConnectionString = "Data Source=" + SQLServer + @"\" + Instance +
                 ";Initial Catalog=" + Database + ";User ID=" + SQLUser + ";Password=" + SQLPass + ";";
             try
