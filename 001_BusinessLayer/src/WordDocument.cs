@@ -100,9 +100,9 @@ namespace BusinessLayer
 
                 return path + FileName;
             }
-            catch (Exception ex)
+            catch (Exception)
             {
-                return ex.Message;
+                throw;
             }
         }
 
