@@ -601,7 +601,7 @@ Public Class Reminders
         Dim Instance As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Dormetro\SecAttr", "Instance", "DormetroSystems")
         Dim EmployeeID As Integer = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Dormetro\SecAttr", "EmployeeID", 0)
         Dim uid As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Dormetro\SecAttr", "SQLUser", "sa")
-        Dim pass As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Dormetro\SecAttr", "SQLPass", "YOUR_SQL_PASSWORD")
+        Dim pass As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Dormetro\SecAttr", "SQLPass", "")
         Return "Server=" & server & "\" & Instance & ";Initial Catalog=" & Database & ";User ID=" & uid & ";Password=" & pass & ";"
     End Function
 

@@ -42,12 +42,12 @@ namespace DataAccessLayer
             try
             {
                 RegistryKey passwordKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(@"Software\Dormetro\SecAttr");
-                String passwordVal = (String)passwordKey.GetValue("SQLPass", "<SQL_PASSWORD>");
+                String passwordVal = (String)passwordKey.GetValue("SQLPass", "");
                 return passwordVal;
             }
             catch (Exception ex)
             {
-                return "<SQL_PASSWORD>";
+                return "";
             } 
         }
 

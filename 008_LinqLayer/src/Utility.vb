@@ -165,7 +165,7 @@ Module Utility
 
         Security = String.Format("User ID={0};Password={1};", _
                                  regKey.GetValue("SQLUser", "sa"), _
-                                 regKey.GetValue("SQLPass", "<password>"))
+                                 regKey.GetValue("SQLPass", ""))
 
         ' The parts are joined with no separator because each part already ends in ";".
         Return String.Format("{0}{1}{2}", Server, Database, Security)
