@@ -60,12 +60,17 @@ public class EventManagerTests
     [Fact]
     public void FullSyncBothWaysCopiesNewAppointmentsOnce()
     {
-        NewOutlookAppointment("Outlook " + Tag, DateTime.Today.AddHours(9));
+        // The appointment names a firm that has no alternate contacts or family; the second row was never marked (completed is null).
+        int firmID = (int)Sql("INSERT INTO tblContacts (fldCompanyName) VALUES (@p0); SELECT CAST(SCOPE_IDENTITY() AS int)", "Firm " + Tag);
+        NewOutlookAppointment("Outlook " + Tag, DateTime.Today.AddHours(9), "Firm " + Tag);
         int scheduleID = NewScheduleRow("Office " + Tag, DateTime.Today.AddHours(14));
+        Sql("UPDATE tblSchedule SET fldScheduleCompleted = NULL WHERE fldScheduleID = @p0", NewScheduleRow("Unmarked " + Tag, DateTime.Today.AddHours(16)));
         Sync(Detail.Full, Direction.BothDirections);
         Sync(Detail.Full, Direction.BothDirections);
 
         Assert.Equal(1, Count("SELECT COUNT(*) FROM tblSchedule WHERE fldScheduleEmployeeID = @p0 AND fldDisplayAs = @p1", EmployeeID, "Outlook " + Tag));
+        Assert.Equal(firmID, Sql("SELECT fldScheduleContactID FROM tblSchedule WHERE fldScheduleEmployeeID = @p0 AND fldDisplayAs = @p1", EmployeeID, "Outlook " + Tag));
+        Assert.Single(Calendar(), a => a.Subject == "Unmarked " + Tag);
         Outlook.AppointmentItem copy = Calendar().Single(a => a.Subject == "Office " + Tag);
         Assert.Equal(scheduleID.ToString(), copy.BillingInformation);
         Assert.Equal(60, copy.Duration);
@@ -179,12 +184,13 @@ public class EventManagerTests
         new ScheduleManager().Sync();
     }
 
-    static void NewOutlookAppointment(string subject, DateTime start)
+    static void NewOutlookAppointment(string subject, DateTime start, string companies = null)
     {
         Outlook.AppointmentItem item = (Outlook.AppointmentItem)App.CreateItem(Outlook.OlItemType.olAppointmentItem);
         item.Start = start;
         item.Duration = 30;
         item.Subject = subject;
+        item.Companies = companies;
         item.Save();
     }
 
