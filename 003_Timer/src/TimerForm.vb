@@ -17,7 +17,6 @@ Public Class TimerForm
 
     Public APP_TITLE As String
     Private bolTimerOn As Boolean
-    'FB 2502
     Private bolTimeCardCreated As Boolean = False
     Private strDelimiter As String
     Private TotalTime As Single
@@ -168,7 +167,6 @@ Public Class TimerForm
             Return False
         End If
 
-        'FB 2354
         If DF.dbTimeCardRequireProject = True Then
             If cboProject.SelectedValue = 0 Then
                 MsgBox("You must specify a project.", MsgBoxStyle.Information, APP_TITLE)
@@ -203,10 +201,9 @@ Public Class TimerForm
 
         ' Hours as a decimal to two places: 1 h 45 min gives 1.75, and 20 min gives 0.33. "/" is
         ' floating division here.
-        Me.TotalTime = Math.Round(m_hours + (m_minutes / 60), 2)   'FB 3792
+        Me.TotalTime = Math.Round(m_hours + (m_minutes / 60), 2)
 
 
-        'FB 3203
         If Me.bolTimerOn = False Then
 
             ' A failed validation leaves the timer off, but the run counters below are still
@@ -423,8 +420,8 @@ Public Class TimerForm
             TotalsLabel.Visible = False
         End If
 
-        Me.lblHours.Text = PadWithZero(tc_hours) 'FB 3792
-        Me.lblMinutes.Text = PadWithZero(tc_minutes) 'FB 3792
+        Me.lblHours.Text = PadWithZero(tc_hours)
+        Me.lblMinutes.Text = PadWithZero(tc_minutes)
         Me.TotalsLabel.Text = PadWithZero(m_hours) & ":" & PadWithZero(m_minutes)
 
     End Sub
@@ -438,7 +435,6 @@ Public Class TimerForm
         Dim strText As String = "Office Tools Timer" & vbCrLf
         Dim strContact As String
 
-        'FB 3101
         If Me.bolTimerOn = False Then
             strText = strText & "Paused" & vbCrLf
             If cboContact.SelectedValue <> 0 Then
@@ -451,7 +447,7 @@ Public Class TimerForm
                 strContact = ""
             End If
         Else
-            'FB 4450 - check selected value instead of text
+            ' Checks the selected value instead of the text.
             If cboContact.SelectedValue <> 0 Then
                 If Len(cboContact.Text) > 25 Then
                     strContact = cboContact.Text.ToString().Substring(0, 25) & vbCrLf
@@ -665,7 +661,6 @@ Public Class TimerForm
     ''' </summary>
     Public Sub GetProjects()
 
-        'FB 2349
         Dim DF As New DataAccessLayer.DataFactory
         Dim ProjectManager As New BusinessLayer.ProjectManager
         Dim Project As BusinessLayer.Project
@@ -676,7 +671,6 @@ Public Class TimerForm
         Me.cboProject.AutoCompleteCustomSource.Clear()
 
         'Load the contact's projects.
-        'FB 2348
         If DF.dbGetTimeCardIncludesCompletedProjects = True Then
             ' A database setting decides whether completed projects are offered.
             ProjectManager.AddAll(CInt(cboContact.SelectedValue))
@@ -777,7 +771,6 @@ Public Class TimerForm
             bolCombined = False
 
             For Each NTTC In TimeCardList
-                'FB 3151
                 If TC.Client.clientID = NTTC.Client.clientID And TC.WorkCode.workCodeID = NTTC.WorkCode.workCodeID Then
                     dtEnd = TC.EndTime
                     dtStart = TC.StartTime
@@ -806,7 +799,6 @@ Public Class TimerForm
 
         For Each TC In TimeCardList
 
-            'FB 4275
             dtEnd = TC.EndTime
             DRTimerSpan = dtEnd.Subtract(TC.StartTime)
             ' Each posted span is taken off the running total so TotalsLabel shows only unposted
@@ -828,12 +820,12 @@ Public Class TimerForm
                 ' hours were merged into it, so it is posted as an hour total, which one start and
                 ' end could not carry. Example: 10:00 to 10:30 spans 0.50 h, and a merged 0.25 h
                 ' makes 0.75, so hours are posted.
-                If Not Math.Round(TC.TotalTime, 2) = Math.Round(DRTimerSpan.TotalHours, 2) Then 'FB 4591
+                If Not Math.Round(TC.TotalTime, 2) = Math.Round(DRTimerSpan.TotalHours, 2) Then
                     ' The time of day is stripped by a round trip through the short date string,
                     ' both ways in the current culture. A start at 14:20 gives that day at 00:00.
                     NewTC.Create(TC.Client, TC.WorkCode, TC.Notes, TC.TotalTime, Date.Parse(TC.StartTime.ToShortDateString), bolBilling)
                 Else
-                    If DF.dbTimeSheetShowStartEnd = True Then 'FB 4591
+                    If DF.dbTimeSheetShowStartEnd = True Then
                         NewTC.Create(TC.Client, TC.WorkCode, TC.Notes, TC.StartTime, TC.EndTime, Date.Parse(TC.StartTime.ToShortDateString), bolBilling)
                     Else
                         NewTC.Create(TC.Client, TC.WorkCode, TC.Notes, TC.TotalTime, Date.Parse(TC.StartTime.ToShortDateString), bolBilling)
@@ -847,10 +839,10 @@ Public Class TimerForm
                 Else
                     bolBilling = False
                 End If
-                If Not Math.Round(TC.TotalTime, 2) = Math.Round(DRTimerSpan.TotalHours, 2) Then 'FB 4591
+                If Not Math.Round(TC.TotalTime, 2) = Math.Round(DRTimerSpan.TotalHours, 2) Then
                     NewTC.Create(TC.Client, TC.Project, TC.WorkCode, TC.Notes, TC.TotalTime, Date.Parse(TC.StartTime.ToShortDateString), bolBilling)
                 Else
-                    If DF.dbTimeSheetShowStartEnd = True Then 'FB 4591
+                    If DF.dbTimeSheetShowStartEnd = True Then
                         NewTC.Create(TC.Client, TC.Project, TC.WorkCode, TC.Notes, TC.StartTime, TC.EndTime, Date.Parse(TC.StartTime.ToShortDateString), bolBilling)
                     Else
                         NewTC.Create(TC.Client, TC.Project, TC.WorkCode, TC.Notes, TC.TotalTime, Date.Parse(TC.StartTime.ToShortDateString), bolBilling)
@@ -887,7 +879,6 @@ Public Class TimerForm
             bolCombined = False
 
             For Each NTTC In TimerList
-                'FB 3151
                 If TC.Client.clientID = NTTC.Client.clientID And TC.WorkCode.workCodeID = NTTC.WorkCode.workCodeID Then
                     dtEnd = TC.EndTime
                     dtStart = TC.StartTime
@@ -916,7 +907,6 @@ Public Class TimerForm
 
         For Each TC In TimerList
 
-            'FB 4275
             dtEnd = TC.EndTime
             DRTimerSpan = dtEnd.Subtract(TC.StartTime)
             m_hours = m_hours - DRTimerSpan.Hours
@@ -930,10 +920,10 @@ Public Class TimerForm
                 Else
                     bolBilling = False
                 End If
-                If Not Math.Round(TC.TotalTime, 2) = Math.Round(DRTimerSpan.TotalHours, 2) Then 'FB 4591
+                If Not Math.Round(TC.TotalTime, 2) = Math.Round(DRTimerSpan.TotalHours, 2) Then
                     NewTC.Create(TC.Client, TC.WorkCode, TC.Notes, TC.TotalTime, Date.Parse(TC.StartTime.ToShortDateString), bolBilling)
                 Else
-                    If DF.dbTimeSheetShowStartEnd = True Then 'FB 4591
+                    If DF.dbTimeSheetShowStartEnd = True Then
                         NewTC.Create(TC.Client, TC.WorkCode, TC.Notes, TC.StartTime, TC.EndTime, Date.Parse(TC.StartTime.ToShortDateString), bolBilling)
                     Else
                         NewTC.Create(TC.Client, TC.WorkCode, TC.Notes, TC.TotalTime, Date.Parse(TC.StartTime.ToShortDateString), bolBilling)
@@ -947,10 +937,10 @@ Public Class TimerForm
                 Else
                     bolBilling = False
                 End If
-                If Not Math.Round(TC.TotalTime, 2) = Math.Round(DRTimerSpan.TotalHours, 2) Then 'FB 4591
+                If Not Math.Round(TC.TotalTime, 2) = Math.Round(DRTimerSpan.TotalHours, 2) Then
                     NewTC.Create(TC.Client, TC.Project, TC.WorkCode, TC.Notes, TC.TotalTime, Date.Parse(TC.StartTime.ToShortDateString), bolBilling)
                 Else
-                    If DF.dbTimeSheetShowStartEnd = True Then 'FB 4591
+                    If DF.dbTimeSheetShowStartEnd = True Then
                         NewTC.Create(TC.Client, TC.Project, TC.WorkCode, TC.Notes, TC.StartTime, TC.EndTime, Date.Parse(TC.StartTime.ToShortDateString), bolBilling)
                     Else
                         NewTC.Create(TC.Client, TC.Project, TC.WorkCode, TC.Notes, TC.TotalTime, Date.Parse(TC.StartTime.ToShortDateString), bolBilling)
@@ -1026,7 +1016,6 @@ Public Class TimerForm
         For Each TC In tcList
 
             'See if this time card should be billed.
-            'FB 4591
             Dim DRTimerSpan As TimeSpan
             Dim DTTimerSpan As TimeSpan
 
@@ -1035,7 +1024,6 @@ Public Class TimerForm
             m_minutes = m_minutes - DRTimerSpan.Minutes
             m_seconds = m_seconds - DRTimerSpan.Seconds
 
-            'FB 4591
             If TC.Project Is Nothing Then
                 If objBillingRate.getBillingRate(TC.Client, TC.WorkCode) > 0 Then
                     bolBilling = True
@@ -1089,7 +1077,6 @@ Public Class TimerForm
             bolExists = False
 
             For Each TC2 In sameTCList
-                'FB 3151
                 If TC.Client.clientID = TC2.Client.clientID And TC.WorkCode.workCodeID = TC2.WorkCode.workCodeID Then
                     bolExists = True
                     Exit For
@@ -1097,7 +1084,7 @@ Public Class TimerForm
 
             Next
 
-            If bolExists = False Then 'FB 2810
+            If bolExists = False Then
                 sameTCList.Add(TC)
             Else
                 Return True
@@ -1175,7 +1162,6 @@ Public Class TimerForm
         Dim DF As New DataAccessLayer.DataFactory
         Dim DRTimerSpan As TimeSpan
 
-        'FB 4591
         DRTimerSpan = T.EndTime.Subtract(T.StartTime)
         m_hours = m_hours - DRTimerSpan.Hours
         m_minutes = m_minutes - DRTimerSpan.Minutes
@@ -1244,7 +1230,7 @@ Public Class TimerForm
         DOCUMENT_EVENT = 13
         EXTENSION_EVENT = 14
         UNPROCESSED_EVENT = 15
-        ALERT_EVENT = 16 'FB 2453 
+        ALERT_EVENT = 16
         REVIEW_EVENT = 17
 
     End Enum
