@@ -489,8 +489,8 @@ Public Class TimerForm
     ''' </summary>
     Private Sub TimerCountLabel_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TimerCountLabel.MouseClick
         '----------------------------------------------------------
-        'Purpose: DEBUG code for displaying context menus on timer
-        'display. For usage in 1.0.1
+        'Purpose: Opens the timer collection popup (TimerCollection)
+        'that lists the recorded timers.
         '----------------------------------------------------------
         If CollectionForm Is Nothing Then
             CollectionForm = New TimerCollection(TimeCardList, Me)
@@ -1575,7 +1575,6 @@ Public Class TimerForm
             Case EventTypes.CALL_EVENT
                 GetEventSubject = dept.dbGetCallSubject(EventID)
             Case EventTypes.SCHD_EVENT
-                'Bug was here, subject and company name were the same and there wasnt a clean way to differentiate
                 If dept.dbGetScheduleSubject(EventID) <> dept.dbGetScheduleCompanyName(EventID) Then
                     ' The schedule subject is left out when it equals the company name.
                     GetEventSubject = dept.dbGetScheduleSubject(EventID)
