@@ -121,27 +121,27 @@ Partial Public Class ActivityManager
         For Each obj As tblCurrentEvent In q
             ' Because this is an ElseIf chain, each row is added at most once. Rows with a type id
             ' not listed here are always dropped, whatever flags are set.
-            If ToDo AndAlso obj.fldEventTypeID = 2 Then
+            If ToDo AndAlso obj.fldEventTypeID = EventTypes.ToDo Then
                 Activities.Add(obj)
-            ElseIf Calls AndAlso obj.fldEventTypeID = 1 Then
-                Activities.Add(obj)
-
-            ElseIf Schedule AndAlso obj.fldEventTypeID = 3 Then
+            ElseIf Calls AndAlso obj.fldEventTypeID = EventTypes.PhoneCall Then
                 Activities.Add(obj)
 
-            ElseIf Projects AndAlso obj.fldEventTypeID = 8 Then
+            ElseIf Schedule AndAlso obj.fldEventTypeID = EventTypes.Schedule Then
                 Activities.Add(obj)
 
-            ElseIf Assignments AndAlso obj.fldEventTypeID = 5 Then
+            ElseIf Projects AndAlso obj.fldEventTypeID = EventTypes.Project Then
                 Activities.Add(obj)
 
-            ElseIf Documents AndAlso obj.fldEventTypeID = 13 Then
+            ElseIf Assignments AndAlso obj.fldEventTypeID = EventTypes.Assignment Then
                 Activities.Add(obj)
 
-            ElseIf Email AndAlso obj.fldEventTypeID = 10 Then
+            ElseIf Documents AndAlso obj.fldEventTypeID = EventTypes.Document Then
                 Activities.Add(obj)
 
-            ElseIf Alerts AndAlso obj.fldEventTypeID = 16 Then
+            ElseIf Email AndAlso obj.fldEventTypeID = EventTypes.Email Then
+                Activities.Add(obj)
+
+            ElseIf Alerts AndAlso obj.fldEventTypeID = EventTypes.Alert Then
                 Activities.Add(obj)
 
             End If

@@ -300,49 +300,49 @@ Partial Public Class ActivityManager
             ' among these is never added. Continue For stops checking once a row is kept, so no
             ' row is added twice.
             If ToDo Then
-                If req.fldEventTypeID = 2 Then
+                If req.fldEventTypeID = EventTypes.ToDo Then
                     temp.Add(req)
                     Continue For
                 End If
             End If
             If Calls Then
-                If req.fldEventTypeID = 1 Then
+                If req.fldEventTypeID = EventTypes.PhoneCall Then
                     temp.Add(req)
                     Continue For
                 End If
             End If
             If Schedule Then
-                If req.fldEventTypeID = 3 Then
+                If req.fldEventTypeID = EventTypes.Schedule Then
                     temp.Add(req)
                     Continue For
                 End If
             End If
             If Projects Then
-                If req.fldEventTypeID = 8 Then
+                If req.fldEventTypeID = EventTypes.Project Then
                     temp.Add(req)
                     Continue For
                 End If
             End If
             If Assignments Then
-                If req.fldEventTypeID = 5 Then
+                If req.fldEventTypeID = EventTypes.Assignment Then
                     temp.Add(req)
                     Continue For
                 End If
             End If
             If Documents Then
-                If req.fldEventTypeID = 13 Then
+                If req.fldEventTypeID = EventTypes.Document Then
                     temp.Add(req)
                     Continue For
                 End If
             End If
             If Email Then
-                If req.fldEventTypeID = 10 Then
+                If req.fldEventTypeID = EventTypes.Email Then
                     temp.Add(req)
                     Continue For
                 End If
             End If
             If Alerts Then
-                If req.fldEventTypeID = 16 Then
+                If req.fldEventTypeID = EventTypes.Alert Then
                     temp.Add(req)
                     Continue For
                 End If

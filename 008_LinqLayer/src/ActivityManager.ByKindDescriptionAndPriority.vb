@@ -75,28 +75,28 @@ Partial Public Class ActivityManager
         ' is not one of the eight checked IDs are always dropped.
         Dim _Activities As New List(Of tblCurrentEvent)
         For Each c As tblCurrentEvent In activtyQ
-            If ToDo = True AndAlso c.fldEventTypeID = 2 Then
+            If ToDo = True AndAlso c.fldEventTypeID = EventTypes.ToDo Then
                 _Activities.Add(c)
             Else
-                If Calls = True AndAlso c.fldEventTypeID = 1 Then
+                If Calls = True AndAlso c.fldEventTypeID = EventTypes.PhoneCall Then
                     _Activities.Add(c)
                 Else
-                    If Schedule = True AndAlso c.fldEventTypeID = 3 Then
+                    If Schedule = True AndAlso c.fldEventTypeID = EventTypes.Schedule Then
                         _Activities.Add(c)
                     Else
-                        If Projects = True AndAlso c.fldEventTypeID = 8 Then
+                        If Projects = True AndAlso c.fldEventTypeID = EventTypes.Project Then
                             _Activities.Add(c)
                         Else
-                            If Assignments = True AndAlso c.fldEventTypeID = 5 Then
+                            If Assignments = True AndAlso c.fldEventTypeID = EventTypes.Assignment Then
                                 _Activities.Add(c)
                             Else
-                                If Documents = True AndAlso c.fldEventTypeID = 13 Then
+                                If Documents = True AndAlso c.fldEventTypeID = EventTypes.Document Then
                                     _Activities.Add(c)
                                 Else
-                                    If Email = True AndAlso c.fldEventTypeID = 10 Then
+                                    If Email = True AndAlso c.fldEventTypeID = EventTypes.Email Then
                                         _Activities.Add(c)
                                     Else
-                                        If Alerts = True AndAlso c.fldEventTypeID = 16 Then
+                                        If Alerts = True AndAlso c.fldEventTypeID = EventTypes.Alert Then
                                             _Activities.Add(c)
                                         End If
                                     End If
