@@ -88,18 +88,18 @@ namespace Schedulizer {
 			Microsoft.Office.Interop.Outlook.Application application = new Microsoft.Office.Interop.Outlook.Application();
 			Microsoft.Office.Interop.Outlook.MAPIFolder defaultFolder = application.GetNamespace("MAPI").GetDefaultFolder(OlDefaultFolders.olFolderCalendar);
 			Appointment item;
-			int num = 0;
+			int itemCount = 0;
 			try
 			{
-				foreach (object obj2 in defaultFolder.Items)
+				foreach (object folderItem in defaultFolder.Items)
 				{
 					try
 					{
-						AppointmentItem appt = (AppointmentItem)obj2;
-						num++;
-						if (num == 50)
+						AppointmentItem appt = (AppointmentItem)folderItem;
+						itemCount++;
+						if (itemCount == 50)
 						{
-							num = 0;
+							itemCount = 0;
 							GC.Collect();
 						}
 						item = new Appointment();
@@ -107,14 +107,14 @@ namespace Schedulizer {
 						item.Duration = appt.Duration;
 						item.End = appt.End;
 						item.Notes = (string)nz(appt.Body, "");
-						string str = (string)nz(appt.Subject, "");
-						if (str.Contains("~"))
+						string subject = (string)nz(appt.Subject, "");
+						if (subject.Contains("~"))
 						{
-							item.Subject = str.Split("~".ToCharArray())[1];
+							item.Subject = subject.Split("~".ToCharArray())[1];
 						}
 						else
 						{
-							item.Subject = str;
+							item.Subject = subject;
 						}
 						item.ContactID = this.GetContactID(appt);
 						item.EntryID = appt.EntryID;
@@ -126,7 +126,7 @@ namespace Schedulizer {
 						{
 							item.ScheduleID = 0;
 						}
-						item.ReminderDateTime = appt.Start.AddMinutes((double)(-1 * appt.ReminderMinutesBeforeStart));
+						item.ReminderDateTime = appt.Start.AddMinutes(-1 * appt.ReminderMinutesBeforeStart);
 						OutlookApp app2 = new OutlookApp();
 						if (app2.Version == 12)
 						{
@@ -185,32 +185,32 @@ namespace Schedulizer {
 					{
 						Appointment item = new Appointment();
 						DateTime begin = (DateTime)reader["fldScheduleBegin"];
-						DateTime time = (DateTime)reader["fldScheduleBeginTime"];
+						DateTime beginTime = (DateTime)reader["fldScheduleBeginTime"];
 						item.Begin = begin;
 						item.ScheduleID = (int)reader["fldScheduleID"];
-						int num = (int)nz(reader["fldScheduleDurationHr"], 0);
-						int num2 = (int)nz(reader["fldScheduleDurationMin"], 0);
-						item.Duration = ((num * 60) + num2);
+						int durationHours = (int)nz(reader["fldScheduleDurationHr"], 0);
+						int durationMinutes = (int)nz(reader["fldScheduleDurationMin"], 0);
+						item.Duration = ((durationHours * 60) + durationMinutes);
 						DateTime end = (DateTime)reader["fldScheduleEnd"];
-						DateTime time3 = (DateTime)reader["fldScheduleEndTime"];
+						DateTime endTime = (DateTime)reader["fldScheduleEndTime"];
 						item.End = end;
 						item.Notes = (string)nz(reader["fldScheduleNotes"], "");
 						item.EntryID = (string)nz(reader["EntryID"], "");
-						string text = this.GetCompanyName((int)reader["fldScheduleContactID"]);
-						if (text == string.Empty)
+						string companyName = this.GetCompanyName((int)reader["fldScheduleContactID"]);
+						if (companyName == string.Empty)
 						{
 							item.Subject = (string)nz(reader["fldDisplayAs"], "");
 						}
 						else
 						{
-							string text2 = (string)nz(reader["fldDisplayAs"], "");
-							if (text != ((string)nz(reader["fldDisplayAs"], "")))
+							string displayAs = (string)nz(reader["fldDisplayAs"], "");
+							if (companyName != ((string)nz(reader["fldDisplayAs"], "")))
 							{
-								item.Subject = text + " ~ " + text2.Trim();
+								item.Subject = companyName + " ~ " + displayAs.Trim();
 							}
 							else
 							{
-								item.Subject = text2.Trim();
+								item.Subject = displayAs.Trim();
 							}
 						}
 						item.ContactID = (int)reader["fldScheduleContactID"];
@@ -248,16 +248,16 @@ namespace Schedulizer {
 			Microsoft.Office.Interop.Outlook.MAPIFolder defaultFolder = application.GetNamespace("MAPI").GetDefaultFolder(OlDefaultFolders.olFolderCalendar);
 			Schedulizer.Appointment appointment;
 			SqlDataReader reader;
-			int num = 0;
-			foreach (object obj2 in defaultFolder.Items)
+			int itemCount = 0;
+			foreach (object folderItem in defaultFolder.Items)
 			{
 				try
 				{
-					AppointmentItem appt = (AppointmentItem)obj2;
-					num++;
-					if (num == 50)
+					AppointmentItem appt = (AppointmentItem)folderItem;
+					itemCount++;
+					if (itemCount == 50)
 					{
-						num = 0;
+						itemCount = 0;
 						GC.Collect();
 					}
 					DataAccessLayer.databaseManager manager = new DataAccessLayer.databaseManager();
@@ -270,18 +270,18 @@ namespace Schedulizer {
 						appointment.Duration = appt.Duration;
 						appointment.End = appt.End;
 						appointment.Notes = appt.Body;
-						string str = (string)nz(appt.Subject, "");
-						if (str.Contains("~"))
+						string subject = (string)nz(appt.Subject, "");
+						if (subject.Contains("~"))
 						{
-							appointment.Subject = str.Split("~".ToCharArray())[1];
+							appointment.Subject = subject.Split("~".ToCharArray())[1];
 						}
 						else
 						{
-							appointment.Subject = str;
+							appointment.Subject = subject;
 						}
 						appointment.ContactID = this.GetContactID(appt);
 						appointment.EntryID = appt.EntryID;
-						appointment.ReminderDateTime = appt.Start.AddMinutes((double)(-1 * appt.ReminderMinutesBeforeStart));
+						appointment.ReminderDateTime = appt.Start.AddMinutes(-1 * appt.ReminderMinutesBeforeStart);
 						OutlookApp app2 = new OutlookApp();
 						if (app2.Version == 12)
 						{
@@ -311,7 +311,7 @@ namespace Schedulizer {
 						appointment.Subject = appt.Subject;
 						appointment.ContactID = this.GetContactID(appt);
 						appointment.EntryID = appt.EntryID;
-						appointment.ReminderDateTime = appt.Start.AddMinutes((double)(-1 * appt.ReminderMinutesBeforeStart));
+						appointment.ReminderDateTime = appt.Start.AddMinutes(-1 * appt.ReminderMinutesBeforeStart);
 						OutlookApp app = new OutlookApp();
 						if (app.Version == 12)
 						{
@@ -381,31 +381,31 @@ namespace Schedulizer {
 						}
 						Appointment item = new Appointment();
 						DateTime begin = (DateTime)reader["fldScheduleBegin"];
-						DateTime time = (DateTime)reader["fldScheduleBeginTime"];
+						DateTime beginTime = (DateTime)reader["fldScheduleBeginTime"];
 						item.Begin = begin;
 						item.ScheduleID = (int)reader["fldScheduleID"];
-						int num = (int)nz(reader["fldScheduleDurationHr"], 0);
-						int num2 = (int)nz(reader["fldScheduleDurationMin"], 0);
-						item.Duration = ((num * 60) + num2);
+						int durationHours = (int)nz(reader["fldScheduleDurationHr"], 0);
+						int durationMinutes = (int)nz(reader["fldScheduleDurationMin"], 0);
+						item.Duration = ((durationHours * 60) + durationMinutes);
 						DateTime end = (DateTime)reader["fldScheduleEnd"];
-						DateTime time3 = (DateTime)reader["fldScheduleEndTime"];
+						DateTime endTime = (DateTime)reader["fldScheduleEndTime"];
 						item.End = end;
 						item.Notes = (string)nz(reader["fldScheduleNotes"], "");
-						string text = this.GetCompanyName((int)reader["fldScheduleContactID"]);
-						if (text == string.Empty)
+						string companyName = this.GetCompanyName((int)reader["fldScheduleContactID"]);
+						if (companyName == string.Empty)
 						{
 							item.Subject = (string)nz(reader["fldDisplayAs"], "");
 						}
 						else
 						{
-							string text2 = (string)nz(reader["fldDisplayAs"], "");
-							if (text != ((string)nz(reader["fldDisplayAs"], "")))
+							string displayAs = (string)nz(reader["fldDisplayAs"], "");
+							if (companyName != ((string)nz(reader["fldDisplayAs"], "")))
 							{
-								item.Subject = text + " ~ " + text2.Trim();
+								item.Subject = companyName + " ~ " + displayAs.Trim();
 							}
 							else
 							{
-								item.Subject = text2.Trim();
+								item.Subject = displayAs.Trim();
 							}
 						}
 						item.ContactID = (int)reader["fldScheduleContactID"];
@@ -449,22 +449,22 @@ namespace Schedulizer {
 				if (reader.HasRows)
 				{
 					reader.Read();
-					int num = (int)reader["fldContactID"];
+					int contactID = (int)reader["fldContactID"];
 					reader.Close();
 					manager.Disconnect();
 					manager = null;
-					return num;
+					return contactID;
 				}
 				reader.Close();
 				reader = manager.GetDataSet("SELECT fldContactID FROM tblContacts WHERE fldCompanyName = '(Unspecified)'");
 				if (reader.HasRows)
 				{
 					reader.Read();
-					int num2 = (int)reader["fldContactID"];
+					int contactID = (int)reader["fldContactID"];
 					reader.Close();
 					manager.Disconnect();
 					manager = null;
-					return num2;
+					return contactID;
 				}
 				manager.Disconnect();
 				manager = null;
@@ -474,22 +474,22 @@ namespace Schedulizer {
 			if (reader.HasRows)
 			{
 				reader.Read();
-				int num3 = (int)reader["fldContactID"];
+				int contactID = (int)reader["fldContactID"];
 				reader.Close();
 				manager.Disconnect();
 				manager = null;
-				return num3;
+				return contactID;
 			}
 			reader.Close();
 			reader = manager.GetDataSet("SELECT fldContactID FROM tblContacts WHERE fldCompanyName = '(Unspecified)'");
 			if (reader.HasRows)
 			{
 				reader.Read();
-				int num4 = (int)reader["fldContactID"];
+				int contactID = (int)reader["fldContactID"];
 				reader.Close();
 				manager.Disconnect();
 				manager = null;
-				return num4;
+				return contactID;
 			}
 			manager.Disconnect();
 			manager = null;
@@ -502,17 +502,17 @@ namespace Schedulizer {
 			{
 				DataAccessLayer.databaseManager manager = new DataAccessLayer.databaseManager();
 				string sqlText = "SELECT fldCompanyName FROM tblContacts WHERE fldContactID = " + ContactID.ToString();
-				string str2 = string.Empty;
-				SqlDataReader dataSet = manager.GetDataSet(sqlText);
-				if (dataSet.HasRows)
+				string companyName = string.Empty;
+				SqlDataReader reader = manager.GetDataSet(sqlText);
+				if (reader.HasRows)
 				{
-					dataSet.Read();
-					str2 = (string)dataSet["fldCompanyName"];
+					reader.Read();
+					companyName = (string)reader["fldCompanyName"];
 				}
-				dataSet.Close();
+				reader.Close();
 				manager.Disconnect();
 				manager = null;
-				return str2;
+				return companyName;
 			}
 			catch (Exception)
 			{
@@ -531,16 +531,16 @@ namespace Schedulizer {
 			{
 				return this.GetContactID(appt.Companies);
 			}
-			string str;
+			string company;
 			if (appt.Companies.Split(",".ToCharArray()).Length == 0)
 			{
-				str = "(Unspecified)";
+				company = "(Unspecified)";
 			}
 			else
 			{
-				str = (string)appt.Companies.Split(",".ToCharArray()).GetValue(0);
+				company = (string)appt.Companies.Split(",".ToCharArray()).GetValue(0);
 			}
-			return this.GetContactID(str);
+			return this.GetContactID(company);
 		}
 
 		private object nz(object value, object retval)
