@@ -118,10 +118,10 @@ namespace Schedulizer
         {
             _EmailList.Clear();
             Microsoft.Office.Interop.Outlook.NameSpace io_NameSpace = olApp.GetNamespace("MAPI");
-            MAPIFolder inboxFolder = io_NameSpace.GetDefaultFolder(OlDefaultFolders.olFolderSentMail);
+            MAPIFolder sentFolder = io_NameSpace.GetDefaultFolder(OlDefaultFolders.olFolderSentMail);
 
             int count = 0;
-            foreach (MailItem email in inboxFolder.Items)
+            foreach (MailItem email in sentFolder.Items)
             {
                 try
                 {
@@ -164,7 +164,7 @@ namespace Schedulizer
         public Email GetSentItem(MailItem email)
         {
             Microsoft.Office.Interop.Outlook.NameSpace io_NameSpace = olApp.GetNamespace("MAPI");
-            MAPIFolder inboxFolder = io_NameSpace.GetDefaultFolder(OlDefaultFolders.olFolderSentMail);
+            MAPIFolder sentFolder = io_NameSpace.GetDefaultFolder(OlDefaultFolders.olFolderSentMail);
             Email eml = new Email();
             eml.Notes = email.Subject;
             eml.DocDate = email.SentOn;
@@ -345,10 +345,10 @@ namespace Schedulizer
                 return null;
             }
             databaseManager dal = new databaseManager();
-            var _tempSqlDataReader = dal.GetDataSet("SELECT * FROM tblContacts WHERE fldEmailAddress Like '%" + EmailAddress.Replace("'", "''") + "%'");
-            if (_tempSqlDataReader.HasRows)
+            var reader = dal.GetDataSet("SELECT * FROM tblContacts WHERE fldEmailAddress Like '%" + EmailAddress.Replace("'", "''") + "%'");
+            if (reader.HasRows)
             {
-                return _tempSqlDataReader;
+                return reader;
             }
             else
                 return null;

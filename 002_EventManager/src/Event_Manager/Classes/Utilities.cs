@@ -64,29 +64,29 @@ namespace Event_Manager.Classes
             RegistryKey UninstallKey = Registry.LocalMachine.OpenSubKey(@"Software\Microsoft\Windows\CurrentVersion\Uninstall");
             string[] SubKeys = UninstallKey.GetSubKeyNames();
             RegistryKey SubKey;
-            string dislayName;
+            string displayName;
             foreach (string SubKeyName in SubKeys)
             {
                 
                 SubKey = UninstallKey.OpenSubKey(SubKeyName);
                 if (SubKey.ValueCount > 0)
                 {
-                    dislayName = (string)SubKey.GetValue(@"DisplayName");
-                    if (dislayName != null)
+                    displayName = (string)SubKey.GetValue(@"DisplayName");
+                    if (displayName != null)
                     {
-                        if (dislayName.Contains("SupportSoft"))
+                        if (displayName.Contains("SupportSoft"))
                         {
                             _SupportSoft = true;
                         }
-                        else if (dislayName.Contains("Office 2003 Service Pack 3"))
+                        else if (displayName.Contains("Office 2003 Service Pack 3"))
                         {
                             _OfficeSP3 = true;
                         }
-                        else if (dislayName.Contains("Hotfix for Office 2003"))
+                        else if (displayName.Contains("Hotfix for Office 2003"))
                         {
                             _OfficeHotfix = true;
                         }
-                        else if (dislayName.Contains("Access 2003 Runtime"))
+                        else if (displayName.Contains("Access 2003 Runtime"))
                         {
                             _AccessRuntime = true;
                         }
