@@ -247,13 +247,13 @@ namespace SettingsManager
             _SaveNewEmails = s.GetValue("OutlookSettings", "SaveNewEmailsToDocumentManagement", false);
             _AddNewEmailsToActivityList = s.GetValue("OutlookSettings", "AddNewEmailsToActivityList", false);
             _RemindersDelay = s.GetValue("EventManagerSettings", "CheckRemindersDelay", 30);
-            _ContactDetail = (SyncDetail)s.GetValue("OutlookSettings", "ContactSyncDetail", 0);
-            _TaskDetail = (SyncDetail)s.GetValue("OutlookSettings", "TaskSyncDetail", 0);
-            _ScheduleDetail = (SyncDetail)s.GetValue("OutlookSettings", "ScheduleSyncDetail", 0);
+            _ContactDetail = (SyncDetail)s.GetValue("OutlookSettings", "ContactSyncDetail", (int)SyncDetail.Simple);
+            _TaskDetail = (SyncDetail)s.GetValue("OutlookSettings", "TaskSyncDetail", (int)SyncDetail.Simple);
+            _ScheduleDetail = (SyncDetail)s.GetValue("OutlookSettings", "ScheduleSyncDetail", (int)SyncDetail.Simple);
             _ContactAcctMgr = s.GetValue("OutlookSettings", "ContactAccountManager", false);
             _TaskCompleted = s.GetValue("OutlookSettings", "TaskIncludeCompleted", false);
             _ScheduleCompleted = s.GetValue("OutlookSettings", "ScheduleIncludeCompleted", false);
-            _OutlookDirection = (SyncDirection)s.GetValue("OutlookSettings", "OutlookSyncDirection", 2);
+            _OutlookDirection = (SyncDirection)s.GetValue("OutlookSettings", "OutlookSyncDirection", (int)SyncDirection.BothDirections);
             _ContactCategory = s.GetValue("OutlookSettings", "ContactCategory", "");
             _ScheduleCategory = s.GetValue("OutlookSettings", "ScheduleCategory", "");
             _TaskCategory = s.GetValue("OutlookSettings", "TaskCategory", "");
