@@ -124,7 +124,7 @@ namespace System_Utilities
         private float GetCurrentVersion()
         {	
 		    RegistryKey Rkey = Registry.CurrentUser.OpenSubKey(@"Software\Dormetro\SecAttr");
-		    float Rvalue = (float)(float.Parse((string)Rkey.GetValue("Version")));
+		    float Rvalue = float.Parse((string)Rkey.GetValue("Version"));
 		    Rkey.Close();
 		    return Rvalue;
         }
