@@ -49,7 +49,7 @@ Public Class InvoiceManager
     Public Sub New(ByVal ContactID As Integer, ByVal Paid As Boolean)
         db = New OfficeToolsDataContext(GetSQLConnectionString)
         ' Status IDs above 3 are Partial_Paid, Paid_In_Full and Written_Off in InvoiceStatus.
-        Dim qInvoices = From x In db.tblInvoices Where x.fldInvoiceContactID = ContactID And x.fldInvoiceStatusID > 3
+        Dim qInvoices = From x In db.tblInvoices Where x.fldInvoiceContactID = ContactID And x.fldInvoiceStatusID > CInt(InvoiceStatus.Final)
         For Each table In qInvoices
             Dim Inv As New Invoice(table)
             Add(Inv)
@@ -67,7 +67,7 @@ Public Class InvoiceManager
     End Sub
     Public Sub New(ByVal ContactID As Integer, ByVal StartDate As Date, ByVal EndDate As Date, ByVal Paid As Boolean)
         db = New OfficeToolsDataContext(GetSQLConnectionString)
-        Dim qInvoices = From x In db.tblInvoices Where x.fldInvoiceContactID = ContactID And x.fldInvoiceDate >= StartDate And x.fldInvoiceDate <= EndDate And x.fldInvoiceStatusID > 3
+        Dim qInvoices = From x In db.tblInvoices Where x.fldInvoiceContactID = ContactID And x.fldInvoiceDate >= StartDate And x.fldInvoiceDate <= EndDate And x.fldInvoiceStatusID > CInt(InvoiceStatus.Final)
         For Each table In qInvoices
             Dim Inv As New Invoice(table)
             Add(Inv)
