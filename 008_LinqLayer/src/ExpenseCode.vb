@@ -69,7 +69,7 @@ Public Class ExpenseCode
             Return nz(_ExpenseCodeTable.fldTCExpenseCodeCostPerUnit, 0)
         End Get
         Set(ByVal value As Decimal)
-            _ExpenseCodeTable.fldTCExpenseCodeCostPerUnit = CDec(value)
+            _ExpenseCodeTable.fldTCExpenseCodeCostPerUnit = value
         End Set
     End Property
 
@@ -78,7 +78,7 @@ Public Class ExpenseCode
             Return nz(_ExpenseCodeTable.fldCurrent, 0)
         End Get
         Set(ByVal value As Boolean)
-            _ExpenseCodeTable.fldCurrent = CBool(value)
+            _ExpenseCodeTable.fldCurrent = value
         End Set
     End Property
 

@@ -410,7 +410,7 @@ Public Class Schedule
             Return nz(ScheduleTable.UniqueID, 0)
         End Get
         Set(ByVal Value As Integer)
-            ScheduleTable.UniqueID = CInt(Value)
+            ScheduleTable.UniqueID = Value
             HasChanged = True
         End Set
     End Property
@@ -420,7 +420,7 @@ Public Class Schedule
             Return nz(ScheduleTable.fldActualHours, 0)
         End Get
         Set(ByVal Value As Double)
-            ScheduleTable.fldActualHours = CDbl(Value)
+            ScheduleTable.fldActualHours = Value
             HasChanged = True
         End Set
     End Property
@@ -430,7 +430,7 @@ Public Class Schedule
             Return nz(ScheduleTable.fldBudgetHours, 0)
         End Get
         Set(ByVal Value As Double)
-            ScheduleTable.fldBudgetHours = CDbl(Value)
+            ScheduleTable.fldBudgetHours = Value
             HasChanged = True
         End Set
     End Property
@@ -440,7 +440,7 @@ Public Class Schedule
             Return nz(ScheduleTable.fldActualMin, 0)
         End Get
         Set(ByVal Value As Double)
-            ScheduleTable.fldActualMin = CDbl(Value)
+            ScheduleTable.fldActualMin = Value
             HasChanged = True
         End Set
     End Property
@@ -720,7 +720,7 @@ Public Class Schedule
             Return nz(ScheduleTable.fldScheduleRepeatID, 0)
         End Get
         Set(ByVal Value As Integer)
-            ScheduleTable.fldScheduleRepeatID = CInt(Value)
+            ScheduleTable.fldScheduleRepeatID = Value
             HasChanged = True
         End Set
     End Property
@@ -730,7 +730,7 @@ Public Class Schedule
             Return nz(ScheduleTable.fldSelector, 0)
         End Get
         Set(ByVal Value As Integer)
-            ScheduleTable.fldSelector = CInt(Value)
+            ScheduleTable.fldSelector = Value
             HasChanged = True
         End Set
     End Property
@@ -740,7 +740,7 @@ Public Class Schedule
             Return nz(ScheduleTable.fldErrorDescription, "")
         End Get
         Set(ByVal Value As String)
-            ScheduleTable.fldErrorDescription = CStr(Value)
+            ScheduleTable.fldErrorDescription = Value
             HasChanged = True
         End Set
     End Property
@@ -821,7 +821,7 @@ Public Class Schedule
             Return nz(ScheduleTable.fldAudit, "")
         End Get
         Set(ByVal Value As String)
-            ScheduleTable.fldAudit = CStr(Value)
+            ScheduleTable.fldAudit = Value
             HasChanged = True
         End Set
     End Property
@@ -831,7 +831,7 @@ Public Class Schedule
             Return nz(ScheduleTable.fldSendEmailReminder, False)
         End Get
         Set(ByVal Value As Boolean)
-            ScheduleTable.fldSendEmailReminder = CBool(Value)
+            ScheduleTable.fldSendEmailReminder = Value
             HasChanged = True
         End Set
     End Property
@@ -841,7 +841,7 @@ Public Class Schedule
             Return nz(ScheduleTable.fldSchedulePopupValue, 0)
         End Get
         Set(ByVal Value As Integer)
-            ScheduleTable.fldSchedulePopupValue = CInt(Value)
+            ScheduleTable.fldSchedulePopupValue = Value
             HasChanged = True
         End Set
     End Property
@@ -851,7 +851,7 @@ Public Class Schedule
             Return nz(ScheduleTable.fldSchedulePopupUnit, 0)
         End Get
         Set(ByVal Value As Integer)
-            ScheduleTable.fldSchedulePopupUnit = CInt(Value)
+            ScheduleTable.fldSchedulePopupUnit = Value
             HasChanged = True
         End Set
     End Property
@@ -861,7 +861,7 @@ Public Class Schedule
             Return nz(ScheduleTable.fldOutlookEntryID, "")
         End Get
         Set(ByVal Value As String)
-            ScheduleTable.fldOutlookEntryID = CStr(Value)
+            ScheduleTable.fldOutlookEntryID = Value
             HasChanged = True
         End Set
     End Property
@@ -871,7 +871,7 @@ Public Class Schedule
             Return nz(ScheduleTable.fldPriority, 0)
         End Get
         Set(ByVal Value As Integer)
-            ScheduleTable.fldPriority = CInt(Value)
+            ScheduleTable.fldPriority = Value
             HasChanged = True
         End Set
     End Property
