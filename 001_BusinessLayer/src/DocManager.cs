@@ -13,9 +13,9 @@ namespace BusinessLayer
 {
     public class DocManager : CollectionBase
     {
-        private Excel.Application eo;
-        private Word.Application wo;
-        private Outlook.Application oo;
+        private Excel.Application excelApp;
+        private Word.Application wordApp;
+        private Outlook.Application outlookApp;
 
         public DocManager(object DocObject)
         {
@@ -23,8 +23,8 @@ namespace BusinessLayer
             {
                 try
                 {
-                    oo = (Outlook.Application)DocObject;
-                    Outlook.Selection sel = oo.ActiveExplorer().Selection;
+                    outlookApp = (Outlook.Application)DocObject;
+                    Outlook.Selection sel = outlookApp.ActiveExplorer().Selection;
                     if (sel.Count > 0)
                     {
                         object item = sel[1];
@@ -42,13 +42,13 @@ namespace BusinessLayer
             }
             else if (DocObject is Microsoft.Office.Interop.Excel.Application)
             {
-                eo = (Excel.Application)DocObject;
-                AddExcelDoc(eo, eo.ActiveWorkbook.Name);
+                excelApp = (Excel.Application)DocObject;
+                AddExcelDoc(excelApp, excelApp.ActiveWorkbook.Name);
             }
             else if (DocObject is Microsoft.Office.Interop.Word.Application)
             {
-                wo = (Word.Application)DocObject;
-                AddWordDoc(wo, wo.ActiveDocument.Name);
+                wordApp = (Word.Application)DocObject;
+                AddWordDoc(wordApp, wordApp.ActiveDocument.Name);
 
             }
 

@@ -163,12 +163,12 @@ namespace BusinessLayer
                     case 1: //weekly
                         return convertedDate;
                     case 2: //biweekly
-                        int Temp = Math.Abs(WeekOfYear(convertedDate) - WeekOfYear(DateTime.Parse(dr["fldpayrollenddate"].ToString())));
-                        if (Temp % 2 == 1) return convertedDate.AddDays(7);
+                        int periodsApart = Math.Abs(WeekOfYear(convertedDate) - WeekOfYear(DateTime.Parse(dr["fldpayrollenddate"].ToString())));
+                        if (periodsApart % 2 == 1) return convertedDate.AddDays(7);
                         else return convertedDate;
                     case 3: //monthly
-                        Temp = TimeCardDate.Month - DateTime.Parse(dr["fldpayrollenddate"].ToString()).Month;
-                        if (DateTime.Parse(dr["fldPayRollEndDate"].ToString()).Day >= TimeCardDate.Day) return DateTime.Parse(dr["fldPayRollEndDate"].ToString()).AddMonths(Temp);
+                        periodsApart = TimeCardDate.Month - DateTime.Parse(dr["fldpayrollenddate"].ToString()).Month;
+                        if (DateTime.Parse(dr["fldPayRollEndDate"].ToString()).Day >= TimeCardDate.Day) return DateTime.Parse(dr["fldPayRollEndDate"].ToString()).AddMonths(periodsApart);
                         else return DateTime.Parse(dr["fldPayRollEndDate"].ToString());
                     case 4:  //semi monthly
                         DateTime nextMonthPPE = new DateTime(TimeCardDate.AddMonths(1).Year, TimeCardDate.AddMonths(1).Month, int.Parse(dr["fldPeriod1stBegin"].ToString()));
