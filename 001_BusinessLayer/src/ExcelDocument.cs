@@ -77,7 +77,7 @@ namespace BusinessLayer
                     ExcelApp.ActiveWorkbook.SaveAs(saveFilePath, Excel.XlFileFormat.xlOpenXMLWorkbook, oMissing, oMissing,
                         oMissing, oMissing, Excel.XlSaveAsAccessMode.xlNoChange, oMissing, oMissing, oMissing, oMissing, culture);
                 }
-                df.dbCreateDocumentRecord(client.clientID, FileName + "#" + getFileSavePath() + "#", DocNote, project.projectID, "Microsoft Excel Worksheet", DateTime.Today, DateTime.Today, subfolder.subFolderID, FileName, ".xls", getFileSavePath().Substring(0, getFileSavePath().LastIndexOf('\\')).ToString(), year.YearValue);
+                df.dbCreateDocumentRecord(client.clientID, FileName + "#" + getFileSavePath() + "#", DocNote, project.projectID, "Microsoft Excel Worksheet", DateTime.Today, DateTime.Today, subfolder.subFolderID, FileName, ".xls", getFileSavePath().Substring(0, getFileSavePath().LastIndexOf('\\')), year.YearValue);
             }
             catch (Exception e)
             {

@@ -16,7 +16,7 @@ namespace BusinessLayer
             if (Second != "" && Second != null)
             {
                 if (First != "" && First != null) return First + Delimiter + Second;
-                else return Second.ToString();
+                else return Second;
             }
             else
             {
@@ -65,7 +65,7 @@ namespace BusinessLayer
         {
             try
             {
-                int i = int.Parse(value);
+                int.Parse(value);
                 return true;
             }
             catch
