@@ -874,8 +874,8 @@ namespace DataAccessLayer
             if (dbtFlatRates.Rows.Count > 0)
             {
                 //now if we have rates continue
-                var WorkCodeID1 = dbtFlatRates.Rows[0]["fldWorkCodeIDs"].ToString();
-                string[] split = WorkCodeID1.Split(',');
+                var flatRateWorkCodeIDs = dbtFlatRates.Rows[0]["fldWorkCodeIDs"].ToString();
+                string[] split = flatRateWorkCodeIDs.Split(',');
                 foreach (string value in split)
                 {
                     if (value == WorkCodeID.ToString())
@@ -959,8 +959,8 @@ namespace DataAccessLayer
             if (dbtFlatRates.Rows.Count > 0)
             {
                 //now if we have rates continue
-                var WorkCodeID1 = dbtFlatRates.Rows[0]["fldWorkCodeIDs"].ToString();
-                string[] split = WorkCodeID1.Split(',');
+                var flatRateWorkCodeIDs = dbtFlatRates.Rows[0]["fldWorkCodeIDs"].ToString();
+                string[] split = flatRateWorkCodeIDs.Split(',');
                 foreach (string value in split)
                 {
                     if (value == WorkCodeID.ToString())
@@ -1024,32 +1024,32 @@ namespace DataAccessLayer
             string strSQL2 =
                 "VALUES ( @DocDate, @StaffID, @CompID, @DocPath, @DocNote, @FileType, @AccessedDate, @ModifyDate, @FileName, @FileExt, @ScanPath ";
 
-            int intEndLoop = 0;
+            int optionalParamCount = 0;
             int intCount = 0;
             if (ProjectID != 0)
             {
                 strSQL = strSQL + ", fldDocumentProjectID ";
                 strSQL2 = strSQL2 + ", @ProjectID ";
-                intEndLoop = intEndLoop + 1;
+                optionalParamCount = optionalParamCount + 1;
             }
             if (SubFolder != 0)
             {
                 strSQL = strSQL + ", fldDocumentFileTypeID ";
                 strSQL2 = strSQL2 + ", @SubFolder ";
-                intEndLoop = intEndLoop + 1;
+                optionalParamCount = optionalParamCount + 1;
             }
             if (Year != 0)
             {
                 strSQL = strSQL + ", fldDocumentYear ";
                 strSQL2 = strSQL2 + ", @Year ";
-                intEndLoop = intEndLoop + 1;
+                optionalParamCount = optionalParamCount + 1;
             }
             strSQL = strSQL + ") ";
             strSQL2 = strSQL2 + ") ";
             String strSQLNEW = strSQL + strSQL2;
             Open();
             intCount = 10;
-            CreateParameters(intCount + intEndLoop + 1);
+            CreateParameters(intCount + optionalParamCount + 1);
             AddParameters(0, "@DocDate", SqlDbType.DateTime, DateTime.Today);
             AddParameters(1, "@StaffID", SqlDbType.Int, EmployeeID);
             AddParameters(2, "@CompID", SqlDbType.Int, CompanyID);
@@ -1614,14 +1614,14 @@ namespace DataAccessLayer
             return (string)ExecuteScalar(strSQL, CommandType.Text);
         }
 
-        public string dbGetIPFromEmployeeID(int lngEmployeeID)
+        public string dbGetIPFromEmployeeID(int intEmployeeID)
         {
             string strSQL =
             "SELECT fldIPAddress FROM tblEmployees WHERE fldEmployeeID = @EmployeeID";
 
             Open();
             CreateParameters(1);
-            AddParameters(0, "@EmployeeID", SqlDbType.Int, lngEmployeeID);
+            AddParameters(0, "@EmployeeID", SqlDbType.Int, intEmployeeID);
             return (string)ExecuteScalar(strSQL, CommandType.Text);
         }
 
