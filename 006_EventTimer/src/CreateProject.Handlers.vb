@@ -8,9 +8,9 @@ Partial Public Class CreateProject
                  ByVal e As System.EventArgs) _
                  Handles CancelButton.Click
 
-        ' Style 36 is Yes/No buttons (4) plus the question icon (32). Only Yes closes the form, so
-        ' No leaves every entered value in place.
-        If MsgBox("Cancel this new project?", 36, APP_TITLE) = MsgBoxResult.Yes Then Close()
+        ' Yes/No buttons with the question icon. Only Yes closes the form, so No leaves every
+        ' entered value in place.
+        If MsgBox("Cancel this new project?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, APP_TITLE) = MsgBoxResult.Yes Then Close()
     End Sub
 
     ''' <summary>
@@ -78,7 +78,7 @@ Partial Public Class CreateProject
     ''' </summary>
     Private Sub UpdateProjectActivities()
         Dim fn As New DataFactory()
-        fn.dbUpdateActivityList(lngExistingProjectID, 4)
+        fn.dbUpdateActivityList(lngExistingProjectID, EventTypes.DEAD_EVENT)
     End Sub
 
     Private Sub CreateProject_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -156,7 +156,7 @@ Public Class PostNewStatus
             df.dbCompleteProject(myParent.ProjectID)
 
             'Log the project completion
-            df.dbUpdateActivityList(myParent.ProjectID, 4)
+            df.dbUpdateActivityList(myParent.ProjectID, EventTypes.DEAD_EVENT)
 
             If MsgBox("Do you want to track this project again?", vbQuestion + vbYesNo, myParent.APP_TITLE) = MsgBoxResult.Yes Then
                 Dim Existing As LinqLayer.Project = (New LinqLayer.ProjectManager(myParent.ProjectID))(0)
