@@ -20,18 +20,18 @@ Partial Public Class CreateProject
     Private Sub CreateButton_Click(ByVal sender As System.Object, _
                  ByVal e As System.EventArgs) _
                  Handles CreateButton.Click
-        Dim fn As New DataFactory()
-        Dim FM As New AssignmentManager()
+        Dim db As New DataFactory()
+        Dim assignments As New AssignmentManager()
 
         If Not ValidateFields() Then Exit Sub
 
         'check for new project creation rules
-        Dim AO As BusinessLayer.AssignmentOptions = FM.GetAssignmentOptions(ProjectDescCombo.SelectedValue)
+        Dim options As BusinessLayer.AssignmentOptions = assignments.GetAssignmentOptions(ProjectDescCombo.SelectedValue)
 
         ' PrepareProject runs on every create, before anything is copied from an existing project.
         PrepareProject()
         ' The new row is the contact's highest project ID; the copy and status steps below need it.
-        ProjectID = fn.dbGetClientProjects(lngContactID).Compute("MAX(fldProjectID)", "")
+        ProjectID = db.dbGetClientProjects(lngContactID).Compute("MAX(fldProjectID)", "")
 
         ' A nonzero existing project ID means the new project is based on an existing one. At
         ' zero, the notes copy, the budget rollover and the last year's budget update are all
@@ -39,15 +39,15 @@ Partial Public Class CreateProject
         If lngExistingProjectID <> 0 Then
             ' The notes and budget settings are checked separately, so either can be copied
             ' without the other.
-            If fn.dbCopyProjectNotes() Then CopyProjectNotes()
-            If fn.dbCopyBudgetInfo Then RollOverBudgets()
+            If db.dbCopyProjectNotes() Then CopyProjectNotes()
+            If db.dbCopyBudgetInfo Then RollOverBudgets()
 
-            If AO.CreateAssignmentGroups Then
+            If options.CreateAssignmentGroups Then
 
             Else
-                Dim CO As MyCompanyInfo = New MyCompanyInfo(0)
+                Dim companyInfo As MyCompanyInfo = New MyCompanyInfo(0)
 
-                If CO.fldAutoCreateProjectStatusOnReceived = True Then
+                If companyInfo.fldAutoCreateProjectStatusOnReceived = True Then
                     If ReceivedDate.Text = "" Then
 
                     End If
@@ -77,8 +77,8 @@ Partial Public Class CreateProject
     ''' PostNewStatus.
     ''' </summary>
     Private Sub UpdateProjectActivities()
-        Dim fn As New DataFactory()
-        fn.dbUpdateActivityList(lngExistingProjectID, EventTypes.DEAD_EVENT)
+        Dim db As New DataFactory()
+        db.dbUpdateActivityList(lngExistingProjectID, EventTypes.DEAD_EVENT)
     End Sub
 
     Private Sub CreateProject_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -142,13 +142,13 @@ Partial Public Class CreateProject
     ''' </summary>
     Private Sub ProjectDescCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProjectDescCombo.SelectedIndexChanged
         If ProjectDescCombo.SelectedValue Is Nothing OrElse ProjectDescCombo.SelectedValue = -1 Then Exit Sub
-        Dim FM As New AssignmentManager()
-        Dim AO As BusinessLayer.AssignmentOptions = FM.GetAssignmentOptions(ProjectDescCombo.SelectedValue)
-        If AO.UseAssignmentGroups = True Then
-            FM.AddAllProjectDesc(ProjectDescCombo.SelectedValue)
+        Dim assignments As New AssignmentManager()
+        Dim options As BusinessLayer.AssignmentOptions = assignments.GetAssignmentOptions(ProjectDescCombo.SelectedValue)
+        If options.UseAssignmentGroups = True Then
+            assignments.AddAllProjectDesc(ProjectDescCombo.SelectedValue)
         Else
-            FM.AddAllProjectDesc()
+            assignments.AddAllProjectDesc()
         End If
-        FillCombo(InitialAssignment, FM, "AssignmentDesc", "AssignmentID")
+        FillCombo(InitialAssignment, assignments, "AssignmentDesc", "AssignmentID")
     End Sub
 End Class
