@@ -38,14 +38,15 @@ Public Class PostNewStatus
     End Sub
 
     ''' <summary>
-    ''' The list shows Desc while open and Value once closed. The selection is saved into gp before
-    ''' DisplayMember changes and set again afterwards, so the chosen priority stays selected.
+    ''' The list shows Desc while open and Value once closed. The selection is saved into
+    ''' selectedPriority before DisplayMember changes and set again afterwards, so the chosen
+    ''' priority stays selected.
     ''' </summary>
     Private Sub PriorityCombo_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles PriorityCombo.DropDownClosed
 
-        gp = PriorityCombo.SelectedItem
+        selectedPriority = PriorityCombo.SelectedItem
         PriorityCombo.DisplayMember = "Value"
-        PriorityCombo.SelectedItem = gp
+        PriorityCombo.SelectedItem = selectedPriority
 
     End Sub
 
@@ -60,9 +61,9 @@ Public Class PostNewStatus
         ' This is the same pattern as the designer's CustomFormat for txtTime.
         Const FORMAT As String = "h:mm tt"
         Dim validTime As DateTime
-        Dim t As New Time
+        Dim timeValidator As New Time
 
-        t.ValidateTime(txtTime.Text, validTime)
+        timeValidator.ValidateTime(txtTime.Text, validTime)
 
         txtTime.Text = validTime.ToString(FORMAT)
 
@@ -265,10 +266,10 @@ Public Class PostNewStatus
 
     Sub GetPriority()
 
-        Dim p As New PriorityManager
+        Dim priorities As New PriorityManager
 
 
-        PrioritySource.DataSource = p
+        PrioritySource.DataSource = priorities
         PriorityCombo.DisplayMember = "Value"
         PriorityCombo.ValueMember = "Value"
         PriorityCombo.DataSource = PrioritySource
@@ -277,15 +278,15 @@ Public Class PostNewStatus
 
     Sub GetProjectDesc()
 
-        Dim p As New ProjectManager
-        Dim o As Project
+        Dim projects As New ProjectManager
+        Dim project As Project
 
-        p.Add(myParent.ProjectID)
+        projects.Add(myParent.ProjectID)
 
-        For Each o In p
+        For Each project In projects
             ' With several matches the label keeps the last one. With none it keeps the designer
             ' text.
-            ProjectDescLabel.Text = o.yearProject.ToString
+            ProjectDescLabel.Text = project.yearProject.ToString
         Next
 
     End Sub
@@ -294,7 +295,7 @@ Public Class PostNewStatus
 
 #Region "Private/Local"
     Dim myParent As TimerForm
-    Dim gp As Priority
+    Dim selectedPriority As Priority
     Dim df As New DataFactory
     Dim DescID As Long
 
