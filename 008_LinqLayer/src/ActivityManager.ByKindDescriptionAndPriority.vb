@@ -20,53 +20,53 @@ Partial Public Class ActivityManager
         ' This base query applies only the employee and date limits. If Order matches none of the
         ' cases below, it stays in use, so completed events are kept even when ShowCompleted is
         ' False, and no sort is applied.
-        Dim activtyQ = From a In db.tblCurrentEvents Where (a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds)
+        Dim activityQuery = From a In db.tblCurrentEvents Where (a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds)
 
         ' Each branch replaces the whole query. Nothing reaches the database until the For Each
         ' below enumerates it, so the fldDone filter and the sort both run in SQL.
         If descending Then
             Select Case Order
                 Case orderby.Company
-                    If ShowCompleted Then activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldCompanyName) Else activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldCompanyName)
+                    If ShowCompleted Then activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldCompanyName) Else activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldCompanyName)
                 Case orderby.Contact
-                    If ShowCompleted Then activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldEventFrom) Else activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldEventFrom)
+                    If ShowCompleted Then activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldEventFrom) Else activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldEventFrom)
                 Case orderby.Description
-                    If ShowCompleted Then activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldDesc) Else activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldDesc)
+                    If ShowCompleted Then activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldDesc) Else activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldDesc)
                 Case orderby.EventDate
-                    If ShowCompleted Then activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldDate) Else activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldDate)
+                    If ShowCompleted Then activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldDate) Else activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldDate)
                 Case orderby.EventTime
                     ' Sorting by time orders by date first, then by time within each date. Times
                     ' on different days are never compared directly.
-                    If ShowCompleted Then activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldDate).ThenByDescending(Function(a) a.fldTime) Else activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldDate).ThenByDescending(Function(a) a.fldTime)
+                    If ShowCompleted Then activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldDate).ThenByDescending(Function(a) a.fldTime) Else activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldDate).ThenByDescending(Function(a) a.fldTime)
                 Case orderby.EventType
-                    If ShowCompleted Then activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldEventTypeID) Else activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldEventTypeID)
+                    If ShowCompleted Then activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldEventTypeID) Else activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldEventTypeID)
                 Case orderby.Hours
-                    If ShowCompleted Then activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldBudgetHours) Else activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldBudgetHours)
+                    If ShowCompleted Then activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldBudgetHours) Else activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldBudgetHours)
                 Case orderby.Priority
-                    If ShowCompleted Then activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldPriority) Else activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldPriority)
+                    If ShowCompleted Then activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldPriority) Else activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldPriority)
                 Case orderby.Unread
-                    If ShowCompleted Then activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldUnread) Else activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldUnread)
+                    If ShowCompleted Then activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldUnread) Else activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderByDescending(Function(a) a.fldUnread)
             End Select
         Else
             Select Case Order
                 Case orderby.Company
-                    If ShowCompleted Then activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldCompanyName) Else activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldCompanyName)
+                    If ShowCompleted Then activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldCompanyName) Else activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldCompanyName)
                 Case orderby.Contact
-                    If ShowCompleted Then activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldEventFrom) Else activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldEventFrom)
+                    If ShowCompleted Then activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldEventFrom) Else activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldEventFrom)
                 Case orderby.Description
-                    If ShowCompleted Then activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldDesc) Else activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldDesc)
+                    If ShowCompleted Then activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldDesc) Else activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldDesc)
                 Case orderby.EventDate
-                    If ShowCompleted Then activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldDate) Else activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldDate)
+                    If ShowCompleted Then activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldDate) Else activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldDate)
                 Case orderby.EventTime
-                    If ShowCompleted Then activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldDate).ThenBy(Function(a) a.fldTime) Else activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldDate).ThenBy(Function(a) a.fldTime)
+                    If ShowCompleted Then activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldDate).ThenBy(Function(a) a.fldTime) Else activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldDate).ThenBy(Function(a) a.fldTime)
                 Case orderby.EventType
-                    If ShowCompleted Then activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldEventTypeID) Else activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldEventTypeID)
+                    If ShowCompleted Then activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldEventTypeID) Else activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldEventTypeID)
                 Case orderby.Hours
-                    If ShowCompleted Then activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldBudgetHours) Else activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldBudgetHours)
+                    If ShowCompleted Then activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldBudgetHours) Else activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldBudgetHours)
                 Case orderby.Priority
-                    If ShowCompleted Then activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldPriority) Else activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldPriority)
+                    If ShowCompleted Then activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldPriority) Else activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldPriority)
                 Case orderby.Unread
-                    If ShowCompleted Then activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldUnread) Else activtyQ = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldUnread)
+                    If ShowCompleted Then activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldUnread) Else activityQuery = db.tblCurrentEvents.Where(Function(a) ((a.fldEmployeeID = dt) And (a.fldDone = False) And (a.fldActivityListDate <= ds))).OrderBy(Function(a) a.fldUnread)
 
             End Select
         End If
@@ -74,7 +74,7 @@ Partial Public Class ActivityManager
         ' adds a row at most once, because each row has a single fldEventTypeID. Rows whose type
         ' is not one of the eight checked IDs are always dropped.
         Dim _Activities As New List(Of tblCurrentEvent)
-        For Each c As tblCurrentEvent In activtyQ
+        For Each c As tblCurrentEvent In activityQuery
             If ToDo = True AndAlso c.fldEventTypeID = EventTypes.ToDo Then
                 _Activities.Add(c)
             Else

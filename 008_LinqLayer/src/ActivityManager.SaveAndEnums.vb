@@ -4,9 +4,9 @@ Partial Public Class ActivityManager
     Inherits System.Collections.Generic.List(Of Activity)
 
     Public Function Create() As Activity
-        Dim Activity As New Activity
-        Me.Add(Activity)
-        Return Activity
+        Dim newActivity As New Activity
+        Me.Add(newActivity)
+        Return newActivity
     End Function
 
     Public Sub Save(ByVal act As Activity)
@@ -25,12 +25,12 @@ Partial Public Class ActivityManager
     ''' stay saved and the rest are not sent.
     ''' </summary>
     Public Sub SaveAll()
-        For Each Activity In Me
-            If Activity.EventID = 0 Then
-                db.tblCurrentEvents.InsertOnSubmit(Activity.ActivityTable)
+        For Each act In Me
+            If act.EventID = 0 Then
+                db.tblCurrentEvents.InsertOnSubmit(act.ActivityTable)
             End If
-            If Activity.Deleted = True Then
-                db.tblCurrentEvents.DeleteOnSubmit(Activity.ActivityTable)
+            If act.Deleted = True Then
+                db.tblCurrentEvents.DeleteOnSubmit(act.ActivityTable)
             End If
             db.SubmitChanges()
         Next

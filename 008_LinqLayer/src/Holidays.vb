@@ -5,14 +5,14 @@ Imports System.Data.Linq
 ''' must not be Nothing or each access throws a NullReferenceException.
 ''' </summary>
 Public Class Holidays
-    Private _HoidayTable As valTblHoliday
+    Private _HolidayTable As valTblHoliday
 
     Public Property HolidayTable() As valTblHoliday
         Get
-            Return _HoidayTable
+            Return _HolidayTable
         End Get
         Set(ByVal value As valTblHoliday)
-            _HoidayTable = value
+            _HolidayTable = value
         End Set
     End Property
 

@@ -357,11 +357,11 @@ Public Class ProjectAssignment
     Public ReadOnly Property Description() As String
         Get
             Dim db As New LinqLayer.OfficeToolsDataContext(GetSQLConnectionString)
-            Dim descintion = From x In db.valTblProjectStatuses _
+            Dim statusRows = From x In db.valTblProjectStatuses _
                               Where x.fldProjectStatusDescID = Me.DescriptionID
             ' Returns from the first matching row. Without an ordering clause, which row comes
             ' first is not defined if several share a DescriptionID.
-            For Each item In descintion
+            For Each item In statusRows
                 Return item.fldProjectStatusDesc
             Next
             ' An empty string means no status row matched. This includes an unset DescriptionID,
@@ -377,10 +377,10 @@ Public Class ProjectAssignment
     Public ReadOnly Property DefaultWorkCodeID() As Integer
         Get
             Dim db As New LinqLayer.OfficeToolsDataContext(GetSQLConnectionString)
-            Dim descintion = From x In db.valTblProjectStatuses _
+            Dim statusRows = From x In db.valTblProjectStatuses _
                               Where x.fldProjectStatusDescID = Me.DescriptionID
             ' The field is returned as it comes from the row. The first matching row wins.
-            For Each item In descintion
+            For Each item In statusRows
                 Return item.fldDefaultStatusWorkCodeID
             Next
             ' 0 means no status row matched the current DescriptionID.

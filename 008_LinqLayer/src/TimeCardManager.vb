@@ -18,8 +18,8 @@ Public Class TimeCardManager
                             Select x
 
         For Each tc In TimeCardQuery
-            Dim ojb As New TimeCard(tc)
-            Me.Add(ojb)
+            Dim card As New TimeCard(tc)
+            Me.Add(card)
         Next
     End Sub
 
@@ -28,8 +28,8 @@ Public Class TimeCardManager
         Dim TimeCardQuery = From x In db.tblTimeCards
                             Where x.fldTimeCardEmployeeID = EmployeeID
         For Each tc In TimeCardQuery
-            Dim ojb As New TimeCard(tc)
-            Me.Add(ojb)
+            Dim card As New TimeCard(tc)
+            Me.Add(card)
         Next
     End Sub
 
@@ -39,8 +39,8 @@ Public Class TimeCardManager
                             Where x.fldTimeCardEmployeeID = EmployeeID And
                             x.fldTimeCardDate.Value.Date = dtDate.Date
         For Each tc In TimeCardQuery
-            Dim ojb As New TimeCard(tc)
-            Me.Add(ojb)
+            Dim card As New TimeCard(tc)
+            Me.Add(card)
         Next
     End Sub
 
@@ -66,8 +66,8 @@ Public Class TimeCardManager
 
 
         For Each tc In TimeCardQuery
-            Dim ojb As New TimeCard(tc)
-            Me.Add(ojb)
+            Dim card As New TimeCard(tc)
+            Me.Add(card)
         Next
     End Sub
 
