@@ -468,7 +468,7 @@ Public Class TimerForm
         'automatically closed and then set the displayed total time in the
         'UI. 
         '----------------------------------------------------------
-        Dim deptClass As New LinqLayer.Employee
+        Dim employee As New LinqLayer.Employee
         Dim portClass As New LinqLayer.PortManager
         Timer2.Enabled = False
         GetValues()
@@ -479,9 +479,9 @@ Public Class TimerForm
 
         ' RefreshOfficeTools sends through these settings. Without them the send throws and that
         ' exception is swallowed.
-        Me.ocxSend.RemotePort = portClass.GetPort(deptClass.GetCurrentEmployeeID).otReceivePort
+        Me.ocxSend.RemotePort = portClass.GetPort(employee.GetCurrentEmployeeID).otReceivePort
         Me.ocxSend.RemoteHost = "127.0.0.1"
-        Me.ocxSend.LocalPort = portClass.GetPort(deptClass.GetCurrentEmployeeID).emSendPort
+        Me.ocxSend.LocalPort = portClass.GetPort(employee.GetCurrentEmployeeID).emSendPort
     End Sub
     ''' <summary>
     ''' Opens the collection only once. TimeCollection_FormClosed clears the field so the next click
@@ -1041,29 +1041,29 @@ Public Class TimerForm
         'of time because of the way the timer is set up, sometimes
         'there is no need to break the timers apart though it would
         'take extra code to check
-        For Each Timer1 As TimeCard In TimeCardList
+        For Each card As TimeCard In TimeCardList
             bolMatchExists = False
             ' Linear search over the groups made so far. Each card joins at most one group,
             ' because of the Exit For below.
-            For Each Timer2 As TimeCard In CombinedTList
+            For Each groupCard As TimeCard In CombinedTList
                 'see if same company
                 'see if same worker code
-                If Timer1.Client.clientID = Timer2.Client.clientID And _
-                        Timer1.WorkCode.workCodeID = Timer2.WorkCode.workCodeID Then
-                    TotalTime = Timer1.EndTime.Subtract(Timer1.StartTime)
-                    Timer2.TotalTime = Timer2.TotalTime + TotalTime.TotalHours
-                    If Timer2.Notes = String.Empty Then
-                        Timer2.Notes = Timer1.Notes
+                If card.Client.clientID = groupCard.Client.clientID And _
+                        card.WorkCode.workCodeID = groupCard.WorkCode.workCodeID Then
+                    TotalTime = card.EndTime.Subtract(card.StartTime)
+                    groupCard.TotalTime = groupCard.TotalTime + TotalTime.TotalHours
+                    If groupCard.Notes = String.Empty Then
+                        groupCard.Notes = card.Notes
                     Else
-                        If Not Timer1.Notes = String.Empty Then
-                            Timer2.Notes = Timer2.Notes & "; " & Timer1.Notes
+                        If Not card.Notes = String.Empty Then
+                            groupCard.Notes = groupCard.Notes & "; " & card.Notes
                         End If
                     End If
                     bolMatchExists = True
                     Exit For
                 End If
             Next
-            If Not bolMatchExists Then CombinedTList.Add(Timer1)
+            If Not bolMatchExists Then CombinedTList.Add(card)
         Next
 
         For Each Timer As TimeCard In CombinedTList
@@ -1150,27 +1150,27 @@ Public Class TimerForm
         'of time because of the way the timer is set up, sometimes
         'there is no need to break the timers apart though it would
         'take extra code to check
-        For Each Timer1 As TimeCard In tcList
+        For Each card As TimeCard In tcList
             bolMatchExists = False
-            For Each Timer2 As TimeCard In CombinedTList
+            For Each groupCard As TimeCard In CombinedTList
                 'see if same company
                 'see if same worker code
-                If Timer1.Client.clientID = Timer2.Client.clientID And _
-                        Timer1.WorkCode.workCodeID = Timer2.WorkCode.workCodeID Then
-                    TotalTime = Timer1.EndTime.Subtract(Timer1.StartTime)
-                    Timer2.TotalTime = Timer2.TotalTime + TotalTime.TotalHours
-                    If Timer2.Notes = String.Empty Then
-                        Timer2.Notes = Timer1.Notes
+                If card.Client.clientID = groupCard.Client.clientID And _
+                        card.WorkCode.workCodeID = groupCard.WorkCode.workCodeID Then
+                    TotalTime = card.EndTime.Subtract(card.StartTime)
+                    groupCard.TotalTime = groupCard.TotalTime + TotalTime.TotalHours
+                    If groupCard.Notes = String.Empty Then
+                        groupCard.Notes = card.Notes
                     Else
-                        If Not Timer1.Notes = String.Empty Then
-                            Timer2.Notes = Timer2.Notes & "; " & Timer1.Notes
+                        If Not card.Notes = String.Empty Then
+                            groupCard.Notes = groupCard.Notes & "; " & card.Notes
                         End If
                     End If
                     bolMatchExists = True
                     Exit For
                 End If
             Next
-            If Not bolMatchExists Then CombinedTList.Add(Timer1)
+            If Not bolMatchExists Then CombinedTList.Add(card)
         Next
 
         For Each Timer As TimeCard In CombinedTList
@@ -1353,19 +1353,19 @@ Public Class TimerForm
     Public Function TimerHasSameClient(ByVal tcList As List(Of TimeCard)) As Boolean
         Dim CombinedTList As New List(Of TimeCard)
         Dim bolMatchExists As Boolean
-        For Each Timer1 As TimeCard In tcList
+        For Each card As TimeCard In tcList
             bolMatchExists = False
-            For Each Timer2 As TimeCard In CombinedTList
+            For Each groupCard As TimeCard In CombinedTList
                 'see if same company
                 'see if same worker code
-                If Timer1.Client.clientID = Timer2.Client.clientID And _
-                        Timer1.WorkCode.workCodeID = Timer2.WorkCode.workCodeID Then
+                If card.Client.clientID = groupCard.Client.clientID And _
+                        card.WorkCode.workCodeID = groupCard.WorkCode.workCodeID Then
                     bolMatchExists = True
                     Exit For
                 End If
             Next
             If Not bolMatchExists Then
-                CombinedTList.Add(Timer1)
+                CombinedTList.Add(card)
             Else
                 Return True
             End If
