@@ -27,8 +27,8 @@ Public Class ProjectBudgetInfo
         Dim tsUpdate As Boolean = False
         Dim aStaff As tblProjectAssignStaff
 
-        ' This query is deferred, so each Count and For Each runs it again. The loop at 81
-        ' therefore also sees the rows inserted before the submit at 76.
+        ' This query is deferred, so each Count and For Each runs it again. The zeroing loop after
+        ' the first SubmitChanges therefore also sees the rows inserted before that submit.
         Dim projStaff = (From ps In dbOBJ.tblProjectAssignStaffs Where ps.fldProjectID = ProjectID)
 
         For Each t In ts
@@ -120,18 +120,18 @@ Public Class ProjectBudgetInfo
 
         ' Grouping by the single project ID yields at most one group. With no staff rows the
         ' project is left unchanged.
-        Dim za = From z In dbOBJ.tblProjectAssignStaffs _
+        Dim staffTotals = From z In dbOBJ.tblProjectAssignStaffs _
                 Where z.fldProjectID = ProjectID _
                 Group z By z.fldProjectID Into fldBudgetDollarsSum = Sum(z.fldStaffBudgetDollars), fldBudgetHoursSum = Sum(z.fldStaffBudgetHours), fldActualHoursSum = Sum(z.fldStaffActualHours), fldActualDollarsSum = Sum(z.fldStaffActualDollars)
 
-        ' Billable expenses are summed per time card for all projects. za2 narrows them to this
-        ' project's non-billable time cards.
-        Dim za1 = From ep In dbOBJ.tblTimeCardExpenses _
+        ' Billable expenses are summed per time card for all projects. nonBillableCardExpense
+        ' narrows them to this project's non-billable time cards.
+        Dim billableExpenseByCard = From ep In dbOBJ.tblTimeCardExpenses _
                  Where ep.fldTCExpenseBillable = True _
                  Group ep By ep.fldTCExpenseTimeCardID Into fldTCExpenseAmount = Sum(ep.fldTCExpenseAmount)
 
-        Dim za2 = From u In dbOBJ.tblTimeCards _
-                 Join eq In za1 On u.fldTimeCardID Equals eq.fldTCExpenseTimeCardID _
+        Dim nonBillableCardExpense = From u In dbOBJ.tblTimeCards _
+                 Join eq In billableExpenseByCard On u.fldTimeCardID Equals eq.fldTCExpenseTimeCardID _
                  Where u.fldTimeCardBillable = False And u.fldTimeCardProjectID = ProjectID _
                  Group By eq.fldTCExpenseTimeCardID Into SumOffldTCExpenseAmount = Sum(eq.fldTCExpenseAmount)
 
@@ -142,13 +142,13 @@ Public Class ProjectBudgetInfo
 
         Dim p = From p1 In dbOBJ.tblProjects Where p1.fldProjectID = ProjectID
 
-        For Each s In za
+        For Each s In staffTotals
             If p.Count > 0 Then
                 For Each p1 In p
                     p1.fldProjectActualHours = s.fldActualHoursSum
-                    If za2.Count > 0 Then
-                        For Each p3 In za2
-                            p1.fldProjectActualDollars = s.fldActualDollarsSum + p3.SumOffldTCExpenseAmount
+                    If nonBillableCardExpense.Count > 0 Then
+                        For Each expenseSum In nonBillableCardExpense
+                            p1.fldProjectActualDollars = s.fldActualDollarsSum + expenseSum.SumOffldTCExpenseAmount
                             Exit For
                         Next
                     Else
@@ -186,28 +186,28 @@ Public Class ProjectBudgetInfo
 
         Dim e = From c In dbOBJ.tblProjects Where c.fldProjectID = NewProjectID
 
-        Dim lastYearProject As tblProject
-        Dim lastYear As Date
-        Dim thisYear As Date
+        Dim newProject As tblProject
+        Dim promisedDate As Date
+        Dim custDate As Date
 
         ' The last matching row is kept. The project ID is expected to match one row.
         For Each c In e
-            lastYearProject = c
+            newProject = c
         Next
 
         For Each row In d
             ' Any fractional part of the hours is rounded by the conversion to Integer.
-            lastYearProject.fldLastYearHours = CType(row.fldProjectActualHours, Integer?)
-            lastYearProject.fldLastYearCost = row.fldProjectActualDollars
-            lastYearProject.fldLastYearFee = row.fldActualRetailDollars
+            newProject.fldLastYearHours = CType(row.fldProjectActualHours, Integer?)
+            newProject.fldLastYearCost = row.fldProjectActualDollars
+            newProject.fldLastYearFee = row.fldActualRetailDollars
             ' This is the number of days from the promised date to the customer date. It is
             ' negative when the customer date is earlier, and left unset when either date is.
             If row.fldPromisedDate.HasValue And row.fldProjectCustDate.HasValue Then
-                lastYear = CDate(row.fldPromisedDate)
-                thisYear = CDate(row.fldProjectCustDate)
-                lastYearProject.fldLastYearDeliveryDifference = CInt(DateDiff(DateInterval.Day, lastYear, thisYear))
+                promisedDate = CDate(row.fldPromisedDate)
+                custDate = CDate(row.fldProjectCustDate)
+                newProject.fldLastYearDeliveryDifference = CInt(DateDiff(DateInterval.Day, promisedDate, custDate))
             End If
-            lastYearProject.fldLastYearProjectID = OldProjectID
+            newProject.fldLastYearProjectID = OldProjectID
         Next
         Call dbOBJ.SubmitChanges()
 
@@ -227,16 +227,16 @@ Public Class ProjectBudgetInfo
 
         ' This placeholder is replaced by the tracked row. If NewProjectID matches nothing, the
         ' edits go to an untracked object, and SubmitChanges saves nothing.
-        Dim lastYearProject As New tblProject
+        Dim newProject As New tblProject
 
         For Each c In e
-            lastYearProject = c
+            newProject = c
         Next
 
         For Each row In d
-            lastYearProject.fldProjectBudgetHours = row.fldProjectBudgetHours
-            lastYearProject.fldProjectBudgetDollars = row.fldProjectBudgetDollars
-            lastYearProject.fldEstimateRetailDollars = row.fldEstimateRetailDollars
+            newProject.fldProjectBudgetHours = row.fldProjectBudgetHours
+            newProject.fldProjectBudgetDollars = row.fldProjectBudgetDollars
+            newProject.fldEstimateRetailDollars = row.fldEstimateRetailDollars
 
             Call dbOBJ.SubmitChanges()
         Next
