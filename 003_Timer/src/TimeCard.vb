@@ -61,9 +61,9 @@ Public Class TimeCard
          ' before EndTime. Changing StartTime later leaves TotalTime unchanged. For example, a
          ' start of 9:00 and an end of 17:30 give 8.5; an end before the start gives a negative
          ' value.
-         Dim tempTimeSpan As TimeSpan = CDate(tempEndTime).Subtract(Date.Parse(Me.StartTime.ToShortDateString & _
-                                                                               " " & _
-                                                                               Me.StartTime.ToShortTimeString))
+         Dim tempTimeSpan As TimeSpan = tempEndTime.Subtract(Date.Parse(Me.StartTime.ToShortDateString & _
+                                                                        " " & _
+                                                                        Me.StartTime.ToShortTimeString))
          Me.TotalTime = CSng(tempTimeSpan.TotalHours)
       End Set
    End Property

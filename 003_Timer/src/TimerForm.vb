@@ -439,7 +439,7 @@ Public Class TimerForm
             strText = strText & "Paused" & vbCrLf
             If cboContact.SelectedValue <> 0 Then
                 If Len(cboContact.Text) > 15 Then
-                    strContact = cboContact.Text.ToString().Substring(0, 15) & vbCrLf
+                    strContact = cboContact.Text.Substring(0, 15) & vbCrLf
                 Else
                     strContact = cboContact.Text & vbCrLf
                 End If
@@ -450,7 +450,7 @@ Public Class TimerForm
             ' Checks the selected value instead of the text.
             If cboContact.SelectedValue <> 0 Then
                 If Len(cboContact.Text) > 25 Then
-                    strContact = cboContact.Text.ToString().Substring(0, 25) & vbCrLf
+                    strContact = cboContact.Text.Substring(0, 25) & vbCrLf
                 Else
                     strContact = cboContact.Text & vbCrLf
                 End If

@@ -657,7 +657,7 @@ Public Class TimerForm
                 ' here and to 25 when running. NotifyIcon.Text in .NET Framework throws
                 ' ArgumentException past 63 characters.
                 If Len(cboContact.Text) > 16 Then
-                    tTextClient = cboContact.Text.ToString.Substring(0, 16) & vbCrLf
+                    tTextClient = cboContact.Text.Substring(0, 16) & vbCrLf
                 Else
                     tTextClient = cboContact.Text & vbCrLf
                 End If
@@ -667,7 +667,7 @@ Public Class TimerForm
         Else
             If cboContact.SelectedValue <> 0 Then
                 If Len(cboContact.Text) > 25 Then
-                    tTextClient = cboContact.Text.ToString.Substring(0, 25) & vbCrLf
+                    tTextClient = cboContact.Text.Substring(0, 25) & vbCrLf
                 Else
                     tTextClient = cboContact.Text & vbCrLf
                 End If
