@@ -750,9 +750,8 @@ Public Class TimerForm
     'Post all timers together.
     Public Sub PostTimersCombined()
 
-        ' This local list shadows the field of the same name: Me.TimeCardList is the source, and
-        ' the unqualified TimeCardList is the merged result that gets posted.
-        Dim TimeCardList As New List(Of TimeCard)
+        ' Me.TimeCardList is the source, and combinedList is the merged result that gets posted.
+        Dim combinedList As New List(Of TimeCard)
         Dim bolBilling As Boolean
         Dim NewTC As New BusinessLayer.TimeCard
         Dim objBillingRate As New BusinessLayer.BillingRate
@@ -770,17 +769,17 @@ Public Class TimerForm
 
             bolCombined = False
 
-            For Each NTTC In TimeCardList
-                If TC.Client.clientID = NTTC.Client.clientID And TC.WorkCode.workCodeID = NTTC.WorkCode.workCodeID Then
+            For Each combinedCard In combinedList
+                If TC.Client.clientID = combinedCard.Client.clientID And TC.WorkCode.workCodeID = combinedCard.WorkCode.workCodeID Then
                     dtEnd = TC.EndTime
                     dtStart = TC.StartTime
                     DTTimerSpan = dtEnd.Subtract(dtStart)
-                    NTTC.TotalTime = NTTC.TotalTime + DTTimerSpan.TotalHours
-                    If NTTC.Notes = String.Empty Then
-                        NTTC.Notes = TC.Notes
+                    combinedCard.TotalTime = combinedCard.TotalTime + DTTimerSpan.TotalHours
+                    If combinedCard.Notes = String.Empty Then
+                        combinedCard.Notes = TC.Notes
                     Else
                         If Not TC.Notes = String.Empty Then
-                            NTTC.Notes = NTTC.Notes + "; " + TC.Notes
+                            combinedCard.Notes = combinedCard.Notes + "; " + TC.Notes
                         End If
                     End If
                     bolCombined = True
@@ -791,13 +790,13 @@ Public Class TimerForm
 
             'Add if not combined
             If bolCombined = False Then
-                TimeCardList.Add(TC)
+                combinedList.Add(TC)
             End If
 
         Next
 
 
-        For Each TC In TimeCardList
+        For Each TC In combinedList
 
             dtEnd = TC.EndTime
             DRTimerSpan = dtEnd.Subtract(TC.StartTime)
@@ -878,17 +877,17 @@ Public Class TimerForm
 
             bolCombined = False
 
-            For Each NTTC In TimerList
-                If TC.Client.clientID = NTTC.Client.clientID And TC.WorkCode.workCodeID = NTTC.WorkCode.workCodeID Then
+            For Each combinedCard In TimerList
+                If TC.Client.clientID = combinedCard.Client.clientID And TC.WorkCode.workCodeID = combinedCard.WorkCode.workCodeID Then
                     dtEnd = TC.EndTime
                     dtStart = TC.StartTime
                     DTTimerSpan = dtEnd.Subtract(dtStart)
-                    NTTC.TotalTime = NTTC.TotalTime + DTTimerSpan.TotalHours
-                    If NTTC.Notes = String.Empty Then
-                        NTTC.Notes = TC.Notes
+                    combinedCard.TotalTime = combinedCard.TotalTime + DTTimerSpan.TotalHours
+                    If combinedCard.Notes = String.Empty Then
+                        combinedCard.Notes = TC.Notes
                     Else
                         If Not TC.Notes = String.Empty Then
-                            NTTC.Notes = NTTC.Notes + "; " + TC.Notes
+                            combinedCard.Notes = combinedCard.Notes + "; " + TC.Notes
                         End If
                     End If
                     bolCombined = True
