@@ -20,9 +20,9 @@ Public Class MyCompany
         ' The query runs when For Each starts enumerating. A company with no row in this table
         ' leaves MyCompany1 as Nothing, and callers must check for that before reading any
         ' setting. This class never inserts a row, so Save cannot create the missing settings.
-        For Each y As tblMyCompanyInfo In (From x In db.tblMyCompanyInfos _
-                                           Where x.fldCompanyID = CompanyID)
-            Me.MyCompany1 = New MyCompanyInfo1(y)
+        For Each infoRow As tblMyCompanyInfo In (From x In db.tblMyCompanyInfos _
+                                                 Where x.fldCompanyID = CompanyID)
+            Me.MyCompany1 = New MyCompanyInfo1(infoRow)
             ' Only the first matching row is wrapped. The query has no Order By, so if several
             ' rows share one company number, this code does not decide which one wins. Edits
             ' to the other rows are never made through this object.
@@ -31,9 +31,9 @@ Public Class MyCompany
         ' This is a second, independent lookup against another table with the same company
         ' number. One table can have a row while the other does not, so MyCompany1 and
         ' MyCompany2 can each be Nothing on their own.
-        For Each x2 As tblMyCompanyInfo2 In (From x In db.tblMyCompanyInfo2s _
-                                           Where x.fldCompanyID = CompanyID)
-            Me.MyCompany2 = New MyCompanyInfo2(x2)
+        For Each info2Row As tblMyCompanyInfo2 In (From x In db.tblMyCompanyInfo2s _
+                                                 Where x.fldCompanyID = CompanyID)
+            Me.MyCompany2 = New MyCompanyInfo2(info2Row)
             ' Leaving the loop stops the enumeration after the first row, as at the first
             ' table. Any further rows for the same company are not read.
             Exit For

@@ -6,66 +6,66 @@ Public Class ScheduleManager
 
     Public Sub New()
         db = New OfficeToolsDataContext(GetSQLConnectionString())
-        Dim x = From a In db.tblSchedules Select a
-        For Each xx In x
-            Me.Add(New Schedule(xx))
+        Dim scheduleQuery = From a In db.tblSchedules Select a
+        For Each row In scheduleQuery
+            Me.Add(New Schedule(row))
         Next
     End Sub
     Public Sub New(ByVal EmployeeID As Integer)
         db = New OfficeToolsDataContext(GetSQLConnectionString())
-        Dim x = From a In db.tblSchedules Where a.fldScheduleEmployeeID = EmployeeID
-        For Each xx In x
-            Me.Add(New Schedule(xx))
+        Dim scheduleQuery = From a In db.tblSchedules Where a.fldScheduleEmployeeID = EmployeeID
+        For Each row In scheduleQuery
+            Me.Add(New Schedule(row))
         Next
     End Sub
     Public Sub New(ByVal ContactID As Integer, ByVal Completed As Boolean)
         db = New OfficeToolsDataContext(GetSQLConnectionString())
         If Completed Then
-            Dim x = From a In db.tblSchedules Where a.fldScheduleContactID = ContactID
-            For Each xx In x
-                Me.Add(New Schedule(xx))
+            Dim scheduleQuery = From a In db.tblSchedules Where a.fldScheduleContactID = ContactID
+            For Each row In scheduleQuery
+                Me.Add(New Schedule(row))
             Next
         Else
-            Dim x = From a In db.tblSchedules Where a.fldScheduleContactID = ContactID And a.fldScheduleCompleted = False
-            For Each xx In x
-                Me.Add(New Schedule(xx))
+            Dim scheduleQuery = From a In db.tblSchedules Where a.fldScheduleContactID = ContactID And a.fldScheduleCompleted = False
+            For Each row In scheduleQuery
+                Me.Add(New Schedule(row))
             Next
         End If
     End Sub
     Public Sub New(ByVal EmployeeID As Integer, ByVal ContactID As Integer)
         db = New OfficeToolsDataContext(GetSQLConnectionString())
-        Dim x = From a In db.tblSchedules Where a.fldScheduleEmployeeID = EmployeeID And a.fldScheduleContactID = ContactID
-        For Each xx In x
-            Me.Add(New Schedule(xx))
+        Dim scheduleQuery = From a In db.tblSchedules Where a.fldScheduleEmployeeID = EmployeeID And a.fldScheduleContactID = ContactID
+        For Each row In scheduleQuery
+            Me.Add(New Schedule(row))
         Next
     End Sub
     Public Sub New(ByVal EmployeeID As Integer, ByVal StartDate As Date, ByVal EndDate As Date)
         db = New OfficeToolsDataContext(GetSQLConnectionString())
-        Dim x = From a In db.tblSchedules
+        Dim scheduleQuery = From a In db.tblSchedules
                 Where
                 a.fldScheduleEmployeeID = EmployeeID And a.fldScheduleDate >= StartDate And a.fldScheduleDate <= EndDate
-        For Each xx In x
-            Me.Add(New Schedule(xx))
+        For Each row In scheduleQuery
+            Me.Add(New Schedule(row))
         Next
     End Sub
     Public Sub New(ByVal EmployeeID As Integer, ByVal ContactID As Integer, ByVal StartDate As Date, ByVal EndDate As Date)
         db = New OfficeToolsDataContext(GetSQLConnectionString())
-        Dim x = From a In db.tblSchedules
+        Dim scheduleQuery = From a In db.tblSchedules
                 Where
                 a.fldScheduleEmployeeID = EmployeeID And a.fldScheduleDate >= StartDate And a.fldScheduleDate <= EndDate And a.fldScheduleContactID = ContactID
-        For Each xx In x
-            Me.Add(New Schedule(xx))
+        For Each row In scheduleQuery
+            Me.Add(New Schedule(row))
         Next
     End Sub
 
     Public Sub Save()
-        For Each z In Me
-            If nz(z.ScheduleID, 0) = 0 Then
-                db.tblSchedules.InsertOnSubmit(z.ScheduleTable)
+        For Each appt In Me
+            If nz(appt.ScheduleID, 0) = 0 Then
+                db.tblSchedules.InsertOnSubmit(appt.ScheduleTable)
             End If
             db.SubmitChanges()
-            If (z.Popup Or z.ReminderOn) And z.HasChanged Then
-                CreateActivityListEvent(z)
+            If (appt.Popup Or appt.ReminderOn) And appt.HasChanged Then
+                CreateActivityListEvent(appt)
             End If
         Next
     End Sub
