@@ -1,5 +1,3 @@
-Imports LinqLayer.LinqHelpers
-
 Partial Public Class ActivityManager
     Inherits System.Collections.Generic.List(Of Activity)
 

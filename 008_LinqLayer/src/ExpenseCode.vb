@@ -1,5 +1,3 @@
-Imports LinqLayer.LinqHelpers
-
 ''' <summary>
 ''' Wraps one expense code row. Setters write straight into that row, so once the row is tracked by
 ''' a data context, edits reach the database on its next submit.

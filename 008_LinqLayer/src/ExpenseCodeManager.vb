@@ -1,5 +1,3 @@
-Imports LinqLayer.LinqHelpers
-
 Public Class ExpenseCodeManager
     Inherits System.Collections.Generic.List(Of ExpenseCode)
     ''' <summary>

@@ -1,6 +1,3 @@
-Imports OTPLinqDLL.tblSchedule
-Imports OTPLinqDLL
-
 ''' <summary>
 ''' Wraps one tblSchedule row. Getters map null columns to 0, "", False or NullDate, so a null
 ''' column reads the same as a stored default. Every setter marks HasChanged, even when the new
