@@ -369,13 +369,11 @@ Public Class Reminders
                 r.EventTime = ReminderValue.fldTime
                 r.EventFrom = nz(ReminderValue.fldEventFrom, "")
                 r.EventID = nz(ReminderValue.fldEventID, 0)
-                ' A missing type defaults to 1 (CALL_EVENT), and a missing priority below defaults
-                ' to 3 (Important).
-                r.EventTypeID = nz(ReminderValue.fldEventTypeID, 1)
+                r.EventTypeID = nz(ReminderValue.fldEventTypeID, EventType.CALL_EVENT)
                 r.ID = nz(ReminderValue.fldID, 0)
                 r.Notes = nz(ReminderValue.fldEventNotes, "")
                 r.PopupOption = nz(ReminderValue.fldPopupOption, 0)
-                r.Priority = nz(ReminderValue.fldPriority, 3)
+                r.Priority = nz(ReminderValue.fldPriority, PriorityLevel.Important)
                 r.ReminderDate = ReminderValue.fldReminderDate
                 r.Unread = nz(ReminderValue.fldUnread, False)
                 mCurrentReminders.Add(r)
