@@ -485,11 +485,11 @@ Public Class Reminders
         End Try
         ' Negative offsets move the reminder earlier. Offsets that leave the DateTime range throw
         ' here, before the command runs.
-        Dim FullDateTimeString As DateTime = Now.AddDays(Days).AddHours(Hours).AddMinutes(Minutes)
+        Dim snoozeUntil As DateTime = Now.AddDays(Days).AddHours(Hours).AddMinutes(Minutes)
         cmd.Connection = conn
         cmd.CommandType = CommandType.Text
         cmd.CommandText = "UPDATE tblCurrentEvents SET fldReminderDate = @ReminderDate WHERE fldEventID = @EventID"
-        cmd.Parameters.AddWithValue("@ReminderDate", FullDateTimeString)
+        cmd.Parameters.AddWithValue("@ReminderDate", snoozeUntil)
         cmd.Parameters.AddWithValue("@EventID", EventID)
 
         Try
@@ -619,13 +619,13 @@ Public Class Reminders
     ''' </summary>
     Public Sub DontLoadOnStartup()
         Try
-            Dim reg As Microsoft.Win32.RegistryKey
-            reg = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
-            reg.DeleteValue("Event Manager", False)
+            Dim runKey As Microsoft.Win32.RegistryKey
+            runKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+            runKey.DeleteValue("Event Manager", False)
 
-            Dim reg1 As Microsoft.Win32.RegistryKey
-            reg1 = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Dormetro\SecAttr", True)
-            reg1.DeleteValue("LoadOnStartup", False)
+            Dim secAttrKey As Microsoft.Win32.RegistryKey
+            secAttrKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Dormetro\SecAttr", True)
+            secAttrKey.DeleteValue("LoadOnStartup", False)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
