@@ -264,31 +264,24 @@ Public Class ContactManager
   Private Sub OnRequeryMe()
     Try
 
-      Dim startime As DateTime = DateTime.Now
       ' Pending edits are submitted first, because OverwriteCurrentValues would otherwise
       ' replace them with the stored values.
       db.SubmitChanges()
       For Each cont As Contact In Me
         db.Refresh(RefreshMode.OverwriteCurrentValues, cont.ContactTable)
       Next
-
-      Dim endTime As DateTime = DateTime.Now
-      Dim processTime As TimeSpan = endTime.Subtract(startime)
     Catch
     End Try
   End Sub
   Private Sub OnRequeryContact()
     Try
 
-      Dim startime As DateTime = DateTime.Now
       ' Submitting first keeps unsaved edits from being lost when each contact reloads from the
       ' database.
       db.SubmitChanges()
       For Each cont As Contact In Me
         cont.OnRefreshMe(db)
       Next
-      Dim endTime As DateTime = DateTime.Now
-      Dim processTime As TimeSpan = endTime.Subtract(startime)
     Catch
     End Try
   End Sub

@@ -349,15 +349,11 @@ Module Utility
 
     Public Sub UpdateActivityList(ByVal thisEvent As Activity)
         Dim aMgr As ActivityManager
-        Dim newEvent As Activity
         aMgr = New ActivityManager()
 
-        newEvent = thisEvent
         ' The activity is added to the manager before Save is called on it.
         aMgr.Add(thisEvent)
         aMgr.Save(thisEvent)
-
-        newEvent = Nothing
 
     End Sub
 
