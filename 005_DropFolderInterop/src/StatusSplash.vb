@@ -14,7 +14,7 @@ Public NotInheritable Class StatusSplash
         ' Blocks the calling thread permanently, so AnimateMe never returns.
         System.Threading.Thread.Sleep(System.Threading.Timeout.Infinite)
     End Sub
-    Private Sub OnFrameChanged(ByVal o As Object, ByVal e As EventArgs)
+    Private Sub OnFrameChanged(ByVal sender As Object, ByVal e As EventArgs)
         ' Force a call to the Paint event handler.
         PictureBox1.Invalidate()
     End Sub
