@@ -317,8 +317,8 @@ Public Class Reminders
     End Property
 
     ''' <summary>
-    ''' A new tray icon is created for every balloon and disposed straight after ShowBalloonTip
-    ''' returns. The timeout asks for 10000 ms, which is 10 seconds.
+    ''' A new tray icon is created for every balloon and disposed once the balloon is closed or
+    ''' clicked. The timeout asks for 10000 ms, which is 10 seconds.
     ''' </summary>
     Public Sub ShowBalloon() Implements IReminder.ShowBalloon
         Dim objTaskbar As New NotifyIcon
@@ -327,8 +327,9 @@ Public Class Reminders
         objTaskbar.BalloonTipIcon = Windows.Forms.ToolTipIcon.None
         objTaskbar.BalloonTipTitle = BuildTitleText()
         objTaskbar.BalloonTipText = BuildDescText()
+        AddHandler objTaskbar.BalloonTipClosed, Sub(s, e) objTaskbar.Dispose()
+        AddHandler objTaskbar.BalloonTipClicked, Sub(s, e) objTaskbar.Dispose()
         objTaskbar.ShowBalloonTip(10000)
-        objTaskbar.Dispose()
     End Sub
 
     ''' <summary>
