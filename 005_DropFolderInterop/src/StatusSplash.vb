@@ -35,7 +35,7 @@ Public NotInheritable Class StatusSplash
         ' Advances the bitmap to its current frame. Without this the same frame is redrawn.
         ImageAnimator.UpdateFrames(animatedImage)
         ' Draw the next frame in the animation.
-        e.Graphics.DrawImage(animatedImage, New Point(Me.PictureBox1.Left, Me.PictureBox1.Top))
+        e.Graphics.DrawImage(animatedImage, New Point(0, 0))
         Application.DoEvents()
     End Sub
 End Class
