@@ -73,7 +73,7 @@ Partial Public Class CreateProject
             .ReminderOn = chkActivityListOn.Checked
             .ReminderUnit = ActivityListUnits.SelectedValue
             .ReminderValue = ActivityListValue.Text
-            .NotUnprocessedOn = ProjectStatusNotUnprocessedPopupOn.Checked
+            .NotUnprocessedOn = ProjectStatusNotUnprocessedTaskListOn.Checked
             .UnprocessedOn = ProjectStatusUnprocessedTaskListOn.Checked
             .UnprocessedUnit = ProjectStatusUnprocessedTaskListUnits.SelectedValue
             .UnprocessedValue = ProjectStatusUnprocessedTaskListValue.Text
