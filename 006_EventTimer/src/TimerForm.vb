@@ -497,25 +497,25 @@ Public Class TimerForm
         End If
     End Sub
     ''' <summary>
-    ''' A menu item's Name must be the index of a card in TimeCardList. Clicking while paused starts
-    ''' the timer first, which runs ValidateForm.
+    ''' A menu item's Name must be the index of a card in TimeCardList. Clicking while running stops
+    ''' the segment first, then the timer starts with the card's values, which runs ValidateForm.
     ''' </summary>
     Private Sub TimerDisplay_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles TimerDisplay.ItemClicked
 
-        'If the timer is off turn it on
-        If bolTimerOn = False Then
+        Dim PickedCard As TimeCard = TimeCardList(CType(e.ClickedItem.Name, Integer))
+
+        'If the timer is on stop it, so the running card is ended and added to the list
+        If bolTimerOn = True Then
             TimerButton_Click(sender, e)
         End If
 
-        ' TCard is added back to the list before it is replaced, so the running card stays in the
-        ' list.
-        TimeCardList.Add(TCard)
-
         'Apply the values to the combo boxes
-        TCard = TimeCardList(CType(e.ClickedItem.Name, Integer))
-        cboContact.SelectedItem = TCard.Client
-        cboProject.SelectedItem = TCard.Project
-        cboWorkCode.SelectedItem = TCard.WorkCode
+        cboContact.SelectedItem = PickedCard.Client
+        cboProject.SelectedItem = PickedCard.Project
+        cboWorkCode.SelectedItem = PickedCard.WorkCode
+
+        'Start a new segment with the picked values
+        TimerButton_Click(sender, e)
     End Sub
     ''' <summary>
     ''' Clearing the field lets TimerCountLabel_MouseClick create a new form after this one closes.
