@@ -17,6 +17,11 @@ Partial Public Class ActivityManager
         Dim orderedActs As System.Linq.IQueryable(Of tblCurrentEvent)
         Select Case Order
             Case OrderBy.Alerts
+                If ShowCompleted Then
+                    orderedActs = db.tblCurrentEvents.Where(Function(a) a.fldEmployeeID = EmployeeID And a.fldActivityListDate <= dtDate)
+                Else
+                    orderedActs = db.tblCurrentEvents.Where(Function(a) a.fldEmployeeID = EmployeeID And a.fldDone = False And a.fldActivityListDate <= dtDate)
+                End If
             Case OrderBy.Company
                 If descending Then
                     If ShowCompleted Then
