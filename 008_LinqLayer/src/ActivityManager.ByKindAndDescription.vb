@@ -9,9 +9,11 @@ Partial Public Class ActivityManager
     ''' </summary>
     Sub New(ByVal EmployeeID As Integer, ByVal ToDo As Boolean, ByVal Calls As Boolean, ByVal Schedule As Boolean, ByVal Projects As Boolean, ByVal Assignments As Boolean, ByVal Documents As Boolean, ByVal Email As Boolean, ByVal Alerts As Boolean, ByVal ShowCompleted As Boolean, ByVal dtDate As DateTime, ByVal Order As OrderBy, ByVal descending As Boolean, ByVal Desc As String)
         db = New OfficeToolsDataContext(Utility.GetSQLConnectionString)
-        Dim q As IQueryable(Of tblCurrentEvent)
-        ' The two branches differ only in sort direction. Every case repeats the same Where
-        ' clause, so a filter change must be made in all eighteen queries.
+        Dim q As IQueryable(Of tblCurrentEvent) = _
+            From a In db.tblCurrentEvents _
+            Where a.fldEmployeeID = EmployeeID And a.fldActivityListDate <= dtDate And (a.fldDone = ShowCompleted Or ShowCompleted = True)
+        ' The two branches differ only in sort direction. The default query and every case repeat
+        ' the same Where clause, so a filter change must be made in all nineteen queries.
         If descending Then
             Select Case Order
                 Case OrderBy.Company
