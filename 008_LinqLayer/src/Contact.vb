@@ -126,16 +126,14 @@ Public Class Contact
                         ' notice, so the result can be shorter than the number of matching rows.
                         If RT.Contact2 IsNot Nothing Then
                             Dim blnExists As Boolean = False
-                            ' Duplicates are judged only by the other contact's CompanyName. If
-                            ' two relationships point to different contacts with the same company
-                            ' text, only the one the query returned first is kept. The query has
+                            ' Duplicates are judged only by the other contact's ContactID. If
+                            ' two relationships point to the same contact, only the one the
+                            ' query returned first is kept. The query has
                             ' no Order By, so the database decides which one that is.
                             For Each CR As ContactRelationship In _Relationships
                                 ' Every entry already in the list passed the Nothing check, so
-                                ' CR.Contact2 can be dereferenced. String = follows the Option
-                                ' Compare setting; under binary compare, names that differ only in
-                                ' letter case count as different companies.
-                                If CR.Contact2.CompanyName = RT.Contact2.CompanyName Then
+                                ' CR.Contact2 can be dereferenced.
+                                If CR.Contact2.ContactID = RT.Contact2.ContactID Then
                                     blnExists = True
                                 End If
                             Next
@@ -1149,7 +1147,7 @@ Public Class Contact
 
     Public Shadows Property InvoiceBalanceDueDescSource() As Integer
         Get
-            Return nz(ContactTable.fldInvoiceBalanceDueDescSource, "")
+            Return nz(ContactTable.fldInvoiceBalanceDueDescSource, 0)
         End Get
         Set(ByVal value As Integer)
             ContactTable.fldInvoiceBalanceDueDescSource = value
@@ -1224,7 +1222,7 @@ Public Class Contact
 
     Public Shadows Property InvoiceDefaultEmailFormat() As Integer
         Get
-            Return nz(ContactTable.fldInvoiceDefaultEmailFormat, "")
+            Return nz(ContactTable.fldInvoiceDefaultEmailFormat, 0)
         End Get
         Set(ByVal value As Integer)
             ContactTable.fldInvoiceDefaultEmailFormat = value
@@ -2373,7 +2371,7 @@ Public Class Contact
 
     Public Shadows Property SendDemo() As Boolean
         Get
-            Return nz(ContactTable.fldSendDemo, "")
+            Return nz(ContactTable.fldSendDemo, False)
         End Get
         Set(ByVal value As Boolean)
             ContactTable.fldSendDemo = value
@@ -2436,7 +2434,7 @@ Public Class Contact
 
     Public Shadows Property StateID() As Integer
         Get
-            Return nz(ContactTable.fldStateID, "")
+            Return nz(ContactTable.fldStateID, 0)
         End Get
         Set(ByVal value As Integer)
             ContactTable.fldStateID = value
