@@ -122,11 +122,13 @@ Public Class ContactManager
     Try
       ' A new contact is queued for insert. For an existing one, SubmitChanges writes the edits
       ' the context already tracks.
+      If thread.IsAlive = True Then thread.Join()
       If c.ContactID = 0 Then
         db.tblContacts.InsertOnSubmit(c.ContactTable)
       End If
       db.SubmitChanges()
     Catch ex As Exception
+      Throw
     End Try
 
   End Sub
@@ -169,6 +171,7 @@ Public Class ContactManager
     c.ContactTypeID = 1
     c.FYEnding = CDate(Utility.Default_FYEnding)
     c.Current = True
+    If thread.IsAlive = True Then thread.Join()
     Me.Add(c)
     Return c
   End Function
