@@ -48,7 +48,8 @@ Public Class Employee
 
 
     ''' <summary>
-    ''' Each getter below passes 0 as the second argument of nz, whatever the property's type. What
+    ''' Each getter below passes a default as the second argument of nz: an empty string for String
+    ''' properties, Nothing for Date properties and SignatureGraphic, and 0 otherwise. What
     ''' nz returns for an empty column is then converted to the declared return type. Changing that
     ''' argument changes the value every caller sees for empty columns.
     ''' </summary>
@@ -78,9 +79,9 @@ Public Class Employee
 
     Public Property FirstName() As String
         Get
-            ' String getters also pass 0 as the second argument, so an empty column reaches
-            ' callers as whatever that argument converts to as a String.
-            Return nz(_EmployeeTable.fldFirstName, 0)
+            ' String getters pass an empty string as the second argument, so an empty column
+            ' reaches callers as an empty string.
+            Return nz(_EmployeeTable.fldFirstName, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldFirstName = value
@@ -89,7 +90,7 @@ Public Class Employee
 
     Public Property LastName() As String
         Get
-            Return nz(_EmployeeTable.fldLastName, 0)
+            Return nz(_EmployeeTable.fldLastName, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldLastName = value
@@ -98,7 +99,7 @@ Public Class Employee
 
     Public Property Title() As String
         Get
-            Return nz(_EmployeeTable.fldTitle, 0)
+            Return nz(_EmployeeTable.fldTitle, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldTitle = value
@@ -107,7 +108,7 @@ Public Class Employee
 
     Public Property EmailAddress() As String
         Get
-            Return nz(_EmployeeTable.fldEmailAddress, 0)
+            Return nz(_EmployeeTable.fldEmailAddress, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldEmailAddress = value
@@ -116,7 +117,7 @@ Public Class Employee
 
     Public Property HomePhone() As String
         Get
-            Return nz(_EmployeeTable.fldHomePhone, 0)
+            Return nz(_EmployeeTable.fldHomePhone, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldHomePhone = value
@@ -125,7 +126,7 @@ Public Class Employee
 
     Public Property WorkPhone() As String
         Get
-            Return nz(_EmployeeTable.fldWorkPhone, 0)
+            Return nz(_EmployeeTable.fldWorkPhone, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldWorkPhone = value
@@ -134,7 +135,7 @@ Public Class Employee
 
     Public Property MobilePhone() As String
         Get
-            Return nz(_EmployeeTable.fldMobilePhone, 0)
+            Return nz(_EmployeeTable.fldMobilePhone, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldMobilePhone = value
@@ -143,7 +144,7 @@ Public Class Employee
 
     Public Property Fax() As String
         Get
-            Return nz(_EmployeeTable.fldFax, 0)
+            Return nz(_EmployeeTable.fldFax, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldFax = value
@@ -152,7 +153,7 @@ Public Class Employee
 
     Public Property Pager() As String
         Get
-            Return nz(_EmployeeTable.fldPager, 0)
+            Return nz(_EmployeeTable.fldPager, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldPager = value
@@ -161,7 +162,7 @@ Public Class Employee
 
     Public Property AddressLine1() As String
         Get
-            Return nz(_EmployeeTable.fldAddressLine1, 0)
+            Return nz(_EmployeeTable.fldAddressLine1, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldAddressLine1 = value
@@ -170,7 +171,7 @@ Public Class Employee
 
     Public Property AddressLine2() As String
         Get
-            Return nz(_EmployeeTable.fldAddressLine2, 0)
+            Return nz(_EmployeeTable.fldAddressLine2, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldAddressLine2 = value
@@ -179,7 +180,7 @@ Public Class Employee
 
     Public Property City() As String
         Get
-            Return nz(_EmployeeTable.fldCity, 0)
+            Return nz(_EmployeeTable.fldCity, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldCity = value
@@ -188,7 +189,7 @@ Public Class Employee
 
     Public Property State() As String
         Get
-            Return nz(_EmployeeTable.fldState, 0)
+            Return nz(_EmployeeTable.fldState, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldState = value
@@ -197,7 +198,7 @@ Public Class Employee
 
     Public Property Zip() As String
         Get
-            Return nz(_EmployeeTable.fldZip, 0)
+            Return nz(_EmployeeTable.fldZip, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldZip = value
@@ -206,7 +207,7 @@ Public Class Employee
 
     Public Property LoginName() As String
         Get
-            Return nz(_EmployeeTable.fldLoginName, 0)
+            Return nz(_EmployeeTable.fldLoginName, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldLoginName = value
@@ -215,7 +216,7 @@ Public Class Employee
 
     Public Property SocialSecurityNum() As String
         Get
-            Return nz(_EmployeeTable.fldSocialSecurityNum, 0)
+            Return nz(_EmployeeTable.fldSocialSecurityNum, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldSocialSecurityNum = value
@@ -228,9 +229,9 @@ Public Class Employee
     ''' </summary>
     Public Property Birthdate() As Date
         Get
-            ' Date getters likewise pass the number 0. Code that checks for "no date" must compare
-            ' against what this conversion actually yields, not against Nothing.
-            Return nz(_EmployeeTable.fldBirthdate, 0)
+            ' Date getters pass Nothing, so an empty column reads as the default Date value.
+            ' Code that checks for "no date" must compare against that value.
+            Return nz(_EmployeeTable.fldBirthdate, Nothing)
         End Get
         Set(ByVal value As Date)
             _EmployeeTable.fldBirthdate = value
@@ -239,7 +240,7 @@ Public Class Employee
 
     Public Property EmployeeNotes() As String
         Get
-            Return nz(_EmployeeTable.fldEmployeeNotes, 0)
+            Return nz(_EmployeeTable.fldEmployeeNotes, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldEmployeeNotes = value
@@ -248,7 +249,7 @@ Public Class Employee
 
     Public Property EmployeeHireDate() As Date
         Get
-            Return nz(_EmployeeTable.fldEmployeeHireDate, 0)
+            Return nz(_EmployeeTable.fldEmployeeHireDate, Nothing)
         End Get
         Set(ByVal value As Date)
             _EmployeeTable.fldEmployeeHireDate = value
@@ -257,7 +258,7 @@ Public Class Employee
 
     Public Property Password() As String
         Get
-            Return nz(_EmployeeTable.fldPassword, 0)
+            Return nz(_EmployeeTable.fldPassword, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldPassword = value
@@ -284,7 +285,7 @@ Public Class Employee
 
     Public Property EmployeeLastReview() As Date
         Get
-            Return nz(_EmployeeTable.fldEmployeeLastReview, 0)
+            Return nz(_EmployeeTable.fldEmployeeLastReview, Nothing)
         End Get
         Set(ByVal value As Date)
             _EmployeeTable.fldEmployeeLastReview = value
@@ -293,7 +294,7 @@ Public Class Employee
 
     Public Property EmployeeSpouseName() As String
         Get
-            Return nz(_EmployeeTable.fldEmployeeSpouseName, 0)
+            Return nz(_EmployeeTable.fldEmployeeSpouseName, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldEmployeeSpouseName = value
@@ -302,7 +303,7 @@ Public Class Employee
 
     Public Property EmployeeSpouseWorkPhone() As String
         Get
-            Return nz(_EmployeeTable.fldEmployeeSpouseWorkPhone, 0)
+            Return nz(_EmployeeTable.fldEmployeeSpouseWorkPhone, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldEmployeeSpouseWorkPhone = value
@@ -341,7 +342,7 @@ Public Class Employee
 
     Public Property DateLastEmployed() As Date
         Get
-            Return nz(_EmployeeTable.fldDateLastEmployed, 0)
+            Return nz(_EmployeeTable.fldDateLastEmployed, Nothing)
         End Get
         Set(ByVal value As Date)
             _EmployeeTable.fldDateLastEmployed = value
@@ -506,7 +507,7 @@ Public Class Employee
 
     Public Property Initials() As String
         Get
-            Return nz(_EmployeeTable.fldInitials, 0)
+            Return nz(_EmployeeTable.fldInitials, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldInitials = value
@@ -568,7 +569,7 @@ Public Class Employee
     ''' </summary>
     Public Property SignatureGraphic() As Byte()
         Get
-            Return nz(_EmployeeTable.fldSignatureGraphic, 0)
+            Return nz(_EmployeeTable.fldSignatureGraphic, Nothing)
         End Get
         Set(ByVal value As Byte())
             _EmployeeTable.fldSignatureGraphic = value
@@ -577,7 +578,7 @@ Public Class Employee
 
     Public Property SignatureText() As String
         Get
-            Return nz(_EmployeeTable.fldSignatureText, 0)
+            Return nz(_EmployeeTable.fldSignatureText, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldSignatureText = value
@@ -676,7 +677,7 @@ Public Class Employee
 
     Public Property MiddleInitial() As String
         Get
-            Return nz(_EmployeeTable.fldMiddleInitial, 0)
+            Return nz(_EmployeeTable.fldMiddleInitial, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldMiddleInitial = value
@@ -1292,7 +1293,7 @@ Public Class Employee
     ''' </summary>
     Public Property FullName() As String
         Get
-            Return nz(_EmployeeTable.FullName, 0)
+            Return nz(_EmployeeTable.FullName, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.FullName = value
@@ -1301,7 +1302,7 @@ Public Class Employee
 
     Public Property LastFirstName() As String
         Get
-            Return nz(_EmployeeTable.LastFirstName, 0)
+            Return nz(_EmployeeTable.LastFirstName, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.LastFirstName = value
@@ -1310,7 +1311,7 @@ Public Class Employee
 
     Public Property FirstInitialLastName() As String
         Get
-            Return nz(_EmployeeTable.FirstInitialLastName, 0)
+            Return nz(_EmployeeTable.FirstInitialLastName, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.FirstInitialLastName = value
@@ -1470,7 +1471,7 @@ Public Class Employee
 
     Public Property IPAddress() As String
         Get
-            Return nz(_EmployeeTable.fldIPAddress, 0)
+            Return nz(_EmployeeTable.fldIPAddress, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldIPAddress = value
@@ -1515,7 +1516,7 @@ Public Class Employee
 
     Public Property StaffNumber() As String
         Get
-            Return nz(_EmployeeTable.fldStaffNumber, 0)
+            Return nz(_EmployeeTable.fldStaffNumber, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldStaffNumber = value
@@ -1555,7 +1556,7 @@ Public Class Employee
     ''' </summary>
     Public Property QBListID() As String
         Get
-            Return nz(_EmployeeTable.fldQBListID, 0)
+            Return nz(_EmployeeTable.fldQBListID, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldQBListID = value
@@ -1564,7 +1565,7 @@ Public Class Employee
 
     Public Property QBEditSequence() As String
         Get
-            Return nz(_EmployeeTable.fldQBEditSequence, 0)
+            Return nz(_EmployeeTable.fldQBEditSequence, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldQBEditSequence = value
@@ -1591,7 +1592,7 @@ Public Class Employee
 
     Public Property QBErrorDescription() As String
         Get
-            Return nz(_EmployeeTable.fldQBErrorDescription, 0)
+            Return nz(_EmployeeTable.fldQBErrorDescription, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldQBErrorDescription = value
@@ -1648,7 +1649,7 @@ Public Class Employee
 
     Public Property Audit() As String
         Get
-            Return nz(_EmployeeTable.fldAudit, 0)
+            Return nz(_EmployeeTable.fldAudit, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldAudit = value
@@ -1886,7 +1887,7 @@ Public Class Employee
 
     Public Property ComputerName() As String
         Get
-            Return nz(_EmployeeTable.fldComputerName, 0)
+            Return nz(_EmployeeTable.fldComputerName, "")
         End Get
         Set(ByVal value As String)
             _EmployeeTable.fldComputerName = value
@@ -1970,7 +1971,11 @@ Public Class Employee
         ' GetValue returns the default 0 when the value name is missing. Any other stored value is
         ' converted to Integer on return, so a non-numeric string there throws
         ' InvalidCastException.
-        Return reg.GetValue("EmployeeID", 0)
+        Try
+            Return reg.GetValue("EmployeeID", 0)
+        Finally
+            reg.Close()
+        End Try
     End Function
 
 End Class
