@@ -55,7 +55,7 @@ Public Class ExpenseCode
 
     Public Property Description() As String
         Get
-            Return nz(_ExpenseCodeTable.fldTCExpenseCodeDesc, 0)
+            Return nz(_ExpenseCodeTable.fldTCExpenseCodeDesc, "")
         End Get
         Set(ByVal value As String)
             _ExpenseCodeTable.fldTCExpenseCodeDesc = value
@@ -82,7 +82,7 @@ Public Class ExpenseCode
 
     Public Property QBDescription() As String
         Get
-            Return nz(_ExpenseCodeTable.fldQBDescription, 0)
+            Return nz(_ExpenseCodeTable.fldQBDescription, "")
         End Get
         Set(ByVal value As String)
             _ExpenseCodeTable.fldQBDescription = value
@@ -91,7 +91,7 @@ Public Class ExpenseCode
 
     Public Property QBListID() As String
         Get
-            Return nz(_ExpenseCodeTable.fldQBListID, 0)
+            Return nz(_ExpenseCodeTable.fldQBListID, "")
         End Get
         Set(ByVal value As String)
             _ExpenseCodeTable.fldQBListID = value
@@ -100,7 +100,7 @@ Public Class ExpenseCode
 
     Public Property QBErrorDescription() As String
         Get
-            Return nz(_ExpenseCodeTable.fldQBErrorDescription, 0)
+            Return nz(_ExpenseCodeTable.fldQBErrorDescription, "")
         End Get
         Set(ByVal value As String)
             _ExpenseCodeTable.fldQBErrorDescription = value
@@ -109,7 +109,7 @@ Public Class ExpenseCode
 
     Public Property QBEditSequence() As String
         Get
-            Return nz(_ExpenseCodeTable.fldQBEditSequence, 0)
+            Return nz(_ExpenseCodeTable.fldQBEditSequence, "")
         End Get
         Set(ByVal value As String)
             _ExpenseCodeTable.fldQBEditSequence = value
@@ -118,7 +118,7 @@ Public Class ExpenseCode
 
     Public Property QBLiabilityAccount() As String
         Get
-            Return nz(_ExpenseCodeTable.fldQBLiabilityAccount, 0)
+            Return nz(_ExpenseCodeTable.fldQBLiabilityAccount, "")
         End Get
         Set(ByVal value As String)
             _ExpenseCodeTable.fldQBLiabilityAccount = value
@@ -127,7 +127,7 @@ Public Class ExpenseCode
 
     Public Property QBExpenseAccount() As String
         Get
-            Return nz(_ExpenseCodeTable.fldQBExpenseAccount, 0)
+            Return nz(_ExpenseCodeTable.fldQBExpenseAccount, "")
         End Get
         Set(ByVal value As String)
             _ExpenseCodeTable.fldQBExpenseAccount = value
@@ -136,7 +136,7 @@ Public Class ExpenseCode
 
     Public Property QBLiabilityAccountDesc() As String
         Get
-            Return nz(_ExpenseCodeTable.fldQBLiabilityAccountDesc, 0)
+            Return nz(_ExpenseCodeTable.fldQBLiabilityAccountDesc, "")
         End Get
         Set(ByVal value As String)
             _ExpenseCodeTable.fldQBLiabilityAccountDesc = value
@@ -145,7 +145,7 @@ Public Class ExpenseCode
 
     Public Property QBExpenseAccountDesc() As String
         Get
-            Return nz(_ExpenseCodeTable.fldQBExpenseAccountDesc, 0)
+            Return nz(_ExpenseCodeTable.fldQBExpenseAccountDesc, "")
         End Get
         Set(ByVal value As String)
             _ExpenseCodeTable.fldQBExpenseAccountDesc = value
