@@ -458,9 +458,12 @@ Public Class Document
                 fn = fna(1)
             End If
 
-            ' FileInfo throws on an empty string, so a document with no path raises an exception
-            ' here rather than reporting True. IconImage catches the same case and returns
+            ' FileInfo throws on an empty string, so a document with no path is reported as
+            ' missing before FileInfo is built. IconImage catches the same case and returns
             ' Nothing.
+            If fn.Trim() = "" Then
+                Return True
+            End If
             Dim fi As New IO.FileInfo(fn)
             If fi.Exists Then
                 Return False
@@ -723,7 +726,9 @@ Public Class Document
                 Else
 
                     Dim fi_bmp As Bitmap
-                    fi_bmp = System.Drawing.Icon.ExtractAssociatedIcon(fi.FullName).ToBitmap
+                    Using ico As System.Drawing.Icon = System.Drawing.Icon.ExtractAssociatedIcon(fi.FullName)
+                        fi_bmp = ico.ToBitmap
+                    End Using
                     Return fi_bmp
 
                 End If
