@@ -398,6 +398,7 @@ Public Class MyCompanyInfo
                 .fldInvoiceDefaultIncludeExpense = Info.Info1.fldInvoiceDefaultIncludeExpense
                 .fldInvoiceDefaultDiscountDesc = Info.Info1.fldInvoiceDefaultDiscountDesc
                 .fldInvoiceDefaultPrevBalanceDesc = Info.Info1.fldInvoiceDefaultPrevBalanceDesc
+                .fldInvoiceDefaultPaymentDesc = Info.Info1.fldInvoiceDefaultPaymentDesc
                 .fldinvoiceDefaultBalanceDueDesc = Info.Info1.fldinvoiceDefaultBalanceDueDesc
                 .fldInstallDate = Info.Info1.fldInstallDate
                 .fldPassword = Info.Info1.fldPassword
