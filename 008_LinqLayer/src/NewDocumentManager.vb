@@ -32,6 +32,7 @@ Public Class NewDocumentManager
                             ' failure is only shown, and the file stays in its new folder.
                             db.SubmitChanges()
                         Catch errdb As Exception
+                            db.tblDocuments.DeleteOnSubmit(d.DocumentTable)
                             MsgBox(errdb.Message)
                         End Try
                     End If
@@ -54,6 +55,7 @@ Public Class NewDocumentManager
                     Try
                         db.SubmitChanges()
                     Catch errdb As Exception
+                        db.tblDocuments.DeleteOnSubmit(d.DocumentTable)
                         MsgBox(errdb.Message)
                     End Try
                 End If
