@@ -41,11 +41,13 @@ Public Class PaymentManager
         db.SubmitChanges()
     End Sub
     ''' <summary>
-    ''' Submits at once, so this also sends any other pending inserts or edits in the context.
+    ''' For a saved payment, submits at once, so this also sends any other pending inserts or edits in the context.
     ''' </summary>
     Public Sub Delete(ByVal pmt As Payment)
-        db.tblPayments.DeleteOnSubmit(pmt.PaymentTable)
-        db.SubmitChanges()
+        If pmt.PaymentID <> 0 Then
+            db.tblPayments.DeleteOnSubmit(pmt.PaymentTable)
+            db.SubmitChanges()
+        End If
         Remove(pmt)
     End Sub
 End Class
