@@ -1091,7 +1091,7 @@ Public Class Project
                      Where x.fldStatusID = CurrentStatusID
                 ' Only the first matching status row is used; with no match the note is blank.
                 If q.Count > 0 Then
-                    Return nz(q(0).fldStatusNote, "")
+                    Return nz(q.First().fldStatusNote, "")
                 End If
                 Return ""
             End If
@@ -1112,8 +1112,8 @@ Public Class Project
                 If q.Count > 0 Then
                     ' The linked description row may be missing; the status then shows as blank
                     ' rather than failing.
-                    If Not q(0).valTblProjectStatuse Is Nothing Then
-                        Return nz(q(0).valTblProjectStatuse.fldProjectStatusDesc, "")
+                    If Not q.First().valTblProjectStatuse Is Nothing Then
+                        Return nz(q.First().valTblProjectStatuse.fldProjectStatusDesc, "")
                     End If
                     Return ""
                 End If
@@ -1182,6 +1182,7 @@ Public Class Project
             ' ignored. Example: created 1 Mar, promised 11 Mar, today 6 Mar gives Total 10, Used
             ' 5, result 0.5.
             Dim Total As Long = DateDiff(DateInterval.Day, CreatedDate, PromisedDate)
+            If Total = 0 Then Return 0
             Dim Used As Long = DateDiff(DateInterval.Day, CreatedDate, Date.Now.Date)
             ' Both values are Long, but / in Visual Basic always gives a Double, so the fraction
             ' is kept.
