@@ -90,9 +90,9 @@ Public Class Schedule
             ' also overwrites ScheduleTime. For 3/14 2:30:45 PM, fldScheduleDate becomes 3/14
             ' 12:00 AM and fldScheduleTime becomes 12/30/1899 2:30 PM.
             ScheduleTable.fldScheduleDate = Value.Date
-            ' ToShortTimeString drops the seconds, and CDate parses the joined string back using
-            ' the current culture's date and time format.
-            ScheduleTable.fldScheduleTime = CDate("12/30/1899 " & Value.ToShortTimeString)
+            ' Only the hour and minute are kept, so the seconds are dropped, and the value is
+            ' built directly on the base date without parsing text.
+            ScheduleTable.fldScheduleTime = New Date(1899, 12, 30, Value.Hour, Value.Minute, 0)
             HasChanged = True
             HasChanged = True
         End Set
@@ -110,7 +110,7 @@ Public Class Schedule
             ' Only the time of day is kept. The date part of Value is discarded and seconds are
             ' dropped, so 3/14 8:05:59 AM is stored as 12/30/1899 8:05 AM. ScheduleDate is left
             ' unchanged.
-            ScheduleTable.fldScheduleTime = CDate("12/30/1899 " & Value.ToShortTimeString)
+            ScheduleTable.fldScheduleTime = New Date(1899, 12, 30, Value.Hour, Value.Minute, 0)
             HasChanged = True
         End Set
     End Property
@@ -750,7 +750,7 @@ Public Class Schedule
             ScheduleTable.fldScheduleBegin = Value
             ' Stores the full date and time here and a time-only copy on the 12/30/1899 base date
             ' in fldScheduleBeginTime, so the two agree when set through this property.
-            ScheduleTable.fldScheduleBeginTime = CDate("12/30/1899 " & Value.ToShortTimeString)
+            ScheduleTable.fldScheduleBeginTime = New Date(1899, 12, 30, Value.Hour, Value.Minute, 0)
             HasChanged = True
         End Set
     End Property
@@ -763,7 +763,7 @@ Public Class Schedule
             ' Same split as ScheduleBegin: the full value here, and a time-only copy with seconds
             ' dropped in fldScheduleEndTime.
             ScheduleTable.fldScheduleEnd = Value
-            ScheduleTable.fldScheduleEndTime = CDate("12/30/1899 " & Value.ToShortTimeString)
+            ScheduleTable.fldScheduleEndTime = New Date(1899, 12, 30, Value.Hour, Value.Minute, 0)
             HasChanged = True
         End Set
     End Property
@@ -775,7 +775,7 @@ Public Class Schedule
         Set(ByVal Value As Date)
             ' Updates only the time-only column. ScheduleBegin keeps its old time unless it is set
             ' directly or through TimeString.
-            ScheduleTable.fldScheduleBeginTime = CDate("12/30/1899 " & Value.ToShortTimeString)
+            ScheduleTable.fldScheduleBeginTime = New Date(1899, 12, 30, Value.Hour, Value.Minute, 0)
             HasChanged = True
         End Set
     End Property
@@ -786,7 +786,7 @@ Public Class Schedule
         End Get
         Set(ByVal Value As Date)
             ' Updates only fldScheduleEndTime. ScheduleEnd is not changed to match.
-            ScheduleTable.fldScheduleEndTime = CDate("12/30/1899 " & Value.ToShortTimeString)
+            ScheduleTable.fldScheduleEndTime = New Date(1899, 12, 30, Value.Hour, Value.Minute, 0)
             HasChanged = True
         End Set
     End Property
