@@ -69,8 +69,10 @@ Public Class WorkCodeManager
     ''' The row is deleted from the database before it is removed from the list.
     ''' </summary>
     Public Shadows Sub Delete(ByVal wc As WorkCode)
-        db.valTblWorkCodes.DeleteOnSubmit(wc.WorkCodeTable)
-        db.SubmitChanges()
+        If wc.WorkCodeID <> 0 Then
+            db.valTblWorkCodes.DeleteOnSubmit(wc.WorkCodeTable)
+            db.SubmitChanges()
+        End If
         MyBase.Remove(wc)
     End Sub
 #End Region
