@@ -19,7 +19,7 @@ Public Class ContactRelationship
     ''' all stay Nothing.
     ''' </summary>
     Public Sub New(ByVal RelationID As Integer, ByVal MainContact As Contact)
-        Dim OPDB As OfficeToolsDataContext = New OfficeToolsDataContext(Utility.GetSQLConnectionString)
+        Using OPDB As OfficeToolsDataContext = New OfficeToolsDataContext(Utility.GetSQLConnectionString)
         Dim RelatedContact As tblRelationship
 
         Dim RelationRecords = From x In OPDB.tblRelationships Where x.fldRelationshipID = RelationID
@@ -36,6 +36,7 @@ Public Class ContactRelationship
             End If
             _RelationType = New RelationshipType(RelatedContact.fldRelationshipTypeID)
         Next
+        End Using
     End Sub
 
 
