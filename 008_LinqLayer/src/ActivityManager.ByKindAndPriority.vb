@@ -13,10 +13,12 @@ Partial Public Class ActivityManager
 
         ' Stays unexecuted until it is enumerated, so every branch only describes the SQL. Nothing
         ' is read from the database until the loop below.
-        Dim query As IQueryable(Of tblCurrentEvent)
-        ' Each branch builds the whole query for one sort direction. Every OrderBy value needs a
-        ' Case in both Select Case blocks, or query is never assigned for that value and the For
-        ' Each below has nothing to run on. A new sort column must be added to both.
+        Dim query As IQueryable(Of tblCurrentEvent) =
+            From a In db.tblCurrentEvents
+            Where a.fldEmployeeID = EmployeeID And (a.fldDone = False Or ShowCompleted = True) And a.fldActivityListDate <= dtDate
+            Select a
+        ' Each branch builds the whole query for one sort direction. An OrderBy value with no Case,
+        ' such as Alerts, keeps the unsorted query above. A new sort column must be added to both.
         If descending Then
             Select Case Order
                 Case OrderBy.Company
