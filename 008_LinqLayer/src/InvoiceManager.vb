@@ -100,8 +100,8 @@ Public Class InvoiceManager
         db.SubmitChanges()
     End Sub
     Public Sub Delete(ByVal Inv As Invoice)
-        ' Only queues the delete. The row leaves the database on the next Save.
-        db.tblInvoices.DeleteOnSubmit(Inv.InvoiceTable)
+        ' Only queues the delete of a stored invoice. The row leaves the database on the next Save.
+        If Inv.InvoiceID <> 0 Then db.tblInvoices.DeleteOnSubmit(Inv.InvoiceTable)
         Remove(Inv)
     End Sub
 End Class
