@@ -93,10 +93,10 @@ Public Class MyCompany
         ''' </summary>
         Public Property CompanyID As Integer
             Get
-                ' Every getter in this class passes the column through Utility.nz with 0 as
-                ' the second argument, whatever the property type is. What a null column
-                ' yields therefore depends on Utility.nz and on the conversion to the
-                ' property's type.
+                ' Every getter in this class passes the column through Utility.nz: with "" for
+                ' String, Nothing for Date and Byte() and 0 for other properties, apart from the
+                ' install date, the purchase settings and the password, which pass 0. What a null
+                ' column yields then depends on the conversion to the property's type.
                 Return Utility.nz(MyCompanyInfoTable.fldCompanyID, 0)
             End Get
             Set(ByVal value As Integer)
@@ -107,12 +107,12 @@ Public Class MyCompany
             End Set
         End Property
         ''' <summary>
-        ''' String properties also pass 0 as the second argument to Utility.nz. Whatever that
-        ''' returns for a null column is then converted to String on return.
+        ''' String properties pass "" as the second argument to Utility.nz, so a null column reads
+        ''' as an empty string.
         ''' </summary>
         Public Property CompanyName As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldCompanyName, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldCompanyName, "")
             End Get
             Set(ByVal value As String)
                 ' A Nothing value is written as it stands. The String setters do not trim,
@@ -126,7 +126,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property AddressLine1 As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldAddressLine1, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldAddressLine1, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldAddressLine1 = value
@@ -134,7 +134,7 @@ Public Class MyCompany
         End Property
         Public Property AddressLine2 As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldAddressLine2, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldAddressLine2, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldAddressLine2 = value
@@ -142,7 +142,7 @@ Public Class MyCompany
         End Property
         Public Property City As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldCity, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldCity, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldCity = value
@@ -150,7 +150,7 @@ Public Class MyCompany
         End Property
         Public Property State As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldState, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldState, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldState = value
@@ -158,7 +158,7 @@ Public Class MyCompany
         End Property
         Public Property Zip As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldZip, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldZip, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldZip = value
@@ -170,7 +170,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property VoicePhone1 As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldVoicePhone1, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldVoicePhone1, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldVoicePhone1 = value
@@ -178,7 +178,7 @@ Public Class MyCompany
         End Property
         Public Property VoicePhone2 As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldVoicePhone2, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldVoicePhone2, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldVoicePhone2 = value
@@ -186,7 +186,7 @@ Public Class MyCompany
         End Property
         Public Property FaxPhone As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldFaxPhone, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldFaxPhone, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldFaxPhone = value
@@ -217,12 +217,12 @@ Public Class MyCompany
             End Set
         End Property
         ''' <summary>
-        ''' Date properties pass the number 0 to Utility.nz like every other getter. The result
-        ''' for a null column depends on that call and on the conversion to Date.
+        ''' Date properties pass Nothing to Utility.nz, so a null column reads as the default Date
+        ''' value.
         ''' </summary>
         Public Property PayRollEndDate As Date
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldPayRollEndDate, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldPayRollEndDate, Nothing)
             End Get
             Set(ByVal value As Date)
                 MyCompanyInfoTable.fldPayRollEndDate = value
@@ -271,7 +271,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property InvoiceDefaultHeaderParagraph As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldInvoiceDefaultHeaderParagraph, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldInvoiceDefaultHeaderParagraph, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldInvoiceDefaultHeaderParagraph = value
@@ -279,7 +279,7 @@ Public Class MyCompany
         End Property
         Public Property InvoiceDefaultDescParagraph As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldInvoiceDefaultDescParagraph, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldInvoiceDefaultDescParagraph, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldInvoiceDefaultDescParagraph = value
@@ -287,7 +287,7 @@ Public Class MyCompany
         End Property
         Public Property InvoiceDefaultClosingParagraph As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldInvoiceDefaultClosingParagraph, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldInvoiceDefaultClosingParagraph, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldInvoiceDefaultClosingParagraph = value
@@ -323,7 +323,7 @@ Public Class MyCompany
         End Property
         Public Property InvoiceDefaultTotalLineDesc As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldInvoiceDefaultTotalLineDesc, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldInvoiceDefaultTotalLineDesc, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldInvoiceDefaultTotalLineDesc = value
@@ -383,7 +383,7 @@ Public Class MyCompany
         End Property
         Public Property InvoiceDefaultDiscountDesc As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldInvoiceDefaultDiscountDesc, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldInvoiceDefaultDiscountDesc, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldInvoiceDefaultDiscountDesc = value
@@ -391,7 +391,7 @@ Public Class MyCompany
         End Property
         Public Property InvoiceDefaultPrevBalanceDesc As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldInvoiceDefaultPrevBalanceDesc, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldInvoiceDefaultPrevBalanceDesc, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldInvoiceDefaultPrevBalanceDesc = value
@@ -399,7 +399,7 @@ Public Class MyCompany
         End Property
         Public Property InvoiceDefaultPaymentDesc As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldInvoiceDefaultPaymentDesc, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldInvoiceDefaultPaymentDesc, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldInvoiceDefaultPaymentDesc = value
@@ -412,7 +412,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property invoiceDefaultBalanceDueDesc As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldinvoiceDefaultBalanceDueDesc, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldinvoiceDefaultBalanceDueDesc, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldinvoiceDefaultBalanceDueDesc = value
@@ -471,7 +471,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property InvoiceFontType As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldInvoiceFontType, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldInvoiceFontType, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldInvoiceFontType = value
@@ -502,7 +502,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property UD1Caption As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldUD1Caption, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldUD1Caption, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldUD1Caption = value
@@ -510,7 +510,7 @@ Public Class MyCompany
         End Property
         Public Property UD2Caption As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldUD2Caption, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldUD2Caption, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldUD2Caption = value
@@ -518,7 +518,7 @@ Public Class MyCompany
         End Property
         Public Property UD3Caption As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldUD3Caption, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldUD3Caption, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldUD3Caption = value
@@ -526,7 +526,7 @@ Public Class MyCompany
         End Property
         Public Property UD4Caption As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldUD4Caption, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldUD4Caption, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldUD4Caption = value
@@ -590,7 +590,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property LetterHeadGraphic As Byte()
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldLetterHeadGraphic, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldLetterHeadGraphic, Nothing)
             End Get
             Set(ByVal value As Byte())
                 MyCompanyInfoTable.fldLetterHeadGraphic = value
@@ -711,7 +711,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property StorageCaption1 As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldStorageCaption1, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldStorageCaption1, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldStorageCaption1 = value
@@ -719,7 +719,7 @@ Public Class MyCompany
         End Property
         Public Property StorageCaption2 As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldStorageCaption2, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldStorageCaption2, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldStorageCaption2 = value
@@ -727,7 +727,7 @@ Public Class MyCompany
         End Property
         Public Property StorageCaption3 As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldStorageCaption3, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldStorageCaption3, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldStorageCaption3 = value
@@ -735,7 +735,7 @@ Public Class MyCompany
         End Property
         Public Property StorageCaption4 As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldStorageCaption4, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldStorageCaption4, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldStorageCaption4 = value
@@ -743,7 +743,7 @@ Public Class MyCompany
         End Property
         Public Property StorageCaption5 As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldStorageCaption5, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldStorageCaption5, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldStorageCaption5 = value
@@ -787,7 +787,7 @@ Public Class MyCompany
         End Property
         Public Property Subtitle As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldSubtitle, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldSubtitle, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldSubtitle = value
@@ -818,7 +818,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property invoiceDefaultZeroAmountDesc As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldinvoiceDefaultZeroAmountDesc, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldinvoiceDefaultZeroAmountDesc, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldinvoiceDefaultZeroAmountDesc = value
@@ -826,7 +826,7 @@ Public Class MyCompany
         End Property
         Public Property InvoiceFirstPageFooter As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldInvoiceFirstPageFooter, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldInvoiceFirstPageFooter, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldInvoiceFirstPageFooter = value
@@ -834,7 +834,7 @@ Public Class MyCompany
         End Property
         Public Property InvoiceBodyPageHeader As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldInvoiceBodyPageHeader, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldInvoiceBodyPageHeader, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldInvoiceBodyPageHeader = value
@@ -842,7 +842,7 @@ Public Class MyCompany
         End Property
         Public Property InvoiceBodyPageFooter As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldInvoiceBodyPageFooter, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldInvoiceBodyPageFooter, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldInvoiceBodyPageFooter = value
@@ -870,7 +870,7 @@ Public Class MyCompany
         End Property
         Public Property TimeCardNote As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldTimeCardNote, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldTimeCardNote, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldTimeCardNote = value
@@ -1015,7 +1015,7 @@ Public Class MyCompany
         End Property
         Public Property InvoiceDefaultTotalLineDescExp As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldInvoiceDefaultTotalLineDescExp, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldInvoiceDefaultTotalLineDescExp, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldInvoiceDefaultTotalLineDescExp = value
@@ -1107,7 +1107,7 @@ Public Class MyCompany
         End Property
         Public Property MileageDescription As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldMileageDescription, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldMileageDescription, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldMileageDescription = value
@@ -1179,7 +1179,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property Custom1Label As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldCustom1Label, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldCustom1Label, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldCustom1Label = value
@@ -1187,7 +1187,7 @@ Public Class MyCompany
         End Property
         Public Property Custom2Label As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldCustom2Label, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldCustom2Label, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldCustom2Label = value
@@ -1195,7 +1195,7 @@ Public Class MyCompany
         End Property
         Public Property Custom3Label As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldCustom3Label, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldCustom3Label, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldCustom3Label = value
@@ -1203,7 +1203,7 @@ Public Class MyCompany
         End Property
         Public Property Custom4Label As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldCustom4Label, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldCustom4Label, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldCustom4Label = value
@@ -1267,7 +1267,7 @@ Public Class MyCompany
         End Property
         Public Property LateChargeDescription As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldLateChargeDescription, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldLateChargeDescription, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldLateChargeDescription = value
@@ -1275,7 +1275,7 @@ Public Class MyCompany
         End Property
         Public Property LateChargeSummaryParagraph As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldLateChargeSummaryParagraph, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldLateChargeSummaryParagraph, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldLateChargeSummaryParagraph = value
@@ -1321,7 +1321,7 @@ Public Class MyCompany
         End Property
         Public Property InvoiceEmailSubject As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldInvoiceEmailSubject, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldInvoiceEmailSubject, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldInvoiceEmailSubject = value
@@ -1329,7 +1329,7 @@ Public Class MyCompany
         End Property
         Public Property InvoiceEmailMessage As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldInvoiceEmailMessage, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldInvoiceEmailMessage, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldInvoiceEmailMessage = value
@@ -1356,7 +1356,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property DocumentManageFoldersPath As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldDocumentManageFoldersPath, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldDocumentManageFoldersPath, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldDocumentManageFoldersPath = value
@@ -1391,7 +1391,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property Office As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldOffice, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldOffice, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldOffice = value
@@ -1407,7 +1407,7 @@ Public Class MyCompany
         End Property
         Public Property UD5Caption As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldUD5Caption, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldUD5Caption, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldUD5Caption = value
@@ -1415,7 +1415,7 @@ Public Class MyCompany
         End Property
         Public Property UD6Caption As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldUD6Caption, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldUD6Caption, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldUD6Caption = value
@@ -1423,7 +1423,7 @@ Public Class MyCompany
         End Property
         Public Property UD7Caption As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldUD7Caption, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldUD7Caption, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldUD7Caption = value
@@ -1431,7 +1431,7 @@ Public Class MyCompany
         End Property
         Public Property UD8Caption As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldUD8Caption, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldUD8Caption, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldUD8Caption = value
@@ -1467,7 +1467,7 @@ Public Class MyCompany
         End Property
         Public Property UDOrganizerCaption As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldUDOrganizerCaption, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldUDOrganizerCaption, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldUDOrganizerCaption = value
@@ -1475,7 +1475,7 @@ Public Class MyCompany
         End Property
         Public Property UDPayrollCaption As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldUDPayrollCaption, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldUDPayrollCaption, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldUDPayrollCaption = value
@@ -1483,7 +1483,7 @@ Public Class MyCompany
         End Property
         Public Property UDSalesCaption As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldUDSalesCaption, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldUDSalesCaption, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldUDSalesCaption = value
@@ -1491,7 +1491,7 @@ Public Class MyCompany
         End Property
         Public Property UDEstimateCaption As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldUDEstimateCaption, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldUDEstimateCaption, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldUDEstimateCaption = value
@@ -1499,7 +1499,7 @@ Public Class MyCompany
         End Property
         Public Property UDAccountingCaption As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldUDAccountingCaption, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldUDAccountingCaption, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldUDAccountingCaption = value
@@ -1507,7 +1507,7 @@ Public Class MyCompany
         End Property
         Public Property UDTaxCaption As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldUDTaxCaption, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldUDTaxCaption, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldUDTaxCaption = value
@@ -1515,7 +1515,7 @@ Public Class MyCompany
         End Property
         Public Property UDPersonalCaption As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldUDPersonalCaption, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldUDPersonalCaption, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldUDPersonalCaption = value
@@ -1523,7 +1523,7 @@ Public Class MyCompany
         End Property
         Public Property UDMarketingCaption As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldUDMarketingCaption, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldUDMarketingCaption, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldUDMarketingCaption = value
@@ -1646,7 +1646,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property EmailSMTPServer As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldEmailSMTPServer, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldEmailSMTPServer, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldEmailSMTPServer = value
@@ -1654,7 +1654,7 @@ Public Class MyCompany
         End Property
         Public Property EmailSMTPAccount As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldEmailSMTPAccount, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldEmailSMTPAccount, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldEmailSMTPAccount = value
@@ -1662,7 +1662,7 @@ Public Class MyCompany
         End Property
         Public Property EmailSMTPPassword As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldEmailSMTPPassword, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldEmailSMTPPassword, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldEmailSMTPPassword = value
@@ -1670,7 +1670,7 @@ Public Class MyCompany
         End Property
         Public Property EmailSMTPMailFrom As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldEmailSMTPMailFrom, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldEmailSMTPMailFrom, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldEmailSMTPMailFrom = value
@@ -1721,7 +1721,7 @@ Public Class MyCompany
         End Property
         Public Property ConflictCheckText As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldConflictCheckText, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldConflictCheckText, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldConflictCheckText = value
@@ -1740,7 +1740,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property QBMileageDescription As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldQBMileageDescription, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldQBMileageDescription, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldQBMileageDescription = value
@@ -1748,7 +1748,7 @@ Public Class MyCompany
         End Property
         Public Property QBDiscountDescription As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldQBDiscountDescription, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldQBDiscountDescription, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldQBDiscountDescription = value
@@ -1756,7 +1756,7 @@ Public Class MyCompany
         End Property
         Public Property QBLateFeeDescription As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldQBLateFeeDescription, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldQBLateFeeDescription, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldQBLateFeeDescription = value
@@ -1772,7 +1772,7 @@ Public Class MyCompany
         End Property
         Public Property QBSummaryInvDescription As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldQBSummaryInvDescription, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldQBSummaryInvDescription, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldQBSummaryInvDescription = value
@@ -1780,7 +1780,7 @@ Public Class MyCompany
         End Property
         Public Property QBExpenseDescription As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldQBExpenseDescription, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldQBExpenseDescription, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldQBExpenseDescription = value
@@ -1874,7 +1874,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property ScheduleTypeID As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldScheduleTypeID, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldScheduleTypeID, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldScheduleTypeID = value
@@ -1974,7 +1974,7 @@ Public Class MyCompany
         End Property
         Public Property AddressLine3 As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldAddressLine3, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldAddressLine3, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldAddressLine3 = value
@@ -2020,7 +2020,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property DefaultAreaCode As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldDefaultAreaCode, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldDefaultAreaCode, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldDefaultAreaCode = value
@@ -2223,7 +2223,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property APAccountRefListID As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldAPAccountRefListID, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldAPAccountRefListID, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldAPAccountRefListID = value
@@ -2301,7 +2301,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property BeginningDate As Date
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldBeginningDate, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldBeginningDate, Nothing)
             End Get
             Set(ByVal value As Date)
                 MyCompanyInfoTable.fldBeginningDate = value
@@ -2309,7 +2309,7 @@ Public Class MyCompany
         End Property
         Public Property DepositToAccountListID As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldDepositToAccountListID, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldDepositToAccountListID, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldDepositToAccountListID = value
@@ -2336,7 +2336,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property Audit As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldAudit, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldAudit, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldAudit = value
@@ -2360,7 +2360,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property Custom5Label As String
             Get
-                Return Utility.nz(MyCompanyInfoTable.fldCustom5Label, 0)
+                Return Utility.nz(MyCompanyInfoTable.fldCustom5Label, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfoTable.fldCustom5Label = value
@@ -2415,7 +2415,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property QBARAccountListID As String
             Get
-                Return Utility.nz(MyCompanyInfo2Table.fldQBARAccountListID, 0)
+                Return Utility.nz(MyCompanyInfo2Table.fldQBARAccountListID, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfo2Table.fldQBARAccountListID = value
@@ -2459,7 +2459,7 @@ Public Class MyCompany
         End Property
         Public Property EmailOpening As String
             Get
-                Return Utility.nz(MyCompanyInfo2Table.fldEmailOpening, 0)
+                Return Utility.nz(MyCompanyInfo2Table.fldEmailOpening, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfo2Table.fldEmailOpening = value
@@ -2467,7 +2467,7 @@ Public Class MyCompany
         End Property
         Public Property EmailClosing As String
             Get
-                Return Utility.nz(MyCompanyInfo2Table.fldEmailClosing, 0)
+                Return Utility.nz(MyCompanyInfo2Table.fldEmailClosing, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfo2Table.fldEmailClosing = value
@@ -2475,7 +2475,7 @@ Public Class MyCompany
         End Property
         Public Property EmailReminderSubject As String
             Get
-                Return Utility.nz(MyCompanyInfo2Table.fldEmailReminderSubject, 0)
+                Return Utility.nz(MyCompanyInfo2Table.fldEmailReminderSubject, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfo2Table.fldEmailReminderSubject = value
@@ -2487,7 +2487,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property ConfirmationCallAppointmentTypes As String
             Get
-                Return Utility.nz(MyCompanyInfo2Table.fldConfirmationCallAppointmentTypes, 0)
+                Return Utility.nz(MyCompanyInfo2Table.fldConfirmationCallAppointmentTypes, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfo2Table.fldConfirmationCallAppointmentTypes = value
@@ -2518,7 +2518,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property EmailReminderScheduleTypes As String
             Get
-                Return Utility.nz(MyCompanyInfo2Table.fldEmailReminderScheduleTypes, 0)
+                Return Utility.nz(MyCompanyInfo2Table.fldEmailReminderScheduleTypes, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfo2Table.fldEmailReminderScheduleTypes = value
@@ -2566,7 +2566,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property ScheduleExcludedContactIDs As String
             Get
-                Return Utility.nz(MyCompanyInfo2Table.fldScheduleExcludedContactIDs, 0)
+                Return Utility.nz(MyCompanyInfo2Table.fldScheduleExcludedContactIDs, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfo2Table.fldScheduleExcludedContactIDs = value
@@ -2610,7 +2610,7 @@ Public Class MyCompany
         End Property
         Public Property PortalAlias As String
             Get
-                Return Utility.nz(MyCompanyInfo2Table.fldPortalAlias, 0)
+                Return Utility.nz(MyCompanyInfo2Table.fldPortalAlias, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfo2Table.fldPortalAlias = value
@@ -2736,7 +2736,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property QBCompanyPath As String
             Get
-                Return Utility.nz(MyCompanyInfo2Table.fldQBCompanyPath, 0)
+                Return Utility.nz(MyCompanyInfo2Table.fldQBCompanyPath, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfo2Table.fldQBCompanyPath = value
@@ -2744,7 +2744,7 @@ Public Class MyCompany
         End Property
         Public Property QBPayrollAccount As String
             Get
-                Return Utility.nz(MyCompanyInfo2Table.fldQBPayrollAccount, 0)
+                Return Utility.nz(MyCompanyInfo2Table.fldQBPayrollAccount, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfo2Table.fldQBPayrollAccount = value
@@ -2755,7 +2755,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property TemplateDirectory As String
             Get
-                Return Utility.nz(MyCompanyInfo2Table.fldTemplateDirectory, 0)
+                Return Utility.nz(MyCompanyInfo2Table.fldTemplateDirectory, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfo2Table.fldTemplateDirectory = value
@@ -2783,7 +2783,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property dFID As String
             Get
-                Return Utility.nz(MyCompanyInfo2Table.dFID, 0)
+                Return Utility.nz(MyCompanyInfo2Table.dFID, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfo2Table.dFID = value
@@ -2805,7 +2805,7 @@ Public Class MyCompany
         ''' </summary>
         Public Property DropFolderNewFileEmail As String
             Get
-                Return Utility.nz(MyCompanyInfo2Table.DropFolderNewFileEmail, 0)
+                Return Utility.nz(MyCompanyInfo2Table.DropFolderNewFileEmail, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfo2Table.DropFolderNewFileEmail = value
@@ -2813,7 +2813,7 @@ Public Class MyCompany
         End Property
         Public Property MyDropFolderName As String
             Get
-                Return Utility.nz(MyCompanyInfo2Table.MyDropFolderName, 0)
+                Return Utility.nz(MyCompanyInfo2Table.MyDropFolderName, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfo2Table.MyDropFolderName = value
@@ -2821,7 +2821,7 @@ Public Class MyCompany
         End Property
         Public Property DropFolderNewFileSubject As String
             Get
-                Return Utility.nz(MyCompanyInfo2Table.DropFolderNewFileSubject, 0)
+                Return Utility.nz(MyCompanyInfo2Table.DropFolderNewFileSubject, "")
             End Get
             Set(ByVal value As String)
                 MyCompanyInfo2Table.DropFolderNewFileSubject = value
