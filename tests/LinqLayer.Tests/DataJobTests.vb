@@ -81,6 +81,8 @@ Public Class ContactsTests
         b.City = "Springfield" : m.SaveAll()
         Dim loaded = New ContactManager(b.ContactID, ContactManager.ID_Type.ContactID).Single
         Assert.Equal({b.CompanyName, b.CompanyName, "Springfield", "2"}, {loaded.CompanyName, loaded.PrintAs, loaded.City, CStr(loaded.InvoiceTypeSource)})
+        ' Columns that CreateNew leaves empty read as 0 and False.
+        Assert.Equal({0, 0, 0}, {loaded.StateID, loaded.InvoiceDefaultEmailFormat, CInt(loaded.SendDemo)})
         Insert(New tblCall With {.fldContactID = b.ContactID})
         Assert.Equal(0, AnswerYes(Sub() m.Delete(a)))
         Assert.Equal(1, AnswerYes(Sub() m.Delete(b)))
@@ -111,11 +113,15 @@ Public Class ContactsTests
         Dim kind = Insert(New valTblBusinessRelationship With {.fldBusinessRelationDesc = "Partner"})
         Insert(New tblAltContact With {.fldContactID = one.fldContactID, .fldFirstName = "Al"})
         Insert(New tblFamilyInfo With {.fldContactID = one.fldContactID, .fldFirstName = "Kid"})
-        Insert(New tblRelationship With {.fldContact1 = two.fldContactID, .fldContact2 = one.fldContactID, .fldRelationshipTypeID = kind.fldBusinessRelationID})
+        ' Two people with no company name are two relationships, not one.
+        For Each other In {two, Insert(New tblContact With {.fldFirstName = "Pat"}), Insert(New tblContact With {.fldFirstName = "Lee"})}
+            Insert(New tblRelationship With {.fldContact1 = other.fldContactID, .fldContact2 = one.fldContactID, .fldRelationshipTypeID = kind.fldBusinessRelationID})
+        Next
         Dim c = New ContactManager(one.fldContactID, ContactManager.ID_Type.ContactID).Single
         Assert.Equal("Al", c.AltContacts.Single.FirstName)
         Assert.Equal("Kid", c.Dependants.Single.FirstName)
-        Dim r = c.Relationships.Single
+        Assert.Equal(3, c.Relationships.Count)
+        Dim r = c.Relationships.Single(Function(x) x.Contact2.ContactID = two.fldContactID)
         Assert.Equal({two.fldCompanyName, "Partner"}, {r.Contact2Name, r.RelationshipTypeDesc})
     End Sub
 
@@ -175,6 +181,10 @@ Public Class ActivityListTests
                 Next
             Next
         Next
+        ' Alerts has no sort column: the lists keep their filters, unsorted.
+        Assert.Equal(3, New ActivityManager(emp, True, True, True, True, True, True, True, True, True, upTo, ActivityManager.OrderBy.Alerts, False).Count)
+        Assert.Equal(3, New ActivityManager(emp, True, True, True, True, True, True, True, True, True, upTo, ActivityManager.OrderBy.Alerts, True, tag.ToLower).Count)
+        Assert.Equal(2, New ActivityManager(emp, True, True, True, True, True, True, True, True, True, upTo, ActivityManager.OrderBy.Alerts, False, 1).Count)
         Dim ids = Function(m As IEnumerable(Of Activity)) m.Select(Function(a) a.EventID).OrderBy(Function(i) i).ToArray
         Dim idsOf = Function(i As Integer()) i.Select(Function(x) acts(x).EventID).OrderBy(Function(x) x).ToArray
         Assert.Equal(idsOf({0, 1, 2}), ids(New ActivityManager(emp)))
@@ -242,10 +252,17 @@ Public Class CallsToDosScheduleTests
     <Fact>
     Public Sub ScheduleManagerAddsSavesListsAndDeletes()
         Dim contact = N(), emp = N(), m As New ScheduleManager(emp), d = New Date(2091, 7, 1)
-        For i = 0 To 2
-            Dim s = m.AddNew()
-            s.EmployeeID = emp : s.ContactID = If(i = 2, contact + 1, contact) : s.ScheduleDate = d.AddDays(i) : s.Completed = (i = 1)
-        Next
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB") ' day first
+        Try
+            For i = 0 To 2
+                Dim s = m.AddNew()
+                s.EmployeeID = emp : s.ContactID = If(i = 2, contact + 1, contact) : s.ScheduleDate = d.AddDays(i).AddHours(9.5) : s.Completed = (i = 1)
+            Next
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Assert.Equal(New Date(1899, 12, 30, 9, 30, 0), m(0).ScheduleTime)
         m.Save()
         Dim ids = Function(l As ScheduleManager) l.Select(Function(s) s.ScheduleID).OrderBy(Function(i) i).ToArray
         Dim idsOf = Function(i As Integer()) i.Select(Function(x) m(x).ScheduleID).ToArray
@@ -316,6 +333,7 @@ Public Class TimeCardsTests
         LookupRoundTrip(Function() New WorkCodeManager(), "Description")
         Dim m As New WorkCodeManager(False), old = m.AddNew()
         old.Description = U() : old.Current = False : m.Save()
+        m.Delete(m.AddNew()) ' never saved
         Assert.DoesNotContain(New WorkCodeManager(), Function(w) w.WorkCodeID = old.WorkCodeID)
         Assert.Contains(New WorkCodeManager(False), Function(w) w.WorkCodeID = old.WorkCodeID)
     End Sub
@@ -330,6 +348,7 @@ Public Class InvoicesPaymentsTests
             Dim inv = m.AddNew()
             inv.ContactID = contact : inv.FontType = "Arial" : inv.FontSize = 10 : inv.InvoiceStatus = s : inv.InvoiceDate = d.AddMonths(m.Count - 1)
         Next
+        m.Delete(m.AddNew()) ' never saved
         m.Save()
         Dim ids = Function(l As InvoiceManager) l.Select(Function(i) i.InvoiceID).OrderBy(Function(i) i).ToArray
         Dim idsOf = Function(i As Integer()) i.Select(Function(x) m(x).InvoiceID).ToArray
@@ -351,6 +370,7 @@ Public Class InvoicesPaymentsTests
         Assert.Equal(199.75, New PaymentManager(contact).Sum(Function(p) p.Amount))
         Assert.Contains(New PaymentManager(), Function(p) p.PaymentID = m(0).PaymentID)
         m.Delete(m(0))
+        m.Delete(m.AddNew()) ' never saved
         Assert.Equal(74.25, New PaymentManager(contact).Single.Amount)
     End Sub
 End Class
@@ -376,6 +396,7 @@ Public Class DocumentsTests
         Assert.Equal({"b.doc"}, filtered(Sub(m) m.AddFilter("DO", True)))
         Assert.Equal({"a.pdf"}, filtered(Sub(m) m.AddFilter("A", False)))
         Assert.Contains(New DocumentManager(), Function(x) x.DocumentID = rows(0).fldDocumentID)
+        Assert.True(New DocumentManager(contact).All(Function(x) x.IsMissing)) ' no path stored
     End Sub
 
     <Fact>
@@ -436,13 +457,14 @@ Public Class CompanySettingsTests
     Public Sub MyCompanyReadsAndSavesBothTables()
         Dim name = U(), portal = N(), c As New MyCompany(0)
         Dim oldName = c.MyCompany1.CompanyName, oldPortal = c.MyCompany2.PortalID
-        c.MyCompany1.CompanyName = name : c.MyCompany2.PortalID = portal
+        Dim oldCaption = c.MyCompany1.UD1Caption
+        c.MyCompany1.CompanyName = name : c.MyCompany2.PortalID = portal : c.MyCompany1.UD1Caption = Nothing
         c.Save()
         Try
             Dim again As New MyCompany(0)
-            Assert.Equal({name, CStr(portal), "6"}, {again.MyCompany1.CompanyName, CStr(again.MyCompany2.PortalID), CStr(again.MyCompany1.PeriodEndingWeekDay)})
+            Assert.Equal({name, CStr(portal), "6", ""}, {again.MyCompany1.CompanyName, CStr(again.MyCompany2.PortalID), CStr(again.MyCompany1.PeriodEndingWeekDay), again.MyCompany1.UD1Caption})
         Finally
-            c.MyCompany1.CompanyName = oldName : c.MyCompany2.PortalID = oldPortal : c.Save()
+            c.MyCompany1.CompanyName = oldName : c.MyCompany2.PortalID = oldPortal : c.MyCompany1.UD1Caption = oldCaption : c.Save()
         End Try
     End Sub
 End Class

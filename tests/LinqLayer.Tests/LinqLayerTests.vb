@@ -29,6 +29,13 @@ Public Class LinqLayerTests
     End Sub
 
     <Fact>
+    Public Sub EmployeeWithEmptyColumnsReadsEmptyTextAndNoDate()
+        Dim e = New EmployeeManager(Insert(New tblEmployee With {.fldFirstName = "Dana", .fldTimeCardSummaryListShowStartEndTimes = False}).fldEmployeeID).Single
+        Assert.Equal({"Dana", "", ""}, {e.FirstName, e.Title, e.Initials})
+        Assert.Equal({Date.MinValue, Date.MinValue}, {e.Birthdate, e.EmployeeHireDate})
+    End Sub
+
+    <Fact>
     Public Sub GetPortGivesTheEmployeesPorts()
         Dim emp = N()
         Insert(New PortConfig With {.EmployeeID = emp, .otReceivePort = 5101, .emSendPort = 5202})
@@ -66,12 +73,16 @@ Public Class LinqLayerTests
     Public Sub UpdateCurrentStatusTakesTheLatestStatus()
         Dim proj = NewProject()
         For Each emp In {11, 12}
-            Dim st = Insert(New tblProjectStatus With {.fldStatusEmployeeID = emp, .fldStatusLocationID = 3})
+            Dim st = Insert(New tblProjectStatus With {.fldStatusEmployeeID = emp, .fldStatusLocationID = 3, .fldStatusNote = "note " & emp})
             Insert(New tblProjectStatusRelation With {.fldProjectID = proj, .fldProjectStatusID = st.fldStatusID})
         Next
         Call New Project().UpdateCurrentStatus(proj)
         Dim p = GetProject(proj)
         Assert.Equal(12, p.fldCurrentStatusRepID.Value)
+        Dim wrapped As New Project(p)
+        Assert.Equal({"note 12", ""}, {wrapped.StatusNote, wrapped.StatusDescription}) ' the status has no description row
+        wrapped.CreatedDate = Date.Today : wrapped.PromisedDate = Date.Today
+        Assert.Equal(0.0, wrapped.DeliveryPercentage)
         Assert.Equal(Db().tblProjectStatusRelations.Where(Function(r) r.fldProjectID = proj).Max(Function(r) r.fldProjectStatusID), p.fldProjectCurrentStatusID)
     End Sub
 
@@ -151,9 +162,13 @@ Public Class LinqLayerTests
 
     <Fact>
     Public Sub MyCompanyInfoLoadsCompanyZero()
+        Using d = Db()
+            d.tblMyCompanyInfos.Single(Function(x) x.fldCompanyID = 0).fldInvoiceDefaultPaymentDesc = "Payment received" : d.SubmitChanges()
+        End Using
         Dim c As New MyCompanyInfo(0)
         Assert.Equal(6S, c.fldPeriodEndingWeekDay.Value)
         Assert.Equal(1, c.fldPayPeriodID.Value)
+        Assert.Equal("Payment received", c.fldInvoiceDefaultPaymentDesc)
     End Sub
 
     <Fact>
