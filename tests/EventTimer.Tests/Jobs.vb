@@ -225,6 +225,7 @@ Public Class Jobs
                       opened.InitialAssignment.SelectedValue = StatusDescID
                       opened.InitialAssignmentEmployee.SelectedValue = EmployeeID
                       opened.ActivityListYellowPriceStaff.SelectedIndex = 0 ' nobody chosen: the manager takes it
+                      opened.ProjectStatusNotUnprocessedTaskListOn.Checked = True : opened.ProjectStatusNotUnprocessedPopupOn.Checked = False
                       opened.CreateButton.PerformClick()
                   End Sub, Ui.Press("Yes"))
         Try
@@ -238,12 +239,13 @@ Public Class Jobs
         Assert.True(CBool(Scalar("SELECT fldProjectCompleted FROM tblProject WHERE fldProjectID = @p0", p)))
         Assert.True(CBool(Scalar("SELECT fldDone FROM tblCurrentEvents WHERE fldID = @p0 AND fldEventTypeID = 4", p)))
         ' The new project, with last year's budget carried over and no delivery difference.
-        Dim r = Row("SELECT fldProjectID, fldProjectContactID, fldProjectDescriptionID, fldProjectEmployeeID, fldProjectReceivedDate, fldLastYearHours, fldLastYearCost, fldLastYearDeliveryDifference, fldProjectRateID, fldProjectActivityListYellowPriceStaff FROM tblProject WHERE fldLastYearProjectID = @p0", p)
+        Dim r = Row("SELECT fldProjectID, fldProjectContactID, fldProjectDescriptionID, fldProjectEmployeeID, fldProjectReceivedDate, fldLastYearHours, fldLastYearCost, fldLastYearDeliveryDifference, fldProjectRateID, fldProjectActivityListYellowPriceStaff, fldProjecStatustNotUnprocessedTaskListOn FROM tblProject WHERE fldLastYearProjectID = @p0", p)
         Assert.Equal({ContactID, DescID, EmployeeID}, {r(1), r(2), r(3)}.Select(Function(v) CInt(v)))
         Assert.Equal(Date.Today, CDate(r(4)).Date)
         Assert.Equal({12, 900}, {r(5), r(6)}.Select(Function(v) CInt(v)))
         Assert.True(IsDBNull(r(7)))
         Assert.Equal({0, EmployeeID}, {r(8), r(9)}.Select(Function(v) CInt(v))) ' no placeholder stored
+        Assert.True(CBool(r(10))) ' the activity-list box, not the reminder box
         Assert.Equal("kept " & Tag, Scalar("SELECT fldProjectNoteText FROM tblProjectNotes WHERE fldProjectNoteProjectID = @p0", r(0)))
     End Sub
 
