@@ -120,42 +120,42 @@ Partial Public Class ActivityManager
         ' Holds the rows that pass the type flags, in the order the query returned them.
         Dim Activities As New List(Of tblCurrentEvent)
         ' Enumerating q runs the SQL query once against db.
-        For Each obj As tblCurrentEvent In q
+        For Each evt As tblCurrentEvent In q
             ' Because this is an ElseIf chain, each row is added at most once. Rows with a type id
             ' not listed here are always dropped, whatever flags are set.
-            If ToDo AndAlso obj.fldEventTypeID = EventTypes.ToDo Then
-                Activities.Add(obj)
-            ElseIf Calls AndAlso obj.fldEventTypeID = EventTypes.PhoneCall Then
-                Activities.Add(obj)
+            If ToDo AndAlso evt.fldEventTypeID = EventTypes.ToDo Then
+                Activities.Add(evt)
+            ElseIf Calls AndAlso evt.fldEventTypeID = EventTypes.PhoneCall Then
+                Activities.Add(evt)
 
-            ElseIf Schedule AndAlso obj.fldEventTypeID = EventTypes.Schedule Then
-                Activities.Add(obj)
+            ElseIf Schedule AndAlso evt.fldEventTypeID = EventTypes.Schedule Then
+                Activities.Add(evt)
 
-            ElseIf Projects AndAlso obj.fldEventTypeID = EventTypes.Project Then
-                Activities.Add(obj)
+            ElseIf Projects AndAlso evt.fldEventTypeID = EventTypes.Project Then
+                Activities.Add(evt)
 
-            ElseIf Assignments AndAlso obj.fldEventTypeID = EventTypes.Assignment Then
-                Activities.Add(obj)
+            ElseIf Assignments AndAlso evt.fldEventTypeID = EventTypes.Assignment Then
+                Activities.Add(evt)
 
-            ElseIf Documents AndAlso obj.fldEventTypeID = EventTypes.Document Then
-                Activities.Add(obj)
+            ElseIf Documents AndAlso evt.fldEventTypeID = EventTypes.Document Then
+                Activities.Add(evt)
 
-            ElseIf Email AndAlso obj.fldEventTypeID = EventTypes.Email Then
-                Activities.Add(obj)
+            ElseIf Email AndAlso evt.fldEventTypeID = EventTypes.Email Then
+                Activities.Add(evt)
 
-            ElseIf Alerts AndAlso obj.fldEventTypeID = EventTypes.Alert Then
-                Activities.Add(obj)
+            ElseIf Alerts AndAlso evt.fldEventTypeID = EventTypes.Alert Then
+                Activities.Add(evt)
 
             End If
         Next
 
-        For Each obj2 As tblCurrentEvent In Activities
+        For Each evt As tblCurrentEvent In Activities
             ' Both sides are upper-cased, so the match ignores case. It is a substring test, not a
             ' whole-word match.
-            If obj2.fldDesc.ToUpper.Contains(Desc.ToUpper) Then
+            If evt.fldDesc.ToUpper.Contains(Desc.ToUpper) Then
                 ' Only rows that pass both the type and the description filters are wrapped in an
                 ' Activity and added to this list.
-                Me.Add(New Activity(obj2))
+                Me.Add(New Activity(evt))
             End If
         Next
 
