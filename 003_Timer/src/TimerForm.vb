@@ -149,6 +149,11 @@ Public Class TimerForm
             Exit Sub
         End If
 
+        ' A run in progress is paused first, which records it as the last card.
+        If Me.bolTimerOn = True Then
+            TimerButton_Click(sender, e)
+        End If
+
         CreateTimeCards()
         RefreshOfficeTools()
         Me.Close()
@@ -366,20 +371,14 @@ Public Class TimerForm
 
     Private Sub TimerDisplay_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles TimerDisplay.ItemClicked
 
-        ' TimerButton_Click toggles, so it is called only when paused, which starts a run.
-        If Me.bolTimerOn = False Then
+        ' TimerButton_Click toggles, so a run in progress is paused first, which records it.
+        If Me.bolTimerOn = True Then
             TimerButton_Click(sender, e)
         End If
 
-        TimeCardList.Add(TCard)
-        ' The clicked item's Name must hold an integer index into TimeCardList. The current card
-        ' is appended first. Appending leaves existing indexes unchanged, so the index still finds
-        ' the chosen card.
-        TCard = TimeCardList(CInt(e.ClickedItem.Name))
-
-        cboContact.SelectedItem = TCard.Client
-        cboProject.SelectedItem = TCard.Project
-        cboWorkCode.SelectedItem = TCard.WorkCode
+        ' The clicked item's Name must hold an integer index into TimeCardList. The chosen card's
+        ' contact, project and work code then start a new run, as in the timer list.
+        RestartTimer(TimeCardList(CInt(e.ClickedItem.Name)), sender, e)
 
     End Sub
 

@@ -28,7 +28,7 @@ Public Class TimerTests
 
     <Fact>
     Public Sub StartAndPauseKeepEachRunAsASegment()
-        Dim c = NewContact("Run"), wc = NewWorkCode("Run")
+        Dim c = NewContact("Run"), wc = NewWorkCode("Run"), other = NewContact("Other")
         Using f = OpenTimer()
             Choose(f, c, wc)
             Dim tray = Part(Of NotifyIcon)(f, "NotifyIcon")
@@ -49,6 +49,19 @@ Public Class TimerTests
             Assert.All(f.TimeCardList, Sub(tc) Assert.Equal(c, tc.Client.clientID))
             Assert.Equal("2 Timers Recorded", Ctl(Of Label)(f, "TimerCountLabel").Text)
             Assert.True(Ctl(Of Button)(f, "PostButton").Enabled)
+
+            ' Picking the first timer from the display menu during a run records the run, then
+            ' starts a new one with the first timer's contact.
+            Ctl(Of ComboBox)(f, "cboContact").SelectedValue = other
+            Ctl(Of Button)(f, "TimerButton").PerformClick()
+            Dim menu = Part(Of ContextMenuStrip)(f, "TimerDisplay")
+            GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu, {New ToolStripItemClickedEventArgs(New ToolStripMenuItem With {.Name = "0"})})
+            Assert.True(Part(Of System.Windows.Forms.Timer)(f, "Timer1").Enabled)
+            Assert.Equal(c, Ctl(Of ComboBox)(f, "cboContact").SelectedValue)
+            Ctl(Of Button)(f, "TimerButton").PerformClick()
+            Assert.Equal({c, c, other, c}, f.TimeCardList.Select(Function(tc) tc.Client.clientID))
+            Assert.All(f.TimeCardList, Sub(tc) Assert.InRange(tc.EndTime, tc.StartTime, Date.Now))
+            Assert.Equal(4, f.TimeCardList.Distinct().Count())
         End Using
     End Sub
 
@@ -83,6 +96,17 @@ Public Class TimerTests
         Part(Of ToolStripMenuItem)(f, "CreateTimeCardToolStripMenuItem").PerformClick()
         Assert.Equal(3, Cards(c).Rows.Count)
         Assert.Contains("Would you like to combine your timers with the same client and work code?", Messages)
+
+        ' Posting during a run records the run as a card of its own, with the notes typed in it.
+        f = OpenTimer()
+        Choose(f, c, wc)
+        Segment(f, "paused")
+        Ctl(Of Button)(f, "TimerButton").PerformClick()
+        Ctl(Of RichTextBox)(f, "txtNotes").Text = "running"
+        Answer("No", "OK")
+        Ctl(Of Button)(f, "PostButton").PerformClick()
+        Assert.True(f.IsDisposed)
+        Assert.Equal({"paused", "running"}, Cards(c).Select().Skip(3).Select(Function(row) CStr(row("fldTimeCardNote"))))
     End Sub
 
     <Fact>
