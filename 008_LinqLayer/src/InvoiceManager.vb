@@ -82,16 +82,17 @@ Public Class InvoiceManager
         Return Inv
     End Function
     ''' <summary>
-    ''' A zero InvoiceID marks an invoice that was never inserted. Each SubmitChanges sends every
-    ''' pending change in the context, including deletes queued by Delete.
+    ''' A zero InvoiceID marks an invoice that was never inserted. SubmitChanges sends every
+    ''' pending change in the context, including deletes queued by Delete, even when the list is
+    ''' empty.
     ''' </summary>
     Public Sub Save()
         For Each inv In Me
             If inv.InvoiceID = 0 Then
                 db.tblInvoices.InsertOnSubmit(inv.InvoiceTable)
             End If
-            db.SubmitChanges()
         Next
+        db.SubmitChanges()
     End Sub
     Public Sub Save(ByVal inv As Invoice)
         If inv.InvoiceID = 0 Then

@@ -357,6 +357,8 @@ Public Class InvoicesPaymentsTests
         Assert.Equal(idsOf({0, 1}), ids(New InvoiceManager(contact, d, d.AddMonths(1))))
         Assert.Equal(idsOf({1}), ids(New InvoiceManager(contact, d, d.AddMonths(1), True)))
         Assert.Contains(New InvoiceManager(), Function(i) i.InvoiceID = m(0).InvoiceID)
+        m.Delete(m(0)) : m.Delete(m(0)) : m.Delete(m(0)) : m.Save()
+        Assert.Empty(New InvoiceManager(contact))
     End Sub
 
     <Fact>
