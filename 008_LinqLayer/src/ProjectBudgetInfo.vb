@@ -125,7 +125,7 @@ Public Class ProjectBudgetInfo
                 Group z By z.fldProjectID Into fldBudgetDollarsSum = Sum(z.fldStaffBudgetDollars), fldBudgetHoursSum = Sum(z.fldStaffBudgetHours), fldActualHoursSum = Sum(z.fldStaffActualHours), fldActualDollarsSum = Sum(z.fldStaffActualDollars)
 
         ' Billable expenses are summed per time card for all projects. nonBillableCardExpense
-        ' narrows them to this project's non-billable time cards.
+        ' narrows them to this project's non-billable time cards and adds them into one total.
         Dim billableExpenseByCard = From ep In dbOBJ.tblTimeCardExpenses _
                  Where ep.fldTCExpenseBillable = True _
                  Group ep By ep.fldTCExpenseTimeCardID Into fldTCExpenseAmount = Sum(ep.fldTCExpenseAmount)
@@ -133,7 +133,7 @@ Public Class ProjectBudgetInfo
         Dim nonBillableCardExpense = From u In dbOBJ.tblTimeCards _
                  Join eq In billableExpenseByCard On u.fldTimeCardID Equals eq.fldTCExpenseTimeCardID _
                  Where u.fldTimeCardBillable = False And u.fldTimeCardProjectID = ProjectID _
-                 Group By eq.fldTCExpenseTimeCardID Into SumOffldTCExpenseAmount = Sum(eq.fldTCExpenseAmount)
+                 Group By u.fldTimeCardProjectID Into SumOffldTCExpenseAmount = Sum(eq.fldTCExpenseAmount)
 
         'Modified 3.30.2011
         If ProjectID = Nothing Then

@@ -98,8 +98,11 @@ Public Class LinqLayerTests
     <Fact>
     Public Sub PushTimeCardTimeToStaffThenToProject()
         Dim proj = NewProject()
-        Insert(New tblTimeCard With {.fldTimeCardProjectID = proj, .fldTimeCardEmployeeID = 21, .fldTimeCardTotalTime = 2, .fldTimeCardStaffRate = 50, .fldTimeCardWorkCodeID = 1, .fldTimeCardBillableTime = 2, .fldTimeCardBillableRate = 100})
-        Insert(New tblTimeCard With {.fldTimeCardProjectID = proj, .fldTimeCardEmployeeID = 21, .fldTimeCardTotalTime = 1.5, .fldTimeCardStaffRate = 50, .fldTimeCardWorkCodeID = 1, .fldTimeCardBillableTime = 1, .fldTimeCardBillableRate = 100})
+        Dim cards = {Insert(New tblTimeCard With {.fldTimeCardProjectID = proj, .fldTimeCardEmployeeID = 21, .fldTimeCardTotalTime = 2, .fldTimeCardStaffRate = 50, .fldTimeCardWorkCodeID = 1, .fldTimeCardBillableTime = 2, .fldTimeCardBillableRate = 100, .fldTimeCardBillable = False}),
+                     Insert(New tblTimeCard With {.fldTimeCardProjectID = proj, .fldTimeCardEmployeeID = 21, .fldTimeCardTotalTime = 1.5, .fldTimeCardStaffRate = 50, .fldTimeCardWorkCodeID = 1, .fldTimeCardBillableTime = 1, .fldTimeCardBillableRate = 100, .fldTimeCardBillable = False})}
+        ' Billable expenses on both non-billable cards count towards the project's actual dollars.
+        Insert(New tblTimeCardExpense With {.fldTCExpenseTimeCardID = cards(0).fldTimeCardID, .fldTCExpenseBillable = True, .fldTCExpenseAmount = 20})
+        Insert(New tblTimeCardExpense With {.fldTCExpenseTimeCardID = cards(1).fldTimeCardID, .fldTCExpenseBillable = True, .fldTCExpenseAmount = 5})
         Insert(New tblProjectAssignStaff With {.fldProjectID = proj, .fldEmployeeID = 22, .fldStaffActualHours = 9, .fldStaffActualDollars = 9})
         Dim pb As New ProjectBudgetInfo
         pb.PushTimeCardTimeToStaff(proj)
@@ -110,7 +113,7 @@ Public Class LinqLayerTests
         pb.PushStaffActualToProject(proj)
         Dim p = GetProject(proj)
         Assert.Equal(3.5, p.fldProjectActualHours)
-        Assert.Equal(175D, p.fldProjectActualDollars.Value)
+        Assert.Equal(200D, p.fldProjectActualDollars.Value)
         Assert.Equal(300D, p.fldActualRetailDollars.Value)
     End Sub
 
