@@ -127,11 +127,11 @@ Public Class tblInvoiceDepartmentDescription
 				Me.SendPropertyChanging
 				If (previousValue Is Nothing = false) Then
 					Me._tblInvoice.Entity = Nothing
-					previousValue.tblInvoiceDepartmentDescriptions = Nothing
+					previousValue.tblInvoiceDepartmentDescriptions.Remove(Me)
 				End If
 				Me._tblInvoice.Entity = value
 				If (value Is Nothing = false) Then
-					value.tblInvoiceDepartmentDescriptions = Me
+					value.tblInvoiceDepartmentDescriptions.Add(Me)
 					Me._fldInvoiceID = value.fldInvoiceID
 				Else
 					Me._fldInvoiceID = CType(Nothing,Integer)

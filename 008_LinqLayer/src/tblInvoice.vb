@@ -200,13 +200,13 @@ Public Class tblInvoice
 	
 	Private _fldQBInvoiceClassListID As String
 	
-	Private _tblInvoiceDepartmentDescriptions As System.Data.Linq.EntityRef(Of tblInvoiceDepartmentDescription)
+	Private _tblInvoiceDepartmentDescriptions As System.Data.Linq.EntitySet(Of tblInvoiceDepartmentDescription)
 	
-	Private _tblInvoiceGroupDescriptions As System.Data.Linq.EntityRef(Of tblInvoiceGroupDescription)
+	Private _tblInvoiceGroupDescriptions As System.Data.Linq.EntitySet(Of tblInvoiceGroupDescription)
 	
 	Private _tblInvoiceProjectDescriptions As System.Data.Linq.EntitySet(Of tblInvoiceProjectDescription)
 	
-	Private _tblInvoiceStaffDescriptions As System.Data.Linq.EntityRef(Of tblInvoiceStaffDescription)
+	Private _tblInvoiceStaffDescriptions As System.Data.Linq.EntitySet(Of tblInvoiceStaffDescription)
 	
 	Private _tblInvoiceWorkCodeDescriptions As System.Data.Linq.EntitySet(Of tblInvoiceWorkCodeDescription)
 	
@@ -572,19 +572,17 @@ Public Class tblInvoice
 	#End Region
 	
 	''' <summary>
-	''' The four child collections get their attach and detach callbacks before OnCreated runs. A
+	''' The child collections get their attach and detach callbacks before OnCreated runs. A
 	''' partial OnCreated can already add children and have their back references set.
 	''' </summary>
 	Public Sub New()
 		MyBase.New
-		' CType(Nothing, ...) on this structure yields its default: no entity, and
-		' HasLoadedOrAssignedValue False. The association setters test that flag.
-		Me._tblInvoiceDepartmentDescriptions = CType(Nothing,System.Data.Linq.EntityRef(Of tblInvoiceDepartmentDescription))
-		Me._tblInvoiceGroupDescriptions = CType(Nothing,System.Data.Linq.EntityRef(Of tblInvoiceGroupDescription))
-		' The set calls these two methods on every add and remove, keeping each child's tblInvoice
+		' Each set calls its two methods on every add and remove, keeping each child's tblInvoice
 		' reference in step with membership.
+		Me._tblInvoiceDepartmentDescriptions = New System.Data.Linq.EntitySet(Of tblInvoiceDepartmentDescription)(AddressOf Me.attach_tblInvoiceDepartmentDescriptions, AddressOf Me.detach_tblInvoiceDepartmentDescriptions)
+		Me._tblInvoiceGroupDescriptions = New System.Data.Linq.EntitySet(Of tblInvoiceGroupDescription)(AddressOf Me.attach_tblInvoiceGroupDescriptions, AddressOf Me.detach_tblInvoiceGroupDescriptions)
 		Me._tblInvoiceProjectDescriptions = New System.Data.Linq.EntitySet(Of tblInvoiceProjectDescription)(AddressOf Me.attach_tblInvoiceProjectDescriptions, AddressOf Me.detach_tblInvoiceProjectDescriptions)
-		Me._tblInvoiceStaffDescriptions = CType(Nothing,System.Data.Linq.EntityRef(Of tblInvoiceStaffDescription))
+		Me._tblInvoiceStaffDescriptions = New System.Data.Linq.EntitySet(Of tblInvoiceStaffDescription)(AddressOf Me.attach_tblInvoiceStaffDescriptions, AddressOf Me.detach_tblInvoiceStaffDescriptions)
 		Me._tblInvoiceWorkCodeDescriptions = New System.Data.Linq.EntitySet(Of tblInvoiceWorkCodeDescription)(AddressOf Me.attach_tblInvoiceWorkCodeDescriptions, AddressOf Me.detach_tblInvoiceWorkCodeDescriptions)
 		Me._tblPaymentInvoices = New System.Data.Linq.EntitySet(Of tblPaymentInvoice)(AddressOf Me.attach_tblPaymentInvoices, AddressOf Me.detach_tblPaymentInvoices)
 		Me._tblTimeCards = New System.Data.Linq.EntitySet(Of tblTimeCard)(AddressOf Me.attach_tblTimeCards, AddressOf Me.detach_tblTimeCards)
@@ -2118,73 +2116,30 @@ Public Class tblInvoice
 	End Property
 	
 	''' <summary>
-	''' One-to-one link. IsUnique with IsForeignKey False puts the key on the description row, whose
-	''' fldInvoiceID must equal this invoice's key. This side holds no column for the link.
+	''' One-to-many. The department description key is fldInvoiceID plus fldDepartmentID, so an
+	''' invoice holds one row per department.
 	''' </summary>
-	<Global.System.Data.Linq.Mapping.AssociationAttribute(Name:="tblInvoice_tblInvoiceDepartmentDescription", Storage:="_tblInvoiceDepartmentDescriptions", ThisKey:="fldInvoiceID", OtherKey:="fldInvoiceID", IsUnique:=true, IsForeignKey:=false)>  _
-	Public Property tblInvoiceDepartmentDescriptions() As tblInvoiceDepartmentDescription
+	<Global.System.Data.Linq.Mapping.AssociationAttribute(Name:="tblInvoice_tblInvoiceDepartmentDescription", Storage:="_tblInvoiceDepartmentDescriptions", ThisKey:="fldInvoiceID", OtherKey:="fldInvoiceID")>  _
+	Public Property tblInvoiceDepartmentDescriptions() As System.Data.Linq.EntitySet(Of tblInvoiceDepartmentDescription)
 		Get
-			Return Me._tblInvoiceDepartmentDescriptions.Entity
+			Return Me._tblInvoiceDepartmentDescriptions
 		End Get
 		Set
-			Dim previousValue As tblInvoiceDepartmentDescription = Me._tblInvoiceDepartmentDescriptions.Entity
-			' Reading .Entity above loads the link when the invoice came from a query. The extra
-			' HasLoadedOrAssignedValue test lets the first assignment on a new instance go through
-			' even when old and new are both Nothing. Once it has run, the link counts as assigned
-			' and is not loaded later.
-			If ((Object.Equals(previousValue, value) = false)  _
-						OrElse (Me._tblInvoiceDepartmentDescriptions.HasLoadedOrAssignedValue = false)) Then
-				' Raised before either side changes, so the context records this invoice as about
-				' to be modified.
-				Me.SendPropertyChanging
-				If ((previousValue Is Nothing)  _
-							= false) Then
-					' The stored link is cleared before the old child is released. Any call that
-					' comes back into this property while the child detaches then finds no
-					' previous child, sees Nothing equal to Nothing, and does nothing.
-					Me._tblInvoiceDepartmentDescriptions.Entity = Nothing
-					previousValue.tblInvoice = Nothing
-				End If
-				' The new child is stored before its back reference is set. A call back into this
-				' setter with the same child then sees equality and stops instead of looping.
-				Me._tblInvoiceDepartmentDescriptions.Entity = value
-				If ((value Is Nothing)  _
-							= false) Then
-					value.tblInvoice = Me
-				End If
-				Me.SendPropertyChanged("tblInvoiceDepartmentDescriptions")
-			End If
+			Me._tblInvoiceDepartmentDescriptions.Assign(value)
 		End Set
 	End Property
 	
 	''' <summary>
-	''' Same one-to-one shape as the department link. The group description row carries this
-	''' invoice's fldInvoiceID.
+	''' One-to-many. The group description key is fldInvoiceID plus fldGroupID, so an invoice holds
+	''' one row per group.
 	''' </summary>
-	<Global.System.Data.Linq.Mapping.AssociationAttribute(Name:="tblInvoice_tblInvoiceGroupDescription", Storage:="_tblInvoiceGroupDescriptions", ThisKey:="fldInvoiceID", OtherKey:="fldInvoiceID", IsUnique:=true, IsForeignKey:=false)>  _
-	Public Property tblInvoiceGroupDescriptions() As tblInvoiceGroupDescription
+	<Global.System.Data.Linq.Mapping.AssociationAttribute(Name:="tblInvoice_tblInvoiceGroupDescription", Storage:="_tblInvoiceGroupDescriptions", ThisKey:="fldInvoiceID", OtherKey:="fldInvoiceID")>  _
+	Public Property tblInvoiceGroupDescriptions() As System.Data.Linq.EntitySet(Of tblInvoiceGroupDescription)
 		Get
-			Return Me._tblInvoiceGroupDescriptions.Entity
+			Return Me._tblInvoiceGroupDescriptions
 		End Get
 		Set
-			Dim previousValue As tblInvoiceGroupDescription = Me._tblInvoiceGroupDescriptions.Entity
-			If ((Object.Equals(previousValue, value) = false)  _
-						OrElse (Me._tblInvoiceGroupDescriptions.HasLoadedOrAssignedValue = false)) Then
-				Me.SendPropertyChanging
-				If ((previousValue Is Nothing)  _
-							= false) Then
-					' Cleared before the old child is released, for the same reentry reason as the
-					' department link.
-					Me._tblInvoiceGroupDescriptions.Entity = Nothing
-					previousValue.tblInvoice = Nothing
-				End If
-				Me._tblInvoiceGroupDescriptions.Entity = value
-				If ((value Is Nothing)  _
-							= false) Then
-					value.tblInvoice = Me
-				End If
-				Me.SendPropertyChanged("tblInvoiceGroupDescriptions")
-			End If
+			Me._tblInvoiceGroupDescriptions.Assign(value)
 		End Set
 	End Property
 	
@@ -2205,33 +2160,16 @@ Public Class tblInvoice
 	End Property
 	
 	''' <summary>
-	''' One-to-one staff description link, keyed on the child's fldInvoiceID, like the other two
-	''' unique links.
+	''' One-to-many. The staff description key is fldInvoiceID plus fldStaffID, so an invoice holds
+	''' one row per staff member.
 	''' </summary>
-	<Global.System.Data.Linq.Mapping.AssociationAttribute(Name:="tblInvoice_tblInvoiceStaffDescription", Storage:="_tblInvoiceStaffDescriptions", ThisKey:="fldInvoiceID", OtherKey:="fldInvoiceID", IsUnique:=true, IsForeignKey:=false)>  _
-	Public Property tblInvoiceStaffDescriptions() As tblInvoiceStaffDescription
+	<Global.System.Data.Linq.Mapping.AssociationAttribute(Name:="tblInvoice_tblInvoiceStaffDescription", Storage:="_tblInvoiceStaffDescriptions", ThisKey:="fldInvoiceID", OtherKey:="fldInvoiceID")>  _
+	Public Property tblInvoiceStaffDescriptions() As System.Data.Linq.EntitySet(Of tblInvoiceStaffDescription)
 		Get
-			Return Me._tblInvoiceStaffDescriptions.Entity
+			Return Me._tblInvoiceStaffDescriptions
 		End Get
 		Set
-			Dim previousValue As tblInvoiceStaffDescription = Me._tblInvoiceStaffDescriptions.Entity
-			If ((Object.Equals(previousValue, value) = false)  _
-						OrElse (Me._tblInvoiceStaffDescriptions.HasLoadedOrAssignedValue = false)) Then
-				Me.SendPropertyChanging
-				If ((previousValue Is Nothing)  _
-							= false) Then
-					' Cleared before releasing the old child, so reentry through the child finds
-					' no previous value.
-					Me._tblInvoiceStaffDescriptions.Entity = Nothing
-					previousValue.tblInvoice = Nothing
-				End If
-				Me._tblInvoiceStaffDescriptions.Entity = value
-				If ((value Is Nothing)  _
-							= false) Then
-					value.tblInvoice = Me
-				End If
-				Me.SendPropertyChanged("tblInvoiceStaffDescriptions")
-			End If
+			Me._tblInvoiceStaffDescriptions.Assign(value)
 		End Set
 	End Property
 	
@@ -2325,6 +2263,36 @@ Public Class tblInvoice
 	''' Called on removal. Only the child's link is cleared; the child row is not deleted.
 	''' </summary>
 	Private Sub detach_tblInvoiceProjectDescriptions(ByVal entity As tblInvoiceProjectDescription)
+		Me.SendPropertyChanging
+		entity.tblInvoice = Nothing
+	End Sub
+	
+	Private Sub attach_tblInvoiceDepartmentDescriptions(ByVal entity As tblInvoiceDepartmentDescription)
+		Me.SendPropertyChanging
+		entity.tblInvoice = Me
+	End Sub
+	
+	Private Sub detach_tblInvoiceDepartmentDescriptions(ByVal entity As tblInvoiceDepartmentDescription)
+		Me.SendPropertyChanging
+		entity.tblInvoice = Nothing
+	End Sub
+	
+	Private Sub attach_tblInvoiceGroupDescriptions(ByVal entity As tblInvoiceGroupDescription)
+		Me.SendPropertyChanging
+		entity.tblInvoice = Me
+	End Sub
+	
+	Private Sub detach_tblInvoiceGroupDescriptions(ByVal entity As tblInvoiceGroupDescription)
+		Me.SendPropertyChanging
+		entity.tblInvoice = Nothing
+	End Sub
+	
+	Private Sub attach_tblInvoiceStaffDescriptions(ByVal entity As tblInvoiceStaffDescription)
+		Me.SendPropertyChanging
+		entity.tblInvoice = Me
+	End Sub
+	
+	Private Sub detach_tblInvoiceStaffDescriptions(ByVal entity As tblInvoiceStaffDescription)
 		Me.SendPropertyChanging
 		entity.tblInvoice = Nothing
 	End Sub

@@ -157,14 +157,12 @@ Public Class tblInvoiceGroupDescription
                     ' back into this setter, it finds previous and new values both Nothing and
                     ' stops.
                     Me._tblInvoice.Entity = Nothing
-                    ' The invoice holds a single group description, not a collection, so detaching
-                    ' means setting its reference to Nothing.
-                    previousValue.tblInvoiceGroupDescriptions = Nothing
+                    previousValue.tblInvoiceGroupDescriptions.Remove(Me)
 
                 End If
                 Me._tblInvoice.Entity = value
                 If (Not (value) Is Nothing) Then
-                    value.tblInvoiceGroupDescriptions = Me
+                    value.tblInvoiceGroupDescriptions.Add(Me)
                     ' This writes the field, not the property, because the property throws once
                     ' the reference is assigned.
                     Me._fldInvoiceID = value.fldInvoiceID

@@ -151,14 +151,12 @@ Public Class tblInvoiceStaffDescription
                     ' The reference is emptied before the invoice is touched. A call back into
                     ' this setter then sees Nothing on both sides and stops.
                     Me._tblInvoice.Entity = Nothing
-                    ' The invoice holds a single staff description, not a collection, so detaching
-                    ' means setting its reference to Nothing.
-                    previousValue.tblInvoiceStaffDescriptions = Nothing
+                    previousValue.tblInvoiceStaffDescriptions.Remove(Me)
 
                 End If
                 Me._tblInvoice.Entity = value
                 If (Not (value) Is Nothing) Then
-                    value.tblInvoiceStaffDescriptions = Me
+                    value.tblInvoiceStaffDescriptions.Add(Me)
                     ' This writes the field, not the property, because the property throws once
                     ' the reference is assigned.
                     Me._fldInvoiceID = value.fldInvoiceID

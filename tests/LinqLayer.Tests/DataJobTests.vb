@@ -362,6 +362,26 @@ Public Class InvoicesPaymentsTests
     End Sub
 
     <Fact>
+    Public Sub InvoiceHoldsADescriptionRowPerStaffDepartmentAndGroup()
+        Dim contact = N(), m As New InvoiceManager(contact)
+        Dim inv = m.AddNew()
+        inv.ContactID = contact : inv.FontType = "Arial" : inv.FontSize = 10 : m.Save()
+        Using d = Db()
+            Dim row = d.tblInvoices.Single(Function(i) i.fldInvoiceID = inv.InvoiceID)
+            For Each id In {1, 2}
+                d.tblInvoiceStaffDescriptions.InsertOnSubmit(New tblInvoiceStaffDescription With {.fldStaffID = id, .tblInvoice = row})
+                d.tblInvoiceDepartmentDescriptions.InsertOnSubmit(New tblInvoiceDepartmentDescription With {.fldDepartmentID = id, .tblInvoice = row})
+                d.tblInvoiceGroupDescriptions.InsertOnSubmit(New tblInvoiceGroupDescription With {.fldGroupID = id, .tblInvoice = row})
+            Next
+            d.SubmitChanges()
+        End Using
+        Dim stored = Db()
+        Assert.Equal({1, 2}, stored.tblInvoiceStaffDescriptions.Where(Function(x) x.fldInvoiceID = inv.InvoiceID).Select(Function(x) x.fldStaffID).OrderBy(Function(x) x))
+        Assert.Equal({1, 2}, stored.tblInvoiceDepartmentDescriptions.Where(Function(x) x.fldInvoiceID = inv.InvoiceID).Select(Function(x) x.fldDepartmentID).OrderBy(Function(x) x))
+        Assert.Equal({1, 2}, stored.tblInvoiceGroupDescriptions.Where(Function(x) x.fldInvoiceID = inv.InvoiceID).Select(Function(x) x.fldGroupID).OrderBy(Function(x) x))
+    End Sub
+
+    <Fact>
     Public Sub PaymentManagerSavesTotalsAndDeletes()
         Dim contact = N(), m As New PaymentManager(contact)
         For Each amount In {125.5, 74.25}
